@@ -1,0 +1,52 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents trvDataExplorer As System.Windows.Forms.TreeView
+    Friend WithEvents lblDataExplorer As System.Windows.Forms.Label
+    Friend WithEvents cmbDescriptions As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tbbRemItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents imgToolbars As System.Windows.Forms.ImageList
+    Friend WithEvents lblExpTree As System.Windows.Forms.Label
+    Friend WithEvents splOrgUnit As System.Windows.Forms.Splitter
+    Friend WithEvents ctmInstalacije As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents InstalacijeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ElektričnaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GromobranskaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlinskaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StabilniSustavZaDojavuDetekcijuIGašenjePožaraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProtupaničnaRasvjetaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatičkiElektricitetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents stsSelection As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblOrgUnit As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblSelItem As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents dtpDatum As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tbbEviOspRadnika As System.Windows.Forms.ToolStripButton
+    Friend WithEvents fgExplorer As System.Windows.Forms.TreeView
+    Friend WithEvents dtpMain As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tbbEviOpaTvarima As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbbEviTehProces As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbbShoHideOrgUnit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents miShoOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbbOsoZasSredstva As System.Windows.Forms.ToolStripButton
+    Friend WithEvents miData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljede As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljUciIzvor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljUciNacNastanka As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljUciUzroke As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljUciPriOzljede As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataOzljUciOzljDioTijela As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataRadnici As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSorPoImenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRada As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaSorPoNazivu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaVatAparati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaVatApaSorPoOznaci As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaVatApaSorPoSmjestaju As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaStrIUreSPovOpasnostima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miSreRadaStrIUreSPoveOpaSorPoNazivu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miSreRadaStrIUreSPoveOpaSorPoSmjestaju As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaOstStrIUredaji As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaOstStrIUreSorPoNazivu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaOstStrIUreSorPoSmjestaju As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDataSreRadaInstalacije As System.Windows.Forms.ToolStripMenuItem
+End Class

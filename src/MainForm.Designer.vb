@@ -1,0 +1,57 @@
+Partial Class MainForm
+    Inherits Form
+
+    Friend WithEvents miHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miUsersGuide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miWCascade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miWTileVertically As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miWTileHorizontally As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbbHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents tbbOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFileSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miFileSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents miOrganization As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAddOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAddOrgSubUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miRenOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDelOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panExplorer As System.Windows.Forms.Panel
+    Friend WithEvents splExplorer As System.Windows.Forms.Splitter
+    Friend WithEvents cmbIDs As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents tbbShoExplorer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbbShoInfo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miShowExplorer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbbAddOrgUnit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbbAddOrgSubUnit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbbDelOrgUnit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miShoOrgInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents timMain As System.Windows.Forms.Timer
+    Friend WithEvents miFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmExplorer As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ctmAddOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmAddOrgSubUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmRenOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmDelOrgUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miImpOrgUnit As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Splash screen; its layout and background image are set entirely in the designer part.
+''' </summary>
+Public NotInheritable Class WelcomeScreen
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmOzljBolIPorUTehProcesu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbNe5 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtDaNe4 As System.Windows.Forms.TextBox
+    Friend WithEvents rbDa4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNe4 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtPosKojiJeRadObaKadaJeOzlijeden As System.Windows.Forms.TextBox
+    Friend WithEvents txtKolJeSatiRadRadKadaSeOzlijedio As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents butSpremi2 As System.Windows.Forms.Button
+    Friend WithEvents butPromijeni2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents butSpremi3 As System.Windows.Forms.Button
+    Friend WithEvents butPromijeni3 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTraNesRadZaRadProBolesti As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents txtVriProNaMjeGdjeJeUstProBolest As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbDrugo As System.Windows.Forms.RadioButton
+    Friend WithEvents rbLijecenje As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSkrRadVrijeme As System.Windows.Forms.RadioButton
+    Friend WithEvents rbProMjeRada As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUpuNaOporavak As System.Windows.Forms.RadioButton
+    Friend WithEvents txtNazProBolPreZakOListiProBolesti As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtNazSteAgeUzrBolesti As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents txtNazNadZdrUstIDatKadaJeUstDaJeRadObolio As System.Windows.Forms.TextBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbDa6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNe6 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtDaNe6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbDa7 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNe7 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtDaNe7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+End Class
