@@ -31,10 +31,10 @@ Partial Public Class MainForm
             If RadnikBezOsposobljavanjaZaRadNaSigNacin.PodOOsposobljenosti IsNot Nothing Then
                 If RadnikBezOsposobljavanjaZaRadNaSigNacin.PodOOsposobljenosti.Count = 0 Then
                     ' Name and unit are each passed with 50 and separated by a tab.
-                    sStr = sStr & vbNewLine + bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.Ime & " " & RadnikBezOsposobljavanjaZaRadNaSigNacin.Prezime, 50) + vbTab + bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.OrgJedinica, 50)
+                    sStr = sStr & vbNewLine + Strings.bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.Ime & " " & RadnikBezOsposobljavanjaZaRadNaSigNacin.Prezime, 50) + vbTab + Strings.bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.OrgJedinica, 50)
                 End If
             Else
-                sStr = sStr & vbNewLine + bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.Ime & " " & RadnikBezOsposobljavanjaZaRadNaSigNacin.Prezime, 50) + vbTab + bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.OrgJedinica, 50)
+                sStr = sStr & vbNewLine + Strings.bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.Ime & " " & RadnikBezOsposobljavanjaZaRadNaSigNacin.Prezime, 50) + vbTab + Strings.bvbAFAddAtEnd(RadnikBezOsposobljavanjaZaRadNaSigNacin.OrgJedinica, 50)
             End If
         Next
 

@@ -132,7 +132,7 @@ Partial Public Class MainForm
     Private Sub miPodUciPodORadnicimaGradskaGroblja_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                          Handles miPodUciPodORadnicimaGradskaGroblja.Click
 
-        UciPodORadnicimaGradskaGroblja()
+        UciPodORadnicima()
 
     End Sub
 

@@ -98,6 +98,7 @@ Partial Public Class MainForm
         Me.miPodUciZasSredstvaRalvenix = New System.Windows.Forms.ToolStripMenuItem()
         Me.miPodUciLjePregledeRalvenix = New System.Windows.Forms.ToolStripMenuItem()
         Me.miPodUciPodORadnicimaSelnoNex = New System.Windows.Forms.ToolStripMenuItem()
+        Me.miPodUciPodORadnicimaGradskaGroblja = New System.Windows.Forms.ToolStripMenuItem()
         Me.miWindow = New System.Windows.Forms.ToolStripMenuItem()
         Me.miWTileHorizontally = New System.Windows.Forms.ToolStripMenuItem()
         Me.miWTileVertically = New System.Windows.Forms.ToolStripMenuItem()
@@ -348,7 +349,7 @@ Partial Public Class MainForm
         '
         'miData
         '
-        Me.miData.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.miDataProRokove, Me.ToolStripSeparator6, Me.miDataRadnici, Me.miDataSreRada, Me.miDataRadOkolis, Me.miDataUpuRA1, Me.ToolStripSeparator2, Me.miDataOzljede, Me.ToolStripSeparator20, Me.miPodRenumeriraj, Me.ToolStripSeparator22, Me.miPodUciPodORadnicima, Me.miPodUciPodOStrojevima, Me.miPodUciPodOStrojevima2, Me.miPodUciOrgStrukturu2, Me.miPodUciPodORadnicima3, Me.miPodUciOrgStrukturu3, Me.miPodUciPodORadnicima4, Me.miPodUciOrgStrukturu4, Me.miPodUciPodORadnicimaRalvenix, Me.miPodUciPodOStrojevimaRalvenix, Me.miPodUciOrgStrukturuRalvenix, Me.miPodUciZasSredstvaRalvenix, Me.miPodUciLjePregledeRalvenix, Me.miPodUciPodORadnicimaSelnoNex})
+        Me.miData.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.miDataProRokove, Me.ToolStripSeparator6, Me.miDataRadnici, Me.miDataSreRada, Me.miDataRadOkolis, Me.miDataUpuRA1, Me.ToolStripSeparator2, Me.miDataOzljede, Me.ToolStripSeparator20, Me.miPodRenumeriraj, Me.ToolStripSeparator22, Me.miPodUciPodORadnicima, Me.miPodUciPodOStrojevima, Me.miPodUciPodOStrojevima2, Me.miPodUciOrgStrukturu2, Me.miPodUciPodORadnicima3, Me.miPodUciOrgStrukturu3, Me.miPodUciPodORadnicima4, Me.miPodUciOrgStrukturu4, Me.miPodUciPodORadnicimaRalvenix, Me.miPodUciPodOStrojevimaRalvenix, Me.miPodUciOrgStrukturuRalvenix, Me.miPodUciZasSredstvaRalvenix, Me.miPodUciLjePregledeRalvenix, Me.miPodUciPodORadnicimaSelnoNex, Me.miPodUciPodORadnicimaGradskaGroblja})
         Me.miData.Name = "miData"
         resources.ApplyResources(Me.miData, "miData")
         '
@@ -696,6 +697,11 @@ Partial Public Class MainForm
         '
         Me.miPodUciPodORadnicimaSelnoNex.Name = "miPodUciPodORadnicimaSelnoNex"
         resources.ApplyResources(Me.miPodUciPodORadnicimaSelnoNex, "miPodUciPodORadnicimaSelnoNex")
+        '
+        'miPodUciPodORadnicimaGradskaGroblja
+        '
+        Me.miPodUciPodORadnicimaGradskaGroblja.Name = "miPodUciPodORadnicimaGradskaGroblja"
+        resources.ApplyResources(Me.miPodUciPodORadnicimaGradskaGroblja, "miPodUciPodORadnicimaGradskaGroblja")
         '
         'miWindow
         '

@@ -390,11 +390,11 @@ err_:
     End Sub
 
     Private Sub tbbAddOrgSubUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbbAddOrgSubUnit.Click
-        miMainAddOrgSubUnit_Click(Nothing, Nothing)
+        miAddOrgSubUnit_Click(Nothing, Nothing)
     End Sub
 
     Private Sub tbbDelOrgUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbbDelOrgUnit.Click
-        miMainDelOrgUnit_Click(Nothing, Nothing)
+        miDelOrgUnit_Click(Nothing, Nothing)
     End Sub
 
     Private Sub tbbShoInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbbShoInfo.Click

@@ -150,7 +150,7 @@ PrikazForma:
     End Sub
 
     Private Sub ctmAddOrgSubUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmAddOrgSubUnit.Click
-        Call miMainAddOrgSubUnit_Click(Nothing, Nothing)
+        Call miAddOrgSubUnit_Click(Nothing, Nothing)
     End Sub
 
     Private Sub ctmRenOrgUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmRenOrgUnit.Click
@@ -158,7 +158,7 @@ PrikazForma:
     End Sub
 
     Private Sub ctmDelOrgUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmDelOrgUnit.Click
-        Call miMainDelOrgUnit_Click(Nothing, Nothing)
+        Call miDelOrgUnit_Click(Nothing, Nothing)
     End Sub
 
     Private Sub SortirajPoNazivuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmSortByName.Click

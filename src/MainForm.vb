@@ -36,6 +36,7 @@ Partial Public Class MainForm
     Friend WithEvents tbbSU1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tbbSU2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents miPodUciPodORadnicimaSelnoNex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miPodUciPodORadnicimaGradskaGroblja As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 #Region "VARIABLE DECLARATIONS"

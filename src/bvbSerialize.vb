@@ -14,7 +14,7 @@ Public Class clsStrIUreSPovOpaIspitivanja
     ''' Default property, so the collection can be indexed directly. An index outside the list
     ''' throws.
     ''' </summary>
-    Default Public Overridable Property Ispitivanja(ByVal index As Integer) As clsStrIUreSPovOpaIspitivanje
+    Default Public Overridable Property Item(ByVal index As Integer) As clsStrIUreSPovOpaIspitivanje
         Get
             Return CType(MyBase.List.Item(index), clsStrIUreSPovOpaIspitivanje)
         End Get

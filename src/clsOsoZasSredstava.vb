@@ -11,7 +11,7 @@ Public Class clsOsoZasSredstva
     Public Overloads Overridable Function Add(ByVal value As clsOsoZasSredstvo) As Integer
         List.Add(value)
     End Function
-    Default Public Overloads Overridable Property OsoZasSredstvo(ByVal index As Integer) As clsOsoZasSredstvo
+    Default Public Overloads Overridable Property Item(ByVal index As Integer) As clsOsoZasSredstvo
         Get
             Return CType(List(index), clsOsoZasSredstvo)
         End Get

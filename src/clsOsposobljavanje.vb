@@ -7,7 +7,7 @@ Public Class clsOsposobljavanja
     Public Overloads Overridable Function Add(ByVal value As clsOsposobljavanje) As Integer
         List.Add(value)
     End Function
-    Default Public Overloads Overridable Property Osposobljavanja(ByVal index As Integer) As clsOsposobljavanje
+    Default Public Overloads Overridable Property Item(ByVal index As Integer) As clsOsposobljavanje
         Get
             Return CType(List(index), clsOsposobljavanje)
         End Get

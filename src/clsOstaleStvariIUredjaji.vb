@@ -24,7 +24,7 @@ Public Class clsOstStrIUreIspitivanja
     Public Overloads Overridable Function Add(ByVal value As clsOstStrIUreIspitivanje) As Integer
         List.Add(value)
     End Function
-    Default Public Overloads Overridable Property Ispitivanja(ByVal index As Integer) As clsOstStrIUreIspitivanje
+    Default Public Overloads Overridable Property Item(ByVal index As Integer) As clsOstStrIUreIspitivanje
         Get
             Return CType(List(index), clsOstStrIUreIspitivanje)
         End Get

@@ -256,7 +256,7 @@ Public Class clsOkolisIspitivanja
         Me.List.Add(value)
     End Function
 
-    Default Public Overridable Overloads Property Ispitivanja(ByVal index As Integer) As clsOkolisIspitivanje
+    Default Public Overridable Overloads Property Item(ByVal index As Integer) As clsOkolisIspitivanje
         Get
             Return CType(Me.List(index), clsOkolisIspitivanje)
         End Get

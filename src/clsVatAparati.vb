@@ -12,6 +12,9 @@ Imports System.Xml.Serialization
     Inherits System.Collections.CollectionBase
 
     Public Event ActiveDataChanged(ByVal iSelVatApaItem As Integer)
+    Public Sub RaiseEvent_ActiveDataChanged(ByVal iSelVatApaItem As Integer)
+        RaiseEvent ActiveDataChanged(iSelVatApaItem)
+    End Sub
 
     ''' <summary>
     ''' Index is a 1-based record number. Returns True when any *.va lock file next to the project

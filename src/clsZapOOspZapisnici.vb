@@ -15,6 +15,9 @@ Imports System.Xml.Serialization
     Inherits System.Collections.CollectionBase
 
     Public Event ActiveDataChanged(ByVal iSelZapOOspItem As Integer)
+    Public Sub RaiseEvent_ActiveDataChanged(ByVal iSelZapOOspItem As Integer)
+        RaiseEvent ActiveDataChanged(iSelZapOOspItem)
+    End Sub
 
     ''' <summary>
     ''' Index is a 1-based record number. Returns True when any *.zopozrnsn lock file next to the

@@ -5,6 +5,9 @@ Imports System.Collections.Generic
     Inherits System.Collections.CollectionBase
 
     Public Event ActiveDataChanged(ByVal iSelData As Integer)
+    Public Sub RaiseEvent_ActiveDataChanged(ByVal iSelData As Integer)
+        RaiseEvent ActiveDataChanged(iSelData)
+    End Sub
 
     ''' <summary>
     ''' Gives value the lowest unused EviBroj, starting from 1, and inserts it at that number minus

@@ -108,7 +108,7 @@ Public Class frmOrgUnit
                 End If
 
             Next
-            .Save()
+            SaveProjectData()
         End With
         Return False
 rutError:

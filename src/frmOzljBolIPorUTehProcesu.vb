@@ -31,4 +31,6 @@
     ''' does not set the other.
     ''' </summary>
     Private TempDataChanged As Boolean
+    ''' <summary>True while FillData refills the code-list combos.</summary>
+    Private DogFrmInitFlag As Boolean
 End Class

@@ -223,7 +223,7 @@ Public Class frmPliInstalacija
             actProject.PliInstalacije.RaiseEvent_ActiveDataChanged(iSelPliInsItem)
             actProject.PliInstalacije.SaveChanges(iId)
             IsChanged = True
-            Return AppendChangeList(actFormPliInstalacija, alChanged, iSelPliInsItem, actInput)
+            Return True
         Else
             Return False
         End If

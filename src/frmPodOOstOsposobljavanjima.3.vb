@@ -22,11 +22,11 @@ Partial Public Class frmPodOOstOsposobljavanjima
                 ' that Dir finds in the project's folder. Only that one file is read, even if
                 ' several exist. When none exists, Dir returns an empty string and the message
                 ' shows no names.
-                sPath = sbExtract(FileName, "\")
+                sPath = sbExtract(FileName, "\", True)
                 sFile = Dir(sPath & "\*.rad")
-                sComputer = sbExtract(sFile, "_")
+                sComputer = sbExtract(sFile, "_", True)
                 sInUseBy = sbExtract(sFile, "_", 0)
-                sInUseBy = sbExtract(sInUseBy, ".")
+                sInUseBy = sbExtract(sInUseBy, ".", True)
 
                 MsgBox("Forma je trenutno zauzeta od korisnika " & sInUseBy & " na računalu " & sComputer)
                 Exit Sub

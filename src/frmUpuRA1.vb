@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports System.Text.UTF8Encoding
 Imports System.Data.SqlClient
-Imports BasicPokazivac
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmUpuRA1
     Inherits System.Windows.Forms.Form

@@ -5,7 +5,7 @@ Partial Module modRALLETIA
     Public Sub CreateSUA(ByVal actStroj As clsOstStrIUredaj)
         On Error GoTo Err_hand
 
-        Dim actSUA As clsSUA
+        Dim actSUA As clsOstStrIUreIspitivanje
         Dim actCnt As Integer
         Dim bTemplate As Boolean
 

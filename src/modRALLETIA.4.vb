@@ -99,7 +99,7 @@ ErrorHandler:
                 With actDataBase
                     ' A record counts against a lookup entry only when the code that bvbExtract
                     ' takes from the field with "*" equals that entry's OzljedaID.
-                    stvPrOzljede = bvbExtract(actPovredjeni.PriOzljede, "*", True)
+                    stvPrOzljede = Strings.bvbExtract(actPovredjeni.PriOzljede, "*", True)
                     If Not .PrirodaOzljede Is Nothing Then
                         ' The five loops run in a fixed order: nature, body part, source, manner,
                         ' cause. That order sets the counter layout, so changing it moves values
@@ -109,28 +109,28 @@ ErrorHandler:
                             If actOzljeda.OzljedaID = stvPrOzljede Then arrPrirodaOzljede(pos) = arrPrirodaOzljede(pos) + 1
                         Next
                     End If
-                    stvPrOzljede = bvbExtract(actPovredjeni.OzlDioTijela, "*", True)
+                    stvPrOzljede = Strings.bvbExtract(actPovredjeni.OzlDioTijela, "*", True)
                     If Not .DioTijelaOzljede Is Nothing Then
                         For Each actOzljeda In .DioTijelaOzljede
                             pos = pos + 1
                             If actOzljeda.OzljedaID = stvPrOzljede Then arrPrirodaOzljede(pos) = arrPrirodaOzljede(pos) + 1
                         Next
                     End If
-                    stvPrOzljede = bvbExtract(actPovredjeni.IzvOzljede, "*", True)
+                    stvPrOzljede = Strings.bvbExtract(actPovredjeni.IzvOzljede, "*", True)
                     If Not .IzvorOzljede Is Nothing Then
                         For Each actOzljeda In .IzvorOzljede
                             pos = pos + 1
                             If actOzljeda.OzljedaID = stvPrOzljede Then arrPrirodaOzljede(pos) = arrPrirodaOzljede(pos) + 1
                         Next
                     End If
-                    stvPrOzljede = bvbExtract(actPovredjeni.NacNasOzljede, "*", True)
+                    stvPrOzljede = Strings.bvbExtract(actPovredjeni.NacNasOzljede, "*", True)
                     If Not .NacinOzljede Is Nothing Then
                         For Each actOzljeda In .NacinOzljede
                             pos = pos + 1
                             If actOzljeda.OzljedaID = stvPrOzljede Then arrPrirodaOzljede(pos) = arrPrirodaOzljede(pos) + 1
                         Next
                     End If
-                    stvPrOzljede = bvbExtract(actPovredjeni.UzrOzljede, "*", True)
+                    stvPrOzljede = Strings.bvbExtract(actPovredjeni.UzrOzljede, "*", True)
                     If Not .UzrokOzljede Is Nothing Then
                         For Each actOzljeda In .UzrokOzljede
                             pos = pos + 1

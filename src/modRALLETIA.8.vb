@@ -1,4 +1,3 @@
-Imports RALLETIA.XMLValueHandling
 Imports System.Runtime.InteropServices
 Imports VB = Microsoft.VisualBasic
 Imports System.Drawing.Printing

@@ -49,10 +49,10 @@ Partial Module modRALLETIA
     Public actProject As New clsRALLETIA
     Public actDataBase As New clsComDataBase
     ''' <summary>
-    ''' Mid is 1-based and LastIndexOf is 0-based, so this keeps the folder without its trailing
-    ''' backslash: for "C:\App\x.exe" LastIndexOf gives 6 and Mid returns "C:\App".
+    ''' The program's folder without its trailing separator, found the same way whether the
+    ''' path is written with "\" or "/": for "C:\App\x.exe" it is "C:\App".
     ''' </summary>
-    Public AppPath As String = Mid(Application.ExecutablePath, 1, Application.ExecutablePath.LastIndexOf("\"))
+    Public AppPath As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
     ''' <summary>
     ''' Ends in a backslash so template file names can be appended directly.
     ''' </summary>
@@ -222,9 +222,34 @@ Partial Module modRALLETIA
         Return True
     End Function
 
+    ''' <summary>
+    ''' Reads FileName into actProject, waiting while another save holds the ".sav" marker.
+    ''' Returns False when the file cannot be read.
+    ''' </summary>
     Function LoadProjectData() As Boolean
+        If FileName = "" Then Return False
+        Try
+            Dim lCount As Integer = 0
+            Do While Dir(FileName & ".sav") <> ""
+                Application.DoEvents()
+                lCount += 1
+                If lCount = 1000 Then
+                    MsgBox("Baza podataka trenutno nije dostupna!", MsgBoxStyle.Critical)
+                    Return False
+                End If
+            Loop
 
-        Return True
+            Dim myStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open, IO.FileAccess.Read)
+            Try
+                actProject = CType(New System.Xml.Serialization.XmlSerializer(GetType(clsRALLETIA)).Deserialize(myStream), clsRALLETIA)
+            Finally
+                myStream.Close()
+            End Try
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "LoadProjectData")
+            Return False
+        End Try
     End Function
 
     Function Renumber() As Boolean

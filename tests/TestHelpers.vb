@@ -1,0 +1,148 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: calling the program's own members as its events do, and answering the
+''' modal dialogs it opens (message boxes, input boxes, file dialogs) the way a user would.
+''' </summary>
+Public Module TestHelpers
+
+    ''' <summary>Calls a member of obj (any access), as a click or the program itself would.</summary>
+    Public Function Invoke(ByVal obj As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf obj Is Type, CType(obj, Type), obj.GetType())
+        Dim target As Object = If(TypeOf obj Is Type, Nothing, obj)
+        Dim flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.FlattenHierarchy
+        Dim m = t.GetMethods(flags).First(Function(x) x.Name = name AndAlso x.GetParameters().Length = args.Length)
+        Try
+            Return m.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Clicks a menu item or handler by its event handler name, with the usual arguments.</summary>
+    Public Sub Click(ByVal form As Object, ByVal handler As String)
+        Invoke(form, handler, Nothing, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A fresh folder under the system's temp folder for one test's files.</summary>
+    Public Function TempDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "ralletia-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ''' <summary>
+    ''' Puts the program's shared state back to an empty project and a common database of this
+    ''' test's own, so that no test sees another's records.
+    ''' </summary>
+    Public Sub FreshProject()
+        modRALLETIA.actProject = New clsRALLETIA
+        modRALLETIA.actDataBase = New clsComDataBase
+        modRALLETIA.FileName = Nothing
+        modRALLETIA.IsChanged = False
+        modRALLETIA.IsDemo = False
+        modRALLETIA.UserName = Environment.MachineName & "_" & Environment.UserName
+        modRALLETIA.ComDataBaseFileName = Path.Combine(TempDir(), "commondb.xml")
+        Dialogs.Reset()
+    End Sub
+
+End Module
+
+''' <summary>
+''' Answers the modal windows the program opens, in order. Each answer is one of:
+''' "Yes", "No", "OK", "Cancel" (the button with that DialogResult), "text:…" (typed into the
+''' window's text box, then OK), "file:…" (a file dialog's name, then Open/Save).
+''' A window with no answer queued is cancelled. Seen holds the text of every window answered.
+''' </summary>
+Public Class Dialogs
+    Public Shared ReadOnly Answers As New Queue(Of String)
+    Public Shared ReadOnly Seen As New List(Of String)
+    Private Shared WithEvents tim As Timer
+    Private Shared ReadOnly handled As New HashSet(Of Form)
+
+    Public Shared Sub Reset()
+        Answers.Clear()
+        Seen.Clear()
+        handled.Clear()
+        If tim Is Nothing Then
+            tim = New Timer With {.Interval = 50}
+            tim.Start()
+        End If
+    End Sub
+
+    ''' <summary>Queues answers for the next windows.</summary>
+    Public Shared Sub Answer(ByVal ParamArray answers() As String)
+        If tim Is Nothing Then Reset()
+        For Each a In answers
+            Dialogs.Answers.Enqueue(a)
+        Next
+    End Sub
+
+    Public Shared Function AllText(ByVal c As Control) As String
+        Dim s = c.Text
+        ' A message box draws its message itself and keeps it in a field of its own.
+        For Each fld In c.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fld.FieldType Is GetType(String) Then s &= vbLf & CStr(fld.GetValue(c))
+        Next
+        For Each child As Control In c.Controls
+            s &= vbLf & AllText(child)
+        Next
+        Return s
+    End Function
+
+    Private Shared Sub tim_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tim.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse handled.Contains(f) Then Continue For
+            handled.Add(f)
+            Seen.Add(AllText(f))
+            Dim a = If(Answers.Count > 0, Answers.Dequeue(), "Cancel")
+            AnswerForm(f, a)
+            Exit For
+        Next
+    End Sub
+
+    Private Shared Function Buttons(ByVal c As Control) As List(Of Button)
+        Dim l As New List(Of Button)
+        For Each child As Control In c.Controls
+            If TypeOf child Is Button Then l.Add(CType(child, Button))
+            l.AddRange(Buttons(child))
+        Next
+        Return l
+    End Function
+
+    Private Shared Function FirstOf(Of T As Control)(ByVal c As Control) As T
+        For Each child As Control In c.Controls
+            If TypeOf child Is T AndAlso child.Visible Then Return CType(child, T)
+            Dim inner = FirstOf(Of T)(child)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Sub AnswerForm(ByVal f As Form, ByVal a As String)
+        Dim wanted As DialogResult
+        If a.StartsWith("text:") Then
+            Dim box = FirstOf(Of TextBox)(f)
+            box.Text = a.Substring(5)
+            wanted = DialogResult.OK
+        ElseIf a.StartsWith("file:") Then
+            Dim box As Control = CType(FirstOf(Of ComboBox)(f), Control)
+            If box Is Nothing Then box = FirstOf(Of TextBox)(f)
+            box.Text = a.Substring(5)
+            wanted = DialogResult.OK
+        Else
+            wanted = CType([Enum].Parse(GetType(DialogResult), a), DialogResult)
+        End If
+        Dim bs = Buttons(f)
+        Dim b = bs.FirstOrDefault(Function(x) x.DialogResult = wanted)
+        If b Is Nothing AndAlso wanted = DialogResult.OK Then b = bs.FirstOrDefault(Function(x) x.Text.Replace("&", "") Like "Open" OrElse x.Text.Replace("&", "") Like "Save" OrElse x.Text.Replace("&", "") = "OK")
+        If b IsNot Nothing Then
+            b.PerformClick()
+        Else
+            f.DialogResult = wanted
+            f.Close()
+        End If
+    End Sub
+End Class
