@@ -5,8 +5,9 @@ set -uo pipefail
 cd "$(dirname "$0")"
 dotnet build RALLETIA.Tests.vbproj -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 export MONO_IOMAP=all LANG=hr_HR.UTF-8
-export HOME="${TMPDIR:-/tmp}/ralletia-home"; mkdir -p "$HOME"
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null || ls /root/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# A home of the run's own: the common database and the registration settings land there.
+export HOME=$(mktemp -d)
 out=$(mktemp)
 xvfb-run -a -s '-screen 0 1280x1024x24' mono "$runner" bin/Debug/net48/RALLETIA.Tests.dll -noshadow "$@" 2>&1 | grep -v "Gtk-WARNING\|fallback 'C' locale" | tee "$out"
 rc=${PIPESTATUS[0]}
