@@ -524,11 +524,11 @@ ParseLineError:
 
     ''' <summary>
     ''' BeforeClose runs before the reset, so the common database is saved and the user is offered a
-    ''' save before the old project is discarded.
+    ''' save before the old project is discarded; Cancel there keeps the old project.
     ''' </summary>
     Private Sub NewProject()
 
-        BeforeClose("NewProject")
+        If BeforeClose("NewProject") Then Exit Sub
         HideOtherForms(Nothing)
         InitNewRalletia()
         InitControls()

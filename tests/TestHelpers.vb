@@ -45,6 +45,15 @@ Public Module TestHelpers
         modRALLETIA.IsDemo = False
         modRALLETIA.UserName = Environment.MachineName & "_" & Environment.UserName
         modRALLETIA.ComDataBaseFileName = Path.Combine(TempDir(), "commondb.xml")
+        ' The program's folder is RALLETIA.exe's, not the test runner's.
+        modRALLETIA.AppPath = Path.GetDirectoryName(GetType(MainForm).Assembly.Location)
+        modRALLETIA.ReportTemplatesPath = modRALLETIA.AppPath & "\Predlosci\"
+        modRALLETIA.iSelCombo = -1
+        modRALLETIA.iSelItem = -1
+        modRALLETIA.iOrgUnit = -1
+        modRALLETIA.sOrgUnit = ""
+        modRALLETIA.actInput = Nothing
+        modRALLETIA.oldInput = "nema"
         Dialogs.Reset()
     End Sub
 
@@ -96,9 +105,19 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Not f.Visible OrElse handled.Contains(f) Then Continue For
             handled.Add(f)
+            ' A file dialog shows the same window each time: once hidden, it may be answered again.
+            AddHandler f.VisibleChanged, Sub() If Not f.Visible Then handled.Remove(f)
             Seen.Add(AllText(f))
             Dim a = If(Answers.Count > 0, Answers.Dequeue(), "Cancel")
-            AnswerForm(f, a)
+            ' Answered after this tick returns, so a window the answer opens is answered too.
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    AnswerForm(f, a)
+                                                Catch ex As Exception
+                                                    Seen.Add("answer failed: " & ex.Message)
+                                                    f.Close()
+                                                End Try
+                                            End Sub))
             Exit For
         Next
     End Sub
@@ -128,16 +147,19 @@ Public Class Dialogs
             box.Text = a.Substring(5)
             wanted = DialogResult.OK
         ElseIf a.StartsWith("file:") Then
-            Dim box As Control = CType(FirstOf(Of ComboBox)(f), Control)
-            If box Is Nothing Then box = FirstOf(Of TextBox)(f)
+            ' Mono's file dialog: the editable combo box beside "File name:".
+            Dim box = f.Controls.OfType(Of ComboBox)().First(Function(x) x.GetType() Is GetType(ComboBox) AndAlso x.DropDownStyle <> ComboBoxStyle.DropDownList)
             box.Text = a.Substring(5)
             wanted = DialogResult.OK
         Else
             wanted = CType([Enum].Parse(GetType(DialogResult), a), DialogResult)
         End If
         Dim bs = Buttons(f)
-        Dim b = bs.FirstOrDefault(Function(x) x.DialogResult = wanted)
-        If b Is Nothing AndAlso wanted = DialogResult.OK Then b = bs.FirstOrDefault(Function(x) x.Text.Replace("&", "") Like "Open" OrElse x.Text.Replace("&", "") Like "Save" OrElse x.Text.Replace("&", "") = "OK")
+        ' Mono's message box buttons carry DialogResults that don't match their texts: a button is
+        ' found by its text first.
+        Dim names = If(wanted = DialogResult.OK, {"OK", "Open", "Save"}, {wanted.ToString()})
+        Dim b = bs.FirstOrDefault(Function(x) x.Visible AndAlso names.Contains(x.Text.Replace("&", "")))
+        If b Is Nothing Then b = bs.FirstOrDefault(Function(x) x.DialogResult = wanted)
         If b IsNot Nothing Then
             b.PerformClick()
         Else
