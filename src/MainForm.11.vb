@@ -787,19 +787,39 @@ Partial Public Class MainForm
 
                 GodMjRazlika = 0
 
-                GodMjRazlika = DateDiff(DateInterval.Day, Today, PonovnoIspitivanje)
+                If Not RadOkolis.PodOIspitivanju Is Nothing Then
 
-                If GodMjRazlika < nDays Then
+                    If RadOkolis.PodOIspitivanju.Count > 0 Then
 
-                    If (GodMjRazlika < 0) Then
+                        Dim l_clsOkolisIspitivanje As clsOkolisIspitivanje = RadOkolis.PodOIspitivanju(RadOkolis.PodOIspitivanju.Count - 1)
 
-                        sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("/Datum ponovnog ispitivanja istekao prije ", Csize) + Math.Abs(GodMjRazlika).ToString() + vbTab + " dana"
+                        DateTime.TryParse(l_clsOkolisIspitivanje.DatPonIspitivanja, PonovnoIspitivanje)
+
+                        GodMjRazlika = DateDiff(DateInterval.Day, Today, PonovnoIspitivanje)
+
+                        If GodMjRazlika < nDays Then
+
+                            If (GodMjRazlika < 0) Then
+
+                                sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("/Datum ponovnog ispitivanja istekao prije ", Csize) + Math.Abs(GodMjRazlika).ToString() + vbTab + " dana"
+
+                            Else
+
+                                sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("/Datum ponovnog ispitivanja za ", Csize) + Math.Abs(GodMjRazlika).ToString() + vbTab + " dana"
+
+                            End If
+
+                        End If
 
                     Else
 
-                        sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("/Datum ponovnog ispitivanja za ", Csize) + Math.Abs(GodMjRazlika).ToString() + vbTab + " dana"
+                        sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("*/Ispitivanje nije obavljeno", Csize)
 
                     End If
+
+                Else
+
+                    sPrint = sPrint + vbCrLf + Strings.bvbAFAddAtEnd(RadOkolis.NazRadProIliRadProstora + ", " + RadOkolis.Lokacija, Csize) + vbTab + Strings.bvbAFAddAtEnd("*/Ispitivanje nije obavljeno", Csize)
 
                 End If
 

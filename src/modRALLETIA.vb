@@ -106,67 +106,67 @@ Partial Module modRALLETIA
 
         If IsDemo = True Then
             With actProject
-                For i = 2 To actProject.Radnici.Count - 1
+                For i = actProject.Radnici.Count - 1 To 2 Step -1
                     .Radnici.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.Dogadaji.Count - 1
+                For i = actProject.Dogadaji.Count - 1 To 2 Step -1
                     .Dogadaji.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.EleInstalacije.Count - 1
+                For i = actProject.EleInstalacije.Count - 1 To 2 Step -1
                     .EleInstalacije.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.GroInstalacije.Count - 1
+                For i = actProject.GroInstalacije.Count - 1 To 2 Step -1
                     .GroInstalacije.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.OstStrIUredaji.Count - 1
+                For i = actProject.OstStrIUredaji.Count - 1 To 2 Step -1
                     .OstStrIUredaji.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.OzljBolPoremecaji.Count - 1
+                For i = actProject.OzljBolPoremecaji.Count - 1 To 2 Step -1
                     .OzljBolPoremecaji.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.PliInstalacije.Count - 1
+                For i = actProject.PliInstalacije.Count - 1 To 2 Step -1
                     .PliInstalacije.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.PriRadilista.Count - 1
+                For i = actProject.PriRadilista.Count - 1 To 2 Step -1
                     .PriRadilista.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.ProRasvjete.Count - 1
+                For i = actProject.ProRasvjete.Count - 1 To 2 Step -1
                     .ProRasvjete.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.RadOkolisi.Count - 1
+                For i = actProject.RadOkolisi.Count - 1 To 2 Step -1
                     .RadOkolisi.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.StaElektriciteti.Count - 1
+                For i = actProject.StaElektriciteti.Count - 1 To 2 Step -1
                     .StaElektriciteti.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.StaSustaviZaDojDetIGasPozara.Count - 1
+                For i = actProject.StaSustaviZaDojDetIGasPozara.Count - 1 To 2 Step -1
                     .StaSustaviZaDojDetIGasPozara.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.StrIUreSPovOpasnostima.Count - 1
+                For i = actProject.StrIUreSPovOpasnostima.Count - 1 To 2 Step -1
                     .StrIUreSPovOpasnostima.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.VatAparati.Count - 1
+                For i = actProject.VatAparati.Count - 1 To 2 Step -1
                     .VatAparati.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.UpuRA1i.Count - 1
+                For i = actProject.UpuRA1i.Count - 1 To 2 Step -1
                     .UpuRA1i.RemoveAt(i)
                 Next i
 
-                For i = 2 To actProject.ZapOOspZapisnici.Count - 1
+                For i = actProject.ZapOOspZapisnici.Count - 1 To 2 Step -1
                     .ZapOOspZapisnici.RemoveAt(i)
                 Next i
             End With
