@@ -174,7 +174,9 @@ Partial Public Class MainForm
                 Exit Sub
             End If
             Dim o As clsUpuRA1 = actProject.UpuRA1i.Item(iSelUpuRA1Item)
-            CreateRA1(actProject.UpuRA1i(iSelCombo))
+            Dim odaRA1 As New frmOdaUpuRA1
+            odaRA1.MdiParent = Me
+            odaRA1.Show()
         End If
     End Sub
 

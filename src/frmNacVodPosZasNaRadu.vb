@@ -3,4 +3,8 @@
 ''' </summary>
 Public Class frmNacVodPosZasNaRadu
 
+    Private Sub frmNacVodPosZasNaRadu_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        actFormNacVodPosZasNaRadu = Nothing
+    End Sub
+
 End Class

@@ -324,7 +324,7 @@ Partial Public Class frmUpuRA1
         iUpuRA1.KGGurTereta = txtKGGurTereta.Text ' Kg/guranje i vučenje tereta
         Boolean.TryParse(chkbVidNaDaljinu.Checked, iUpuRA1.VidNaDaljinu) ' vid na daljinu
         Boolean.TryParse(chkbVidNaBlizinu.Checked, iUpuRA1.VidNaBlizinu) ' vid na blizinu
-        Boolean.TryParse(chkbRasBoja.Checked, iUpuRA1.RadiNaTraci) ' razlikovanje boja
+        Boolean.TryParse(chkbRasBoja.Checked, iUpuRA1.RasBoja) ' razlikovanje boja
         Boolean.TryParse(chkbDobSluh.Checked, iUpuRA1.DobSluh) ' dobar sluh
         Boolean.TryParse(chkbJasGovor.Checked, iUpuRA1.JasGovor) ' jasan govor
         Boolean.TryParse(chkbVisTemperatura.Checked, iUpuRA1.VisTemperatura) ' visoka temperatura
@@ -475,7 +475,7 @@ ErrHandler:
         txtKGGurTereta.Text = iUpuRA1.KGGurTereta ' Kg/guranje i vučenje tereta
         chkbVidNaDaljinu.Checked = iUpuRA1.VidNaDaljinu ' vid na daljinu
         chkbVidNaBlizinu.Checked = iUpuRA1.VidNaBlizinu ' vid na blizinu
-        chkbRasBoja.Checked = iUpuRA1.RadiNaTraci ' razlikovanje boja
+        chkbRasBoja.Checked = iUpuRA1.RasBoja ' razlikovanje boja
         chkbDobSluh.Checked = iUpuRA1.DobSluh ' dobar sluh
         chkbJasGovor.Checked = iUpuRA1.JasGovor ' jasan govor
         chkbVisTemperatura.Checked = iUpuRA1.VisTemperatura ' visoka temperatura
