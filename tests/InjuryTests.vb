@@ -143,14 +143,16 @@ Public Class InjuryTests
         Click(f, "butSpremi_Click")
         Click(f, "butDodaj_Click")
         f.txtAdresa.Text = "Vukovarska 5, Split"
+        f.txtBrojZaposlenika.Text = "4"
+        Click(f, "butSpremi_Click")
+        Assert.Empty(Dialogs.Seen)
+        Click(f, "butPromijeni_Click")
         f.txtBrojZaposlenika.Text = ""
         Click(f, "butSpremi_Click")
         Assert.Single(Dialogs.Seen)
-        f.txtBrojZaposlenika.Text = "4"
-        Click(f, "butSpremi_Click")
         Dim l = Saved().PriRadilista
         Assert.Equal({"Ilica 1, Zagreb", "Vukovarska 5, Split"}, l.Cast(Of clsPriRadiliste).Select(Function(o) o.PunaAdresa).ToArray())
-        Assert.Equal(4, l(1).MaxBrZaposlenih)
+        Assert.Equal({12, 4}, l.Cast(Of clsPriRadiliste).Select(Function(o) o.MaxBrZaposlenih).ToArray())
         CloseForm(f)
     End Sub
 
