@@ -3,6 +3,19 @@
 ''' records, worksite notices, the training-record report choice and "Način vođenja poslova".
 ''' </summary>
 Public Class InjuryTests
+    Implements IDisposable
+
+    ''' <summary>The selections these registers set stay behind in the module; a later test that
+    ''' builds a form (StartTests) must not find them pointing into an emptied project.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modRALLETIA.iSelCombo = -1
+        modRALLETIA.iSelOzljBolPorItem = -1
+        modRALLETIA.iSelDogSmrtOzljeda = -1
+        modRALLETIA.iSelUpuRA1Item = -1
+        modRALLETIA.iSelZapOOspItem = -1
+        modRALLETIA.iSelPriGradilista = -1
+        modRALLETIA.actInput = ""
+    End Sub
 
     Private Shared ReadOnly Property Main As MainForm
         Get
