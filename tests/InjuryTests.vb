@@ -180,7 +180,7 @@ Public Class InjuryTests
     End Sub
 
     <Fact>
-    Public Sub ReferralChooserPrintsRA1a2()
+    Public Sub ReferralChooserPrintsEitherRA1()
         Dim f = CType(OpenRegister("//OstaliObrasci/UpuRA1"), frmUpuRA1)
         Click(f, "butDodaj_Click")
         f.txtPreIIme.Text = "Horvat Ana"
@@ -192,6 +192,10 @@ Public Class InjuryTests
         Assert.Contains("RA1-a_2.dot", word)
         Assert.DoesNotContain("RA1.dot", word)
         Assert.Contains("Horvat Ana", word)
+        Click(Main, "tbbObrRA1_Click")
+        oda = Main.MdiChildren.OfType(Of frmOdaUpuRA1).Single()
+        oda.cmbLisUpuRA1.SelectedIndex = 0
+        Assert.Contains("RA1.dot", Printed(Sub() Click(oda, "butOdaberi_Click")))
         CloseForm(f)
     End Sub
 
