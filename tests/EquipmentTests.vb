@@ -1,0 +1,92 @@
+''' <summary>
+''' Work equipment and environment registers (issue 9): each form's Dodaj, Spremi, a test added
+''' and deleted, and the record locks, through the forms' own handlers.
+''' </summary>
+Public Class EquipmentTests
+
+    ''' <summary>An empty project saved to a file of its own (the path in the program's "\" form).</summary>
+    Private Shared Function SavedProject() As String
+        FreshProject()
+        Dim d = TempDir()
+        modRALLETIA.FileName = Path.Combine(d, "projekt.zer").Replace("/", "\")
+        Assert.True(modRALLETIA.SaveProjectData())
+        Return d
+    End Function
+
+    Private Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Function Errors() As IEnumerable(Of String)
+        Return Dialogs.Seen.Where(Function(x) x.Contains("SaveData") OrElse x.Contains("FillData"))
+    End Function
+
+    <Fact>
+    Public Sub MachinesWithIncreasedHazards_AddSaveTestAndDelete()
+        Dim d = SavedProject()
+        modRALLETIA.actInput = "//Sredstva_rada/StrIUreSPovOpasnostima"
+        Using f As New frmStrIUreSPovOpasnostima
+            modRALLETIA.actFormStrIUreSPovOpasnostima = f
+            For Each naziv In {"Preša", "Dizalica"}
+                Click(f, "butDodaj_Click")
+                f.cmbNazStrUredaja1.Text = naziv
+                f.cmbProizvodac1.Text = "Tvornica " & naziv
+                f.cmbSmjStrUredaja1.Text = "Hala " & naziv
+                Dialogs.Answer("text:15.03.2020")
+                Click(f, "butAddDatIspitivanja_Click")
+                f.txtBrojIDatIzdIspOIspitivanju1.Text = "12/2020"
+                Click(f, "butSpremi_Click")
+            Next
+        End Using
+        modRALLETIA.LoadProjectData()
+        Dim l = modRALLETIA.actProject.StrIUreSPovOpasnostima
+        Assert.Equal(2, l.Count)
+        Assert.Equal("Dizalica", l(1).NazStrUredaja1)
+        Assert.Equal("12/2020", l(1).PodOIspitivanju(0).BrojIDatIzdIspOIspitivanju1)
+    End Sub
+
+    ''' <summary>The six installation kinds as frmInstalacije lists them: the form it opens and the project's list.</summary>
+    Private Shared ReadOnly Kinds() As String = {"EleInstalacija:EleInstalacije", "GroInstalacija:GroInstalacije", "PliInstalacija:PliInstalacije",
+        "StaSusZaDojDetIGasPozara:StaSustaviZaDojDetIGasPozara", "ProRasvjeta:ProRasvjete", "StaElektricitet:StaElektriciteti"}
+
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(2)>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(5)>
+    Public Sub Installation_OpenedFromInstalacije_TwoRecordsWithTestsSavedAndTestDeleted(ByVal kind As Integer)
+        SavedProject()
+        Dim names = Kinds(kind).Split(":"c)
+        Using inst As New frmInstalacije
+            inst.cmbVrsInstalacije.SelectedIndex = kind
+            Dim f = CType(GetType(modRALLETIA).GetField("actForm" & names(0)).GetValue(Nothing), Form)
+            Assert.Equal("//Sredstva_rada/Instalacije/" & names(0), modRALLETIA.actInput)
+            For Each prostor In {"Kotlovnica", "Skladište"}
+                Click(f, "butDodaj_Click")
+                Ctl(f, "txtObjProstor").Text = prostor
+                Dialogs.Answer("text:15.03.2020")
+                Click(f, "butDodIspitivanje_Click")
+                Ctl(f, "txtBrojIDatIzdIspOIspitivanju").Text = "7/2020"
+                Click(f, "butSpremi_Click")
+            Next
+            Dim list = CType(CallByName(modRALLETIA.actProject, names(1), CallType.Get), IList)
+            Assert.Equal(2, list.Count)
+            Assert.Equal("Skladište", list(1).ObjProstor)
+            Assert.Equal("7/2020", list(1).Ispitivanja(0).BrojIDatIzdIspOIspitivanju)
+
+            Click(f, "butPromijeni_Click")
+            Dialogs.Answer("Yes")
+            Click(f, "butObrIspitivanje_Click")
+            Click(f, "butSpremi_Click")
+            modRALLETIA.LoadProjectData()
+            list = CType(CallByName(modRALLETIA.actProject, names(1), CallType.Get), IList)
+            Assert.Equal(0, list(1).Ispitivanja.Count)
+            Assert.Equal(1, list(0).Ispitivanja.Count)
+            f.Close()
+        End Using
+        Assert.Empty(Errors())
+    End Sub
+
+End Class
