@@ -498,7 +498,7 @@ Proc_Err:
 
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
 
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             Result = MsgBox("Želite li izbrisati ispitivanje?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If Result = MsgBoxResult.Yes Then
                 i = cmbDatObaIspitivanja.SelectedIndex
@@ -604,7 +604,7 @@ Proc_Err:
         txtDatPonIspitivanja.Text = ""
 
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             For Each oIspitivanje In actProject.EleInstalacije(iEviBroj - 1).Ispitivanja
                 cmbDatObaIspitivanja.Items.Add(oIspitivanje.DatObaIspitivanja)
             Next

@@ -378,7 +378,7 @@ Err_Handler:
     Private Sub butObrIspitivanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butObrIspitivanje.Click
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             Dim mResult = MsgBox("Želite li izbrisati ispitivanje?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
             If mResult = MsgBoxResult.Yes Then
                 Dim iDatumIspitivanja As Integer = cmbDatObaIspitivanja.SelectedIndex
@@ -448,7 +448,7 @@ Err_Handler:
 
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             For Each mIspitivanje As clsIspitivanje In actProject.GroInstalacije(iEviBroj - 1).Ispitivanja
                 With mIspitivanje
                     cmbDatObaIspitivanja.Items.Add(.DatObaIspitivanja)

@@ -373,7 +373,7 @@ err_:
     Private Sub butObrIspitivanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butObrIspitivanje.Click
         Dim iId As Integer, rslt As Object, iIsp As Integer
         Integer.TryParse(Me.txtEviBroj.Text, iId)
-        If iId >= 0 Then
+        If iId > 0 Then
             rslt = MsgBox("Želite li izbrisati ispitivanje?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
             If rslt = MsgBoxResult.Yes Then
                 iIsp = Me.cmbDatObaIspitivanja.SelectedIndex
@@ -449,7 +449,7 @@ err_:
         Me.txtDatPonIspitivanja.Text = ""
 
         Integer.TryParse(txtEviBroj.Text, iPliId)
-        If iPliId >= 0 Then
+        If iPliId > 0 Then
             For Each oIsp In actProject.PliInstalacije.Item(iPliId - 1).Ispitivanja
                 Me.cmbDatObaIspitivanja.Items.Add(oIsp.DatObaIspitivanja)
             Next

@@ -377,7 +377,7 @@ ErrHandler:
     Private Sub butObrIspitivanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butObrIspitivanje.Click
         Dim iEviBroj As Integer
         Int32.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
 
 
             Dim option2Click As Object = MsgBox("Želite li izbrisati ispitivanje?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing)
@@ -455,7 +455,7 @@ ErrHandler:
         Dim iEviBroj As Integer
         Dim legIsp As clsIspitivanje
         Int32.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
 
             For Each legIsp In actProject.ProRasvjete(iEviBroj - 1).Ispitivanja
                 cmbDatObaIspitivanja.Items.Add(legIsp.DatObaIspitivanja)

@@ -430,7 +430,7 @@ hErr:
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
 
         Dim returnValue As Object
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             returnValue = MsgBox("Želite li izbrisati ispitivanje?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             Select Case returnValue
@@ -509,7 +509,7 @@ hErr:
         Dim liIspitivanje As clsIspitivanje
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             For Each liIspitivanje In actProject.StaElektriciteti.Item(iEviBroj - 1).Ispitivanja
                 cmbDatObaIspitivanja.Items.Add(liIspitivanje.DatObaIspitivanja)
             Next

@@ -404,7 +404,7 @@ err_:   MsgBox(Err.Description, MsgBoxStyle.Critical, "FillData " & Me.Name.ToSt
     Private Sub butObrIspitivanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butObrIspitivanje.Click
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj < 0 Then Exit Sub
+        If iEviBroj <= 0 Then Exit Sub
 
         Dim msgResult As Object
         msgResult = MsgBox("Želite li izbrisati ispitivanje?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
@@ -482,7 +482,7 @@ err_:   MsgBox(Err.Description, MsgBoxStyle.Critical, "FillData " & Me.Name.ToSt
         Dim itemIspitivanje As clsIspitivanje
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
-        If iEviBroj >= 0 Then
+        If iEviBroj > 0 Then
             For Each itemIspitivanje In actProject.StaSustaviZaDojDetIGasPozara.Item(iEviBroj - 1).Ispitivanja
                 cmbDatObaIspitivanja.Items.Add(itemIspitivanje.DatObaIspitivanja)
             Next

@@ -10,6 +10,12 @@ Public Class EquipmentTests
         Dim d = TempDir()
         modRALLETIA.FileName = Path.Combine(d, "projekt.zer").Replace("/", "\")
         Assert.True(modRALLETIA.SaveProjectData())
+        ' A child of the main window that is never shown (the main window is not, here) goes away
+        ' on Close without its FormClosed, so its global is cleared for the next test.
+        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) x.Name.StartsWith("actForm"))
+            Dim f = TryCast(fld.GetValue(Nothing), Form)
+            If f IsNot Nothing AndAlso f.IsDisposed Then fld.SetValue(Nothing, Nothing)
+        Next
         Return d
     End Function
 
@@ -87,6 +93,25 @@ Public Class EquipmentTests
             f.Close()
         End Using
         Assert.Empty(Errors())
+    End Sub
+
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(2)>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(5)>
+    Public Sub Installation_DeleteTestWithNoRecordChosen_DoesNothing(ByVal kind As Integer)
+        SavedProject()
+        Using inst As New frmInstalacije
+            inst.cmbVrsInstalacije.SelectedIndex = kind
+            Dim f = CType(GetType(modRALLETIA).GetField("actForm" & Kinds(kind).Split(":"c)(0)).GetValue(Nothing), Form)
+            Assert.Equal("", Ctl(f, "txtEviBroj").Text)
+            Dialogs.Answer("Yes")
+            Click(f, "butObrIspitivanje_Click")
+            f.Close()
+        End Using
     End Sub
 
 End Class
