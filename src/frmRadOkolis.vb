@@ -415,12 +415,13 @@ Public Class frmRadOkolis
             .NazRadProIliRadProstora = txtNazRadProIliRadProstora.Text
             .Lokacija = cmbLokacija.Text
             .Adresa = cmbAdresa.Text
+            .DatPocRada = txtDatPocRadKojiUvjeIspitivanje.Text
             ' Only the inspection selected in cmbOdaDatIspitivanja is written. With none selected,
-            ' only the room name, location and address are stored.
+            ' only the room name, location, address and start date are stored.
             Dim iIndGod As Integer = cmbOdaDatIspitivanja.SelectedIndex
             If iIndGod >= 0 Then
                 With .PodOIspitivanju(iIndGod)
-                    cmbOdaDatIspitivanja.Text = .Opis1
+                    .Opis1 = cmbOdaDatIspitivanja.Text
                     .chkbMikParametri = chkbMikParametri.Checked
                     .MikParametri = txtMikParametri.Text
                     .chkbOsvijetljenost = chkbOsvijetljenost.Checked

@@ -114,4 +114,32 @@ Public Class EquipmentTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WorkEnvironment_TwoRoomsWithMeasurement_StartDateAndCorrectedTestDateKept()
+        SavedProject()
+        modRALLETIA.actInput = "//RadOkolis"
+        Using f As New frmRadOkolis
+            modRALLETIA.actFormRadOkolis = f
+            For Each prostor In {"Radiona", "Lakirnica"}
+                Click(f, "butDodaj_Click")
+                f.txtNazRadProIliRadProstora.Text = prostor
+                f.txtDatPocRadKojiUvjeIspitivanje.Text = "01.02.2019"
+                Dialogs.Answer("text:15.03.2020")
+                Click(f, "butAddDatIspitivanja_Click")
+                f.cmbOdaDatIspitivanja.Text = "16.03.2020"
+                f.chkbBuka.Checked = True
+                f.txtBuka.Text = "82 dB"
+                Click(f, "butSpremi_Click")
+            Next
+        End Using
+        modRALLETIA.LoadProjectData()
+        Dim l = modRALLETIA.actProject.RadOkolisi
+        Assert.Equal(2, l.Count)
+        Assert.Equal("Lakirnica", l(1).NazRadProIliRadProstora)
+        Assert.Equal("01.02.2019", l(1).DatPocRada)
+        Assert.Equal("16.03.2020", l(1).PodOIspitivanju(0).Opis1)
+        Assert.Equal("82 dB", l(1).PodOIspitivanju(0).Buka)
+        Assert.Empty(Errors())
+    End Sub
+
 End Class
