@@ -28,11 +28,14 @@ Public Class EquipmentTests
     End Function
 
     <Fact>
-    Public Sub MachinesWithIncreasedHazards_AddSaveTestAndDelete()
-        Dim d = SavedProject()
+    Public Sub MachinesWithIncreasedHazards_TwoMachinesWithTests_CommonListsAndTestDeleted()
+        SavedProject()
         modRALLETIA.actInput = "//Sredstva_rada/StrIUreSPovOpasnostima"
         Using f As New frmStrIUreSPovOpasnostima
             modRALLETIA.actFormStrIUreSPovOpasnostima = f
+            ' The harmless mistake: Promijeni with no machine chosen.
+            Click(f, "butPromijeni_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
             For Each naziv In {"Preša", "Dizalica"}
                 Click(f, "butDodaj_Click")
                 f.cmbNazStrUredaja1.Text = naziv
@@ -40,15 +43,60 @@ Public Class EquipmentTests
                 f.cmbSmjStrUredaja1.Text = "Hala " & naziv
                 Dialogs.Answer("text:15.03.2020")
                 Click(f, "butAddDatIspitivanja_Click")
+                Assert.Equal(#3/15/2022#, CDate(f.txtDatPonIspitivanja1.Text).Date)
                 f.txtBrojIDatIzdIspOIspitivanju1.Text = "12/2020"
                 Click(f, "butSpremi_Click")
             Next
+            ' The "+" buttons open the institutions' and the clerks' forms.
+            Click(f, "butAddOvlUstTrgDrustvo_Click")
+            Assert.NotNull(modRALLETIA.actFormOvlUstIliTrgDrustvo)
+            modRALLETIA.actFormOvlUstIliTrgDrustvo.Close()
+            Click(f, "butAddPreIImeRadKojiJeUpiPodUEvidenciju_Click")
+            Assert.NotNull(modRALLETIA.actFormEviRadnik)
+            modRALLETIA.actFormEviRadnik.Close()
+
+            Click(f, "butPromijeni_Click")
+            Dialogs.Answer("Yes")
+            Click(f, "butDelDatIspitivanja_Click")
+            Click(f, "butSpremi_Click")
         End Using
+        Assert.Contains(modRALLETIA.actDataBase.NaziviStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Dizalica")
+        Assert.Contains(modRALLETIA.actDataBase.ProizvodaciStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Tvornica Preša")
+        Assert.Contains(modRALLETIA.actDataBase.SmjestajiStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Hala Dizalica")
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.StrIUreSPovOpasnostima
         Assert.Equal(2, l.Count)
         Assert.Equal("Dizalica", l(1).NazStrUredaja1)
-        Assert.Equal("12/2020", l(1).PodOIspitivanju(0).BrojIDatIzdIspOIspitivanju1)
+        Assert.Equal("12/2020", l(0).PodOIspitivanju(0).BrojIDatIzdIspOIspitivanju1)
+        Assert.Equal(0, l(1).PodOIspitivanju.Count)
+        Assert.Empty(Errors())
+    End Sub
+
+    <Fact>
+    Public Sub MachineBeingChanged_IsLockedForASecondUser()
+        SavedProject()
+        modRALLETIA.actInput = "//Sredstva_rada/StrIUreSPovOpasnostima"
+        modRALLETIA.UserName = "RACUNALO1_ana"
+        Using a As New frmStrIUreSPovOpasnostima, b As New frmStrIUreSPovOpasnostima
+            modRALLETIA.actFormStrIUreSPovOpasnostima = a
+            Click(a, "butDodaj_Click")
+            a.cmbNazStrUredaja1.Text = "Preša"
+            Click(a, "butSpremi_Click")
+            Click(a, "butPromijeni_Click")
+
+            modRALLETIA.UserName = "RACUNALO2_marko"
+            modRALLETIA.iStrIUreSPovOpasnostimaItem = 0
+            b.FillData()
+            Click(b, "butPromijeni_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("zauzeta od korisnika ana na računalu RACUNALO1"))
+            Assert.False(b.butSpremi.Enabled)
+
+            modRALLETIA.UserName = "RACUNALO1_ana"
+            Click(a, "butSpremi_Click")
+            modRALLETIA.UserName = "RACUNALO2_marko"
+            Click(b, "butPromijeni_Click")
+            Assert.True(b.butSpremi.Enabled)
+        End Using
     End Sub
 
     ''' <summary>The six installation kinds as frmInstalacije lists them: the form it opens and the project's list.</summary>
