@@ -168,6 +168,8 @@ Public Class EquipmentTests
         modRALLETIA.actInput = "//RadOkolis"
         Using f As New frmRadOkolis
             modRALLETIA.actFormRadOkolis = f
+            Click(f, "butPromijeni_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Radni okoliš nije odabran!"))
             For Each prostor In {"Radiona", "Lakirnica"}
                 Click(f, "butDodaj_Click")
                 f.txtNazRadProIliRadProstora.Text = prostor
@@ -179,6 +181,12 @@ Public Class EquipmentTests
                 f.txtBuka.Text = "82 dB"
                 Click(f, "butSpremi_Click")
             Next
+            Click(f, "butPromijeni_Click")
+            Dialogs.Answer("text:20.04.2021")
+            Click(f, "butAddDatIspitivanja_Click")
+            Dialogs.Answer("Yes")
+            Click(f, "butDelDatIspitivanja_Click")
+            Click(f, "butSpremi_Click")
         End Using
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.RadOkolisi
@@ -187,6 +195,104 @@ Public Class EquipmentTests
         Assert.Equal("01.02.2019", l(1).DatPocRada)
         Assert.Equal("16.03.2020", l(1).PodOIspitivanju(0).Opis1)
         Assert.Equal("82 dB", l(1).PodOIspitivanju(0).Buka)
+        Assert.Equal(1, l(1).PodOIspitivanju.Count)
+        Assert.Empty(Errors())
+    End Sub
+
+    <Fact>
+    Public Sub OtherMachines_TwoMachinesWithTests_TestDeleted()
+        SavedProject()
+        modRALLETIA.actInput = "//Sredstva_rada/OstStrIUredaji"
+        Using f As New frmOstStrIUredaji
+            modRALLETIA.actFormOstStrIUredaji = f
+            Click(f, "butPromijeni_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
+            For Each naziv In {"Bušilica", "Brusilica"}
+                Click(f, "butDodaj_Click")
+                f.cmbNazStrUredaja2.Text = naziv
+                f.cmbSmjStrUredaja2.Text = "Radiona"
+                Dialogs.Answer("text:15.03.2020")
+                Click(f, "butAddDatIspitivanja2_Click")
+                f.txtBrojIDatIzdIspOIspitivanju2.Text = "3/2020"
+                Click(f, "butSpremi_Click")
+            Next
+            Click(f, "butPromijeni_Click")
+            Dialogs.Answer("Yes")
+            Click(f, "butDelDatIspitivanja2_Click")
+            Click(f, "butSpremi_Click")
+        End Using
+        modRALLETIA.LoadProjectData()
+        Dim l = modRALLETIA.actProject.OstStrIUredaji
+        Assert.Equal(2, l.Count)
+        Assert.Equal("Brusilica", l(1).NazStrUredaja2)
+        Assert.Equal("3/2020", l(0).PodOIspitivanju(0).BrojIDatIzdIspOIspitivanju2)
+        Assert.Equal(0, l(1).PodOIspitivanju.Count)
+        Assert.Empty(Errors())
+    End Sub
+
+    <Fact>
+    Public Sub FireExtinguishers_TwoUnitsWithChecksOfEachKind_CheckDeleted()
+        SavedProject()
+        modRALLETIA.actInput = "//Sredstva_rada/VatAparati"
+        Using f As New frmVatAparati
+            modRALLETIA.actFormVatAparati = f
+            Dim kinds = {f.rb3Mjeseca, f.rb12Mjeseci, f.rb5Godina}
+            For Each oznaka In {"VA-1", "VA-2"}
+                Click(f, "butDodaj_Click")
+                f.txtOznaka.Text = oznaka
+                f.cmbTip.Text = "S-6"
+                ' The harmless mistake: a check with no inspector named adds nothing.
+                Click(f, "butAddProvjeru_Click")
+                Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Naziv provjeritelja mora biti unesen!"))
+                For k = 0 To 2
+                    f.txtProvjeritelj.Text = "Ivo Ivić"
+                    Dialogs.Answer("text:1" & k & ".03.2020")
+                    Click(f, "butAddProvjeru_Click")
+                    kinds(k).Checked = True
+                    f.txtZahvati.Text = "zahvat " & k
+                    Click(f, "butSpremi_Click")
+                    Click(f, "butPromijeni_Click")
+                Next
+                Click(f, "butSpremi_Click")
+            Next
+            Click(f, "butPromijeni_Click")
+            Dialogs.Answer("Yes")
+            Click(f, "butRemProvjeru_Click")
+            Click(f, "butSpremi_Click")
+        End Using
+        modRALLETIA.LoadProjectData()
+        Dim l = modRALLETIA.actProject.VatAparati
+        Assert.Equal(2, l.Count)
+        Assert.Equal("VA-2", l(1).Oznaka)
+        Dim p = l(0).Provjere
+        Assert.Equal(3, p.Count)
+        Assert.True(p(0).TriMjeseca AndAlso p(1).DvaMjeseci AndAlso p(2).PetGodina)
+        Assert.Equal("Ivo Ivić", p(2).Provjeritelj)
+        Assert.Equal("zahvat 1", p(1).Zahvati)
+        Assert.Equal(2, l(1).Provjere.Count)
+        Assert.Empty(Errors())
+    End Sub
+
+    <Fact>
+    Public Sub HazardousSubstances_TwoSubstancesSaved()
+        SavedProject()
+        modRALLETIA.actInput = "//Opasne_tvari"
+        Using f As New frmOpaTvari
+            modRALLETIA.actFormOpaTvari = f
+            Click(f, "butPromijeni_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Opasne tvari nisu odabrane!"))
+            For Each naziv In {"Aceton", "Toluen"}
+                Click(f, "butDodaj_Click")
+                f.txtNazKemTvari.Text = naziv
+                f.txtCASBroj.Text = "CAS " & naziv
+                Click(f, "butSpremi_Click")
+            Next
+        End Using
+        modRALLETIA.LoadProjectData()
+        Dim l = modRALLETIA.actProject.OpaTvari
+        Assert.Equal(2, l.Count)
+        Assert.Equal("Toluen", l(1).NazKemTvari)
+        Assert.Equal("CAS Aceton", l(0).CASBroj)
         Assert.Empty(Errors())
     End Sub
 
