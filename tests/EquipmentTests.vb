@@ -3,6 +3,13 @@
 ''' and deleted, and the record locks, through the forms' own handlers.
 ''' </summary>
 Public Class EquipmentTests
+    Implements IDisposable
+
+    ''' <summary>The main window's selection these tests leave behind is cleared for the tests after them.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modRALLETIA.iSelCombo = -1
+        modRALLETIA.iSelItem = -1
+    End Sub
 
     ''' <summary>An empty project saved to a file of its own (the path in the program's "\" form).</summary>
     Private Shared Function SavedProject() As String
