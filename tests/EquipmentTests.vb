@@ -1,6 +1,7 @@
 ''' <summary>
-''' Work equipment and environment registers (issue 9): each form's Dodaj, Spremi, a test added
-''' and deleted, and the record locks, through the forms' own handlers.
+''' Work equipment and environment registers (issue 9): each register opened as its tree node
+''' opens it, Dodaj, Spremi, a test added and deleted, and the record locks, through the forms' own
+''' handlers.
 ''' </summary>
 Public Class EquipmentTests
     Implements IDisposable
@@ -12,10 +13,9 @@ Public Class EquipmentTests
     End Sub
 
     ''' <summary>An empty project saved to a file of its own (the path in the program's "\" form).</summary>
-    Private Shared Function SavedProject() As String
+    Private Shared Sub SavedProject()
         FreshProject()
-        Dim d = TempDir()
-        modRALLETIA.FileName = Path.Combine(d, "projekt.zer").Replace("/", "\")
+        modRALLETIA.FileName = Path.Combine(TempDir(), "projekt.zer").Replace("/", "\")
         Assert.True(modRALLETIA.SaveProjectData())
         ' A child of the main window that is never shown (the main window is not, here) goes away
         ' on Close without its FormClosed, so its global is cleared for the next test.
@@ -23,13 +23,21 @@ Public Class EquipmentTests
             Dim f = TryCast(fld.GetValue(Nothing), Form)
             If f IsNot Nothing AndAlso f.IsDisposed Then fld.SetValue(Nothing, Nothing)
         Next
-        Return d
+    End Sub
+
+    ''' <summary>Opens a register as its tree node does (MainForm.ShowActiveInput) and gives its form.</summary>
+    Private Shared Function Open(ByVal input As String, ByVal form As String) As Form
+        modRALLETIA.actInput = input
+        modRALLETIA.oldInput = "nema"
+        Invoke(RALLETIA.My.MyProject.Forms.MainForm, "ShowActiveInput", input)
+        Return CType(GetType(modRALLETIA).GetField("actForm" & form).GetValue(Nothing), Form)
     End Function
 
     Private Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
         Return f.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>The error boxes of SaveData and FillData that were shown.</summary>
     Private Shared Function Errors() As IEnumerable(Of String)
         Return Dialogs.Seen.Where(Function(x) x.Contains("SaveData") OrElse x.Contains("FillData"))
     End Function
@@ -37,36 +45,35 @@ Public Class EquipmentTests
     <Fact>
     Public Sub MachinesWithIncreasedHazards_TwoMachinesWithTests_CommonListsAndTestDeleted()
         SavedProject()
-        modRALLETIA.actInput = "//Sredstva_rada/StrIUreSPovOpasnostima"
-        Using f As New frmStrIUreSPovOpasnostima
-            modRALLETIA.actFormStrIUreSPovOpasnostima = f
-            ' The harmless mistake: Promijeni with no machine chosen.
-            Click(f, "butPromijeni_Click")
-            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
-            For Each naziv In {"Preša", "Dizalica"}
-                Click(f, "butDodaj_Click")
-                f.cmbNazStrUredaja1.Text = naziv
-                f.cmbProizvodac1.Text = "Tvornica " & naziv
-                f.cmbSmjStrUredaja1.Text = "Hala " & naziv
-                Dialogs.Answer("text:15.03.2020")
-                Click(f, "butAddDatIspitivanja_Click")
-                Assert.Equal(#3/15/2022#, CDate(f.txtDatPonIspitivanja1.Text).Date)
-                f.txtBrojIDatIzdIspOIspitivanju1.Text = "12/2020"
-                Click(f, "butSpremi_Click")
-            Next
-            ' The "+" buttons open the institutions' and the clerks' forms.
-            Click(f, "butAddOvlUstTrgDrustvo_Click")
-            Assert.NotNull(modRALLETIA.actFormOvlUstIliTrgDrustvo)
-            modRALLETIA.actFormOvlUstIliTrgDrustvo.Close()
-            Click(f, "butAddPreIImeRadKojiJeUpiPodUEvidenciju_Click")
-            Assert.NotNull(modRALLETIA.actFormEviRadnik)
-            modRALLETIA.actFormEviRadnik.Close()
-
-            Click(f, "butPromijeni_Click")
-            Dialogs.Answer("Yes")
-            Click(f, "butDelDatIspitivanja_Click")
+        Dim f = CType(Open("//Sredstva_rada/StrIUreSPovOpasnostima", "StrIUreSPovOpasnostima"), frmStrIUreSPovOpasnostima)
+        ' The harmless mistake: Promijeni with no machine chosen.
+        Click(f, "butPromijeni_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
+        For Each naziv In {"Preša", "Dizalica"}
+            Click(f, "butDodaj_Click")
+            f.cmbNazStrUredaja1.Text = naziv
+            f.cmbProizvodac1.Text = "Tvornica " & naziv
+            f.cmbSmjStrUredaja1.Text = "Hala " & naziv
+            Dialogs.Answer("text:15.03.2020")
+            Click(f, "butAddDatIspitivanja_Click")
+            Assert.Equal(#3/15/2022#, CDate(f.txtDatPonIspitivanja1.Text).Date)
+            f.txtBrojIDatIzdIspOIspitivanju1.Text = "12/2020"
             Click(f, "butSpremi_Click")
-        End Using
+        Next
+        ' The "+" buttons open the institutions' and the clerks' forms.
+        Click(f, "butAddOvlUstTrgDrustvo_Click")
+        Assert.NotNull(modRALLETIA.actFormOvlUstIliTrgDrustvo)
+        modRALLETIA.actFormOvlUstIliTrgDrustvo.Close()
+        Click(f, "butAddPreIImeRadKojiJeUpiPodUEvidenciju_Click")
+        Assert.NotNull(modRALLETIA.actFormEviRadnik)
+        modRALLETIA.actFormEviRadnik.Close()
+
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("Yes")
+        Click(f, "butDelDatIspitivanja_Click")
+        Click(f, "butSpremi_Click")
+        f.Close()
+
         Assert.Contains(modRALLETIA.actDataBase.NaziviStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Dizalica")
         Assert.Contains(modRALLETIA.actDataBase.ProizvodaciStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Tvornica Preša")
         Assert.Contains(modRALLETIA.actDataBase.SmjestajiStrUredaja.Cast(Of Object), Function(x) x.Naziv = "Hala Dizalica")
@@ -82,16 +89,16 @@ Public Class EquipmentTests
     <Fact>
     Public Sub MachineBeingChanged_IsLockedForASecondUser()
         SavedProject()
-        modRALLETIA.actInput = "//Sredstva_rada/StrIUreSPovOpasnostima"
         modRALLETIA.UserName = "RACUNALO1_ana"
-        Using a As New frmStrIUreSPovOpasnostima, b As New frmStrIUreSPovOpasnostima
-            modRALLETIA.actFormStrIUreSPovOpasnostima = a
-            Click(a, "butDodaj_Click")
-            a.cmbNazStrUredaja1.Text = "Preša"
-            Click(a, "butSpremi_Click")
-            Click(a, "butPromijeni_Click")
+        Dim a = CType(Open("//Sredstva_rada/StrIUreSPovOpasnostima", "StrIUreSPovOpasnostima"), frmStrIUreSPovOpasnostima)
+        Click(a, "butDodaj_Click")
+        a.cmbNazStrUredaja1.Text = "Preša"
+        Click(a, "butSpremi_Click")
+        Click(a, "butPromijeni_Click")
 
-            modRALLETIA.UserName = "RACUNALO2_marko"
+        ' The second user's program shows the same machine.
+        modRALLETIA.UserName = "RACUNALO2_marko"
+        Using b As New frmStrIUreSPovOpasnostima
             modRALLETIA.iStrIUreSPovOpasnostimaItem = 0
             b.FillData()
             Click(b, "butPromijeni_Click")
@@ -104,11 +111,22 @@ Public Class EquipmentTests
             Click(b, "butPromijeni_Click")
             Assert.True(b.butSpremi.Enabled)
         End Using
+        a.Close()
     End Sub
 
     ''' <summary>The six installation kinds as frmInstalacije lists them: the form it opens and the project's list.</summary>
     Private Shared ReadOnly Kinds() As String = {"EleInstalacija:EleInstalacije", "GroInstalacija:GroInstalacije", "PliInstalacija:PliInstalacije",
         "StaSusZaDojDetIGasPozara:StaSustaviZaDojDetIGasPozara", "ProRasvjeta:ProRasvjete", "StaElektricitet:StaElektriciteti"}
+
+    ''' <summary>Opens Instalacije from its tree node and picks the kind, which opens that kind's form.</summary>
+    Private Shared Function OpenInstallation(ByVal kind As Integer) As Form
+        Dim inst = CType(Open("//Sredstva_rada/Instalacije", "Instalacije"), frmInstalacije)
+        inst.cmbVrsInstalacije.SelectedIndex = kind
+        Dim name = Kinds(kind).Split(":"c)(0)
+        Assert.Equal("//Sredstva_rada/Instalacije/" & name, modRALLETIA.actInput)
+        inst.Close()
+        Return CType(GetType(modRALLETIA).GetField("actForm" & name).GetValue(Nothing), Form)
+    End Function
 
     <Theory>
     <InlineData(0)>
@@ -117,36 +135,31 @@ Public Class EquipmentTests
     <InlineData(3)>
     <InlineData(4)>
     <InlineData(5)>
-    Public Sub Installation_OpenedFromInstalacije_TwoRecordsWithTestsSavedAndTestDeleted(ByVal kind As Integer)
+    Public Sub Installation_TwoRecordsWithTestsSavedAndTestDeleted(ByVal kind As Integer)
         SavedProject()
-        Dim names = Kinds(kind).Split(":"c)
-        Using inst As New frmInstalacije
-            inst.cmbVrsInstalacije.SelectedIndex = kind
-            Dim f = CType(GetType(modRALLETIA).GetField("actForm" & names(0)).GetValue(Nothing), Form)
-            Assert.Equal("//Sredstva_rada/Instalacije/" & names(0), modRALLETIA.actInput)
-            For Each prostor In {"Kotlovnica", "Skladište"}
-                Click(f, "butDodaj_Click")
-                Ctl(f, "txtObjProstor").Text = prostor
-                Dialogs.Answer("text:15.03.2020")
-                Click(f, "butDodIspitivanje_Click")
-                Ctl(f, "txtBrojIDatIzdIspOIspitivanju").Text = "7/2020"
-                Click(f, "butSpremi_Click")
-            Next
-            Dim list = CType(CallByName(modRALLETIA.actProject, names(1), CallType.Get), IList)
-            Assert.Equal(2, list.Count)
-            Assert.Equal("Skladište", list(1).ObjProstor)
-            Assert.Equal("7/2020", list(1).Ispitivanja(0).BrojIDatIzdIspOIspitivanju)
-
-            Click(f, "butPromijeni_Click")
-            Dialogs.Answer("Yes")
-            Click(f, "butObrIspitivanje_Click")
+        Dim f = OpenInstallation(kind)
+        For Each prostor In {"Kotlovnica", "Skladište"}
+            Click(f, "butDodaj_Click")
+            Ctl(f, "txtObjProstor").Text = prostor
+            Dialogs.Answer("text:15.03.2020")
+            Click(f, "butDodIspitivanje_Click")
+            Ctl(f, "txtBrojIDatIzdIspOIspitivanju").Text = "7/2020"
             Click(f, "butSpremi_Click")
-            modRALLETIA.LoadProjectData()
-            list = CType(CallByName(modRALLETIA.actProject, names(1), CallType.Get), IList)
-            Assert.Equal(0, list(1).Ispitivanja.Count)
-            Assert.Equal(1, list(0).Ispitivanja.Count)
-            f.Close()
-        End Using
+        Next
+        Dim list = CType(CallByName(modRALLETIA.actProject, Kinds(kind).Split(":"c)(1), CallType.Get), IList)
+        Assert.Equal(2, list.Count)
+        Assert.Equal("Skladište", list(1).ObjProstor)
+        Assert.Equal("7/2020", list(1).Ispitivanja(0).BrojIDatIzdIspOIspitivanju)
+
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("Yes")
+        Click(f, "butObrIspitivanje_Click")
+        Click(f, "butSpremi_Click")
+        f.Close()
+        modRALLETIA.LoadProjectData()
+        list = CType(CallByName(modRALLETIA.actProject, Kinds(kind).Split(":"c)(1), CallType.Get), IList)
+        Assert.Equal(0, list(1).Ispitivanja.Count)
+        Assert.Equal(1, list(0).Ispitivanja.Count)
         Assert.Empty(Errors())
     End Sub
 
@@ -159,42 +172,37 @@ Public Class EquipmentTests
     <InlineData(5)>
     Public Sub Installation_DeleteTestWithNoRecordChosen_DoesNothing(ByVal kind As Integer)
         SavedProject()
-        Using inst As New frmInstalacije
-            inst.cmbVrsInstalacije.SelectedIndex = kind
-            Dim f = CType(GetType(modRALLETIA).GetField("actForm" & Kinds(kind).Split(":"c)(0)).GetValue(Nothing), Form)
-            Assert.Equal("", Ctl(f, "txtEviBroj").Text)
-            Dialogs.Answer("Yes")
-            Click(f, "butObrIspitivanje_Click")
-            f.Close()
-        End Using
+        Dim f = OpenInstallation(kind)
+        Assert.Equal("", Ctl(f, "txtEviBroj").Text)
+        Dialogs.Answer("Yes")
+        Click(f, "butObrIspitivanje_Click")
+        f.Close()
     End Sub
 
     <Fact>
     Public Sub WorkEnvironment_TwoRoomsWithMeasurement_StartDateAndCorrectedTestDateKept()
         SavedProject()
-        modRALLETIA.actInput = "//RadOkolis"
-        Using f As New frmRadOkolis
-            modRALLETIA.actFormRadOkolis = f
-            Click(f, "butPromijeni_Click")
-            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Radni okoliš nije odabran!"))
-            For Each prostor In {"Radiona", "Lakirnica"}
-                Click(f, "butDodaj_Click")
-                f.txtNazRadProIliRadProstora.Text = prostor
-                f.txtDatPocRadKojiUvjeIspitivanje.Text = "01.02.2019"
-                Dialogs.Answer("text:15.03.2020")
-                Click(f, "butAddDatIspitivanja_Click")
-                f.cmbOdaDatIspitivanja.Text = "16.03.2020"
-                f.chkbBuka.Checked = True
-                f.txtBuka.Text = "82 dB"
-                Click(f, "butSpremi_Click")
-            Next
-            Click(f, "butPromijeni_Click")
-            Dialogs.Answer("text:20.04.2021")
+        Dim f = CType(Open("//RadOkolis", "RadOkolis"), frmRadOkolis)
+        Click(f, "butPromijeni_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Radni okoliš nije odabran!"))
+        For Each prostor In {"Radiona", "Lakirnica"}
+            Click(f, "butDodaj_Click")
+            f.txtNazRadProIliRadProstora.Text = prostor
+            f.txtDatPocRadKojiUvjeIspitivanje.Text = "01.02.2019"
+            Dialogs.Answer("text:15.03.2020")
             Click(f, "butAddDatIspitivanja_Click")
-            Dialogs.Answer("Yes")
-            Click(f, "butDelDatIspitivanja_Click")
+            f.cmbOdaDatIspitivanja.Text = "16.03.2020"
+            f.chkbBuka.Checked = True
+            f.txtBuka.Text = "82 dB"
             Click(f, "butSpremi_Click")
-        End Using
+        Next
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("text:20.04.2021")
+        Click(f, "butAddDatIspitivanja_Click")
+        Dialogs.Answer("Yes")
+        Click(f, "butDelDatIspitivanja_Click")
+        Click(f, "butSpremi_Click")
+        f.Close()
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.RadOkolisi
         Assert.Equal(2, l.Count)
@@ -209,25 +217,23 @@ Public Class EquipmentTests
     <Fact>
     Public Sub OtherMachines_TwoMachinesWithTests_TestDeleted()
         SavedProject()
-        modRALLETIA.actInput = "//Sredstva_rada/OstStrIUredaji"
-        Using f As New frmOstStrIUredaji
-            modRALLETIA.actFormOstStrIUredaji = f
-            Click(f, "butPromijeni_Click")
-            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
-            For Each naziv In {"Bušilica", "Brusilica"}
-                Click(f, "butDodaj_Click")
-                f.cmbNazStrUredaja2.Text = naziv
-                f.cmbSmjStrUredaja2.Text = "Radiona"
-                Dialogs.Answer("text:15.03.2020")
-                Click(f, "butAddDatIspitivanja2_Click")
-                f.txtBrojIDatIzdIspOIspitivanju2.Text = "3/2020"
-                Click(f, "butSpremi_Click")
-            Next
-            Click(f, "butPromijeni_Click")
-            Dialogs.Answer("Yes")
-            Click(f, "butDelDatIspitivanja2_Click")
+        Dim f = CType(Open("//Sredstva_rada/OstStrIUredaji", "OstStrIUredaji"), frmOstStrIUredaji)
+        Click(f, "butPromijeni_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Stroj/uređaj nije odabran!"))
+        For Each naziv In {"Bušilica", "Brusilica"}
+            Click(f, "butDodaj_Click")
+            f.cmbNazStrUredaja2.Text = naziv
+            f.cmbSmjStrUredaja2.Text = "Radiona"
+            Dialogs.Answer("text:15.03.2020")
+            Click(f, "butAddDatIspitivanja2_Click")
+            f.txtBrojIDatIzdIspOIspitivanju2.Text = "3/2020"
             Click(f, "butSpremi_Click")
-        End Using
+        Next
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("Yes")
+        Click(f, "butDelDatIspitivanja2_Click")
+        Click(f, "butSpremi_Click")
+        f.Close()
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.OstStrIUredaji
         Assert.Equal(2, l.Count)
@@ -240,33 +246,31 @@ Public Class EquipmentTests
     <Fact>
     Public Sub FireExtinguishers_TwoUnitsWithChecksOfEachKind_CheckDeleted()
         SavedProject()
-        modRALLETIA.actInput = "//Sredstva_rada/VatAparati"
-        Using f As New frmVatAparati
-            modRALLETIA.actFormVatAparati = f
-            Dim kinds = {f.rb3Mjeseca, f.rb12Mjeseci, f.rb5Godina}
-            For Each oznaka In {"VA-1", "VA-2"}
-                Click(f, "butDodaj_Click")
-                f.txtOznaka.Text = oznaka
-                f.cmbTip.Text = "S-6"
-                ' The harmless mistake: a check with no inspector named adds nothing.
+        Dim f = CType(Open("//Sredstva_rada/VatAparati", "VatAparati"), frmVatAparati)
+        Dim kinds = {f.rb3Mjeseca, f.rb12Mjeseci, f.rb5Godina}
+        For Each oznaka In {"VA-1", "VA-2"}
+            Click(f, "butDodaj_Click")
+            f.txtOznaka.Text = oznaka
+            f.cmbTip.Text = "S-6"
+            ' The harmless mistake: a check with no inspector named adds nothing.
+            Click(f, "butAddProvjeru_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Naziv provjeritelja mora biti unesen!"))
+            For k = 0 To 2
+                f.txtProvjeritelj.Text = "Ivo Ivić"
+                Dialogs.Answer("text:1" & k & ".03.2020")
                 Click(f, "butAddProvjeru_Click")
-                Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Naziv provjeritelja mora biti unesen!"))
-                For k = 0 To 2
-                    f.txtProvjeritelj.Text = "Ivo Ivić"
-                    Dialogs.Answer("text:1" & k & ".03.2020")
-                    Click(f, "butAddProvjeru_Click")
-                    kinds(k).Checked = True
-                    f.txtZahvati.Text = "zahvat " & k
-                    Click(f, "butSpremi_Click")
-                    Click(f, "butPromijeni_Click")
-                Next
+                kinds(k).Checked = True
+                f.txtZahvati.Text = "zahvat " & k
                 Click(f, "butSpremi_Click")
+                Click(f, "butPromijeni_Click")
             Next
-            Click(f, "butPromijeni_Click")
-            Dialogs.Answer("Yes")
-            Click(f, "butRemProvjeru_Click")
             Click(f, "butSpremi_Click")
-        End Using
+        Next
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("Yes")
+        Click(f, "butRemProvjeru_Click")
+        Click(f, "butSpremi_Click")
+        f.Close()
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.VatAparati
         Assert.Equal(2, l.Count)
@@ -283,18 +287,16 @@ Public Class EquipmentTests
     <Fact>
     Public Sub HazardousSubstances_TwoSubstancesSaved()
         SavedProject()
-        modRALLETIA.actInput = "//Opasne_tvari"
-        Using f As New frmOpaTvari
-            modRALLETIA.actFormOpaTvari = f
-            Click(f, "butPromijeni_Click")
-            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Opasne tvari nisu odabrane!"))
-            For Each naziv In {"Aceton", "Toluen"}
-                Click(f, "butDodaj_Click")
-                f.txtNazKemTvari.Text = naziv
-                f.txtCASBroj.Text = "CAS " & naziv
-                Click(f, "butSpremi_Click")
-            Next
-        End Using
+        Dim f = CType(Open("//Opasne_tvari", "OpaTvari"), frmOpaTvari)
+        Click(f, "butPromijeni_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("Opasne tvari nisu odabrane!"))
+        For Each naziv In {"Aceton", "Toluen"}
+            Click(f, "butDodaj_Click")
+            f.txtNazKemTvari.Text = naziv
+            f.txtCASBroj.Text = "CAS " & naziv
+            Click(f, "butSpremi_Click")
+        Next
+        f.Close()
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.OpaTvari
         Assert.Equal(2, l.Count)
