@@ -33,6 +33,7 @@ Imports System.Collections.Generic
         value.EviBroj = iPos
 
         List.Insert(i - 1, value)
+        Return i - 1
     End Function
 
 

@@ -120,6 +120,8 @@ Public Class frmEviRadnik
     End Sub
 
     Private Sub frmEviRadnik_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+        actDBInput = CStr(Me.Tag)
+        FillData()
     End Sub
 
     Private Sub frmEviRadnik_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

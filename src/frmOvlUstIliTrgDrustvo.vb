@@ -88,6 +88,8 @@ Public Class frmOvlUstIliTrgDrustvo
         End With
     End Sub
     Private Sub frmOvlUstIliTrgDrustvo_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+        actDBInput = CStr(Me.Tag)
+        FillData()
     End Sub
     Private Sub frmOvlUstIliTrgDrustvo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         BeforeSelectionChange()

@@ -126,7 +126,7 @@ Public Class frmSredstva
 
             Case "//ZasSredstva"
                 With actDataBase.ZasSredstva
-                    .AddItem(New clsZasSredstvo)
+                    Return .AddItem(New clsZasSredstvo)
                 End With
 
         End Select
@@ -174,8 +174,12 @@ Public Class frmSredstva
         ' This returns False, the default value.
         If iEviBroj <= 0 Then Exit Function
 
-        ' EviBroj is 1-based, so EviBroj 3 maps to Item(2).
-        struct = actDataBase.ZasSredstva.Item(iEviBroj - 1)
+        ' The record is found by its EviBroj, as a delete leaves the numbers as they were.
+        Dim iPos As Integer
+        For iPos = 0 To actDataBase.ZasSredstva.Count - 1
+            If actDataBase.ZasSredstva.Item(iPos).EviBroj = iEviBroj Then Exit For
+        Next
+        struct = actDataBase.ZasSredstva.Item(iPos)
 
 
         With struct
@@ -186,7 +190,7 @@ Public Class frmSredstva
 
         End With
 
-        actDataBase.ZasSredstva.Item(iEviBroj - 1) = struct
+        actDataBase.ZasSredstva.Item(iPos) = struct
         DataChanged = False
         butSpremi.BackColor = butDodaj.BackColor
         actDataBase.ZasSredstva.RaiseEvent_ActiveDataChanged(iSelData)
