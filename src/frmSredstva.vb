@@ -94,13 +94,16 @@ Public Class frmSredstva
 
         actDBInput = "//ZasSredstva"
 
-        iSelCombo = DodajZasSredstvo()
+        ' FillItemsCombo selects the last item and so overwrites iSelCombo; the new item's place
+        ' is kept here.
+        Dim iNovi As Integer = DodajZasSredstvo()
+        iSelCombo = iNovi
         iSelData = iSelCombo
 
         ' podesi combo box
         With MainForm
             .FillItemsCombo()
-            .cmbDescriptions.SelectedIndex = iSelCombo
+            .cmbDescriptions.SelectedIndex = iNovi
         End With
 
         ' Promijeni shows a message when the new item has no positive EviBroj. The fields are then

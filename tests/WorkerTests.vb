@@ -4,6 +4,16 @@
 ''' lock, each driven through its form's own FillData and button handlers.
 ''' </summary>
 Public Class WorkerTests
+    Implements IDisposable
+
+    ''' <summary>Leaves the selection as the next test expects to find it: nothing chosen.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modRALLETIA.iSelItem = -1
+        modRALLETIA.iSelCombo = -1
+        modRALLETIA.iSelData = -1
+        modRALLETIA.iSelOzljBolPorItem = -1
+        modRALLETIA.actInput = ""
+    End Sub
 
     ''' <summary>A project file of two workers, saved, with FileName in the program's "\" form.</summary>
     Private Function TwoWorkers() As String
@@ -26,6 +36,15 @@ Public Class WorkerTests
         Invoke(f, "FillData")
         Return f
     End Function
+
+    ''' <summary>
+    ''' Shows a helper list as the "+" buttons do and enters it (Mono raises no Enter for a form
+    ''' that is only shown, so its Enter handler is called as activation would).
+    ''' </summary>
+    Private Sub ShowAndEnter(ByVal f As Form)
+        f.Show()
+        Invoke(f, f.Name & "_Enter", f, EventArgs.Empty)
+    End Sub
 
     <Fact>
     Public Sub CompanyDataIsKeptWithTheProject()
@@ -129,6 +148,206 @@ Public Class WorkerTests
             Click(f, "butSpremi2_Click")
         End Using
         Assert.Equal(0, modRALLETIA.actProject.Radnici(0).PodOOsposobljenosti.Count)
+    End Sub
+
+    <Fact>
+    Public Sub NewWorkerIsAddedSelectedAndSaved()
+        TwoWorkers()
+        modRALLETIA.actInput = "//Radnici/OpciPodORadniku"
+        Using f = Open(Of frmOpciPodORadniku)(0)
+            modRALLETIA.actFormOpciPodORadniku = f
+            Click(f, "butDodaj_Click")
+            Assert.Equal("003", f.txtEviBroj.Text)
+            f.txtIme.Text = "Marta"
+            f.txtPrezime.Text = "Babić"
+            Click(f, "butSpremi_Click")
+            modRALLETIA.actFormOpciPodORadniku = Nothing
+        End Using
+        modRALLETIA.actProject = New clsRALLETIA
+        Assert.True(modRALLETIA.LoadProjectData())
+        Assert.Equal(3, modRALLETIA.actProject.Radnici.Count)
+        Assert.Equal("Babić", modRALLETIA.actProject.Radnici(2).Prezime)
+    End Sub
+
+    <Fact>
+    Public Sub EK2JobAndHealthCertificateWithClerkAreSaved()
+        TwoWorkers()
+        modRALLETIA.actDataBase.EviRadnici.AddItem(New clsRadnik With {.Ime = "Mira", .Prezime = "Lukić"})
+        Using f = Open(Of frmPodOPosSPosUvjRada)(1)
+            Click(f, "butPromijeni_Click")
+            f.cmbPodOVrsIOpsOpaKojiProIzPosIZadSPosUvjRadaNaKojeJeRadRasporeden.Text = "Rad na visini"
+            Dialogs.Answer("text:01.02.2021")
+            Click(f, "butDodSvjedodzbu_Click")
+            f.cmbZdrUstIliOrdMedRadaKojaJeIzdSvjOZdrSpoRadnika.Text = "Dom zdravlja"
+            f.txtBrojIDatSvjOZdrSpoRadnika.Text = "12/21"
+            f.cmbPreIImeRadKojiJeUpiPodUEvidenciju.SelectedIndex = 0
+            Click(f, "butAddPreIImeRadKojiJeUpiPodUEvidenciju_Click")
+            Assert.NotNull(modRALLETIA.actFormEviRadnik)
+            modRALLETIA.actFormEviRadnik.Close()
+            Click(f, "butSpremi_Click")
+        End Using
+        modRALLETIA.actProject = New clsRALLETIA
+        Assert.True(modRALLETIA.LoadProjectData())
+        With modRALLETIA.actProject.Radnici(1)
+            Assert.Equal("Rad na visini", .PodOVrsIOpsOpaKojiProIzPosIZadSPosUvjRadaNaKojeJeRadRasporeden)
+            Assert.Equal("01.02.2021", .ZdrSposobnosti(0).Opis)
+            Assert.Equal("Dom zdravlja", .ZdrSposobnosti(0).ZdrUstIliOrdMedRadaKojaJeIzdSvjOZdrSpoRadnika)
+            Assert.Equal("Lukić", .ZdrSposobnosti(0).UpiPodRadnik.Prezime)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub OtherTrainingsKeepACategoryAndTheProfessionalList()
+        TwoWorkers()
+        Using f = Open(Of frmPodOOstOsposobljavanjima)(1)
+            modRALLETIA.actFormPodOOstOsposobljavanjima = f
+            f.cmbOstOsposobljavanja.SelectedIndex = 0
+            Click(f, "butPromijeni_Click")
+            f.txtNazIspNaOsnKojeJeVidDaJeRadOsposobljen1.Text = "Uvjerenje o prvoj pomoći"
+            f.cmbOstOsposobljavanja.SelectedIndex = 4
+            Dialogs.Answer("text:Viličarist", "text:Rukovatelj dizalicom")
+            Click(f, "butAddStrOsposobljavanje_Click")
+            Click(f, "butAddStrOsposobljavanje_Click")
+            f.txtBrojIsprave5.Text = "D-5"
+            Dialogs.Answer("Yes")
+            f.cmbStrOsposobljavanja.SelectedIndex = 0
+            Click(f, "butDelStrOsposobljavanje_Click")
+            Click(f, "butSpremi_Click")
+            modRALLETIA.actFormPodOOstOsposobljavanjima = Nothing
+        End Using
+        modRALLETIA.actProject = New clsRALLETIA
+        Assert.True(modRALLETIA.LoadProjectData())
+        With modRALLETIA.actProject.Radnici(1)
+            Assert.Equal("Uvjerenje o prvoj pomoći", .NazIspNaOsnKojeJeVidDaJeRadOsposobljen1)
+            Assert.Equal(1, .PodOStrOsposobljavanju.Count)
+            Assert.Equal("Rukovatelj dizalicom", .PodOStrOsposobljavanju(0).Opis)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub EquipmentIsIssuedEditedAndDeleted()
+        TwoWorkers()
+        modRALLETIA.actDataBase.ZasSredstva.AddItem(New clsZasSredstvo With {.Naziv = "Kaciga"})
+        modRALLETIA.actDataBase.ZasSredstva.AddItem(New clsZasSredstvo With {.Naziv = "Rukavice"})
+        Using f = Open(Of frmZasSredstva)(1)
+            Click(f, "butPromijeni_Click")
+            f.cmbDosZasSredstva.SelectedIndex = 0
+            Click(f, "butDodaj_Click")
+            f.cmbDosZasSredstva.SelectedIndex = 1
+            Click(f, "butDodaj_Click")
+            f.txtNapomena.Text = "veličina 9"
+            Click(f, "butSpremi_Click")
+            Click(f, "butPromijeni_Click")
+            f.cmbZadZasSredstva.SelectedIndex = 0
+            Dialogs.Answer("Yes")
+            Click(f, "butObrisi_Click")
+            Click(f, "butSpremi_Click")
+        End Using
+        modRALLETIA.actProject = New clsRALLETIA
+        Assert.True(modRALLETIA.LoadProjectData())
+        Dim issued = modRALLETIA.actProject.Radnici(1).PodOsoZasSredstva
+        Assert.Equal(1, issued.Count)
+        Assert.Equal("Rukavice", issued(0).Naziv)
+        Assert.Equal("veličina 9", issued(0).Napomena)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogueEditsTheShownItemAfterADeleteAndTheNewItemAfterDodaj()
+        FreshProject()
+        For Each naziv In {"Kaciga", "Rukavice", "Naočale"}
+            modRALLETIA.actDataBase.ZasSredstva.AddItem(New clsZasSredstvo With {.Naziv = naziv})
+        Next
+        modRALLETIA.actInput = "//ZasSredstva"
+        Dim main = Global.RALLETIA.My.MyProject.Forms.MainForm
+        Using f As New frmSredstva
+            f.Show()
+            modRALLETIA.actFormSredstva = f
+            main.FillItemsCombo()
+            main.cmbDescriptions.SelectedIndex = 1
+            Dialogs.Answer("Yes")
+            Click(main, "tbbRemItem_Click")
+            main.FillItemsCombo()
+            main.cmbDescriptions.SelectedIndex = 1
+            Assert.Equal("003", f.txtEviBroj.Text)
+            Click(f, "butPromijeni_Click")
+            f.txtNaziv.Text = "Zaštitne naočale"
+            Click(f, "butSpremi_Click")
+            Assert.Equal("Zaštitne naočale", modRALLETIA.actDataBase.ZasSredstva(1).Naziv)
+
+            Click(f, "butDodaj_Click")
+            Assert.Equal("002", f.txtEviBroj.Text)
+            f.txtNaziv.Text = "Cipele"
+            Click(f, "butSpremi_Click")
+            modRALLETIA.actFormSredstva = Nothing
+        End Using
+        Assert.Equal({"Kaciga", "Cipele", "Zaštitne naočale"}, modRALLETIA.actDataBase.ZasSredstva.Cast(Of clsZasSredstvo).Select(Function(z) z.Naziv))
+    End Sub
+
+    <Fact>
+    Public Sub HelperListsShowAndDeleteTheEntryChosenElsewhere()
+        FreshProject()
+        modRALLETIA.actDataBase.OvlUstITrgDrustva.AddItem(New clsOvlUstIliTrgDrustvo With {.Naziv = "Zavod"})
+        modRALLETIA.actDataBase.OvlUstITrgDrustva.AddItem(New clsOvlUstIliTrgDrustvo With {.Naziv = "Institut"})
+        modRALLETIA.actDataBase.EviRadnici.AddItem(New clsRadnik With {.Ime = "Mira", .Prezime = "Lukić"})
+        modRALLETIA.actDataBase.EviRadnici.AddItem(New clsRadnik With {.Ime = "Vid", .Prezime = "Vidić"})
+        modRALLETIA.iSelData = 1
+        Dim ust As New frmOvlUstIliTrgDrustvo
+        ShowAndEnter(ust)
+        Assert.Equal("Institut", ust.txtNaziv.Text)
+        Click(ust, "butObrisi_Click")
+        Assert.Equal(1, modRALLETIA.actDataBase.OvlUstITrgDrustva.Count)
+        Assert.Equal("Zavod", modRALLETIA.actDataBase.OvlUstITrgDrustva(0).Naziv)
+
+        modRALLETIA.iSelData = 0
+        Dim evi As New frmEviRadnik
+        ShowAndEnter(evi)
+        Assert.Equal("Mira", evi.txtIme.Text)
+        Click(evi, "butPromijeni_Click")
+        evi.txtPrezime.Text = "Lukač"
+        Click(evi, "butSpremi_Click")
+        Click(evi, "butDodaj_Click")
+        evi.txtIme.Text = "Ena"
+        Click(evi, "butSpremi_Click")
+        Assert.Equal("Lukač", modRALLETIA.actDataBase.EviRadnici(0).Prezime)
+        Assert.Equal("Ena", modRALLETIA.actDataBase.EviRadnici(2).Ime)
+        evi.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AuthorisedWorkerIsAddedEditedAndDeleted()
+        FreshProject()
+        modRALLETIA.actDataBase.OvlRadnici.AddItem(New clsRadnik With {.Ime = "Petar", .Prezime = "Perić"})
+        modRALLETIA.iSelData = -1
+        Dim f As New frmOvlRadnik
+        ShowAndEnter(f)
+        Click(f, "butDodaj_Click")
+        f.txtIme.Text = "Luka"
+        f.txtPrezime.Text = "Lukić"
+        Click(f, "butSpremi_Click")
+        Assert.Equal("Lukić", modRALLETIA.actDataBase.OvlRadnici(1).Prezime)
+        modRALLETIA.iSelData = 0
+        Invoke(f, "FillData")
+        Click(f, "butObrisi_Click")
+        Assert.Equal(1, modRALLETIA.actDataBase.OvlRadnici.Count)
+        Assert.Equal(1, modRALLETIA.actDataBase.OvlRadnici(0).EviBroj)
+    End Sub
+
+    <Fact>
+    Public Sub WorkerIsCopiedIntoAnInjuryRecord()
+        TwoWorkers()
+        modRALLETIA.actProject.Radnici(1).DatRodjenja = "02.03.1980"
+        modRALLETIA.actProject.OzljBolPoremecaji.AddItem(New clsOzljBolPoremecaj)
+        modRALLETIA.iSelOzljBolPorItem = 0
+        Dim f As New frmUpiRadnici
+        f.FillDataComboBox(modRALLETIA.actProject.Radnici)
+        f.Show()
+        f.cmbLisUpiRadnika.SelectedIndex = 1
+        Click(f, "butDodaj_Click")
+        With modRALLETIA.actProject.OzljBolPoremecaji(0)
+            Assert.Equal("Kovač Ivo", .PreIIme)
+            Assert.Equal("02.03.1980", .DatRodenja)
+            Assert.True(.Muski)
+        End With
     End Sub
 
 End Class
