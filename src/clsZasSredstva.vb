@@ -11,7 +11,7 @@ Imports System.Collections.Generic
 
     ''' <summary>
     ''' Gives value the lowest unused EviBroj, starting from 1, and inserts it at that number minus
-    ''' one. For example, with 1 and 3 taken, it gets 2 at position 1.
+    ''' one, the position it returns. For example, with 1 and 3 taken, it gets 2 at position 1.
     ''' </summary>
     Public Function AddItem(ByVal value As clsZasSredstvo) As Integer
         'trazenje slobodne indeks pozicije

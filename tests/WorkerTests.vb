@@ -121,7 +121,12 @@ Public Class WorkerTests
             Dialogs.Answer("text:15.03.2020")
             Click(f, "butAddDatUpiOsposobljavanja_Click")
             f.rbOvlUstTrgDrustvo1.Checked = True
-            f.cmbOvlUstIliTrgDrustvo1.Text = "Zavod"
+            f.cmbOvlUstIliTrgDrustvo1.SelectedIndex = 0
+            Click(f, "butAddOvlUstTrgDrustvo1_Click")
+            Dim ust = modRALLETIA.actFormOvlUstIliTrgDrustvo
+            Invoke(ust, "frmOvlUstIliTrgDrustvo_Enter", ust, EventArgs.Empty)
+            Assert.Equal("Zavod", ust.txtNaziv.Text)
+            ust.Close()
             f.cmbOcjOspOvlRadnici.Text = "Petar Perić"
             f.txtNazIBrojDokumenta1.Text = "Uvjerenje 7/20"
             Click(f, "butSpremi2_Click")
