@@ -294,7 +294,7 @@ Partial Public Class MainForm
                 Else
                     CreateEK3(OzljBolPoremecajKi, False)
                 End If
-                i = i + 1
+                If OzljBolPoremecajKi.PreIIme <> "" Then i = i + 1
             Next
         ElseIf tsmiEK3C.Checked Then
             Dim i As Integer = 0
@@ -306,7 +306,7 @@ Partial Public Class MainForm
                     Else
                         CreateEK3(OzljBolPoremecajKi, False)
                     End If
-                    i = i + 1
+                    If OzljBolPoremecajKi.PreIIme <> "" Then i = i + 1
                 End If
             Next
         ElseIf tsmiEK3D.Checked Then
@@ -319,7 +319,7 @@ Partial Public Class MainForm
                     Else
                         CreateEK3(OzljBolPoremecajKi, False)
                     End If
-                    i = i + 1
+                    If OzljBolPoremecajKi.PreIIme <> "" Then i = i + 1
                 End If
             Next
         End If

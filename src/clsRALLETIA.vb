@@ -1060,11 +1060,11 @@ Public Class clsRALLETIA
                 If actProvjera.PetGodina = True Then
                     TempData(0) = .DatProvjere
                     TempData(1) = .Provjeritelj
-                    ' Date.TryParse uses the current culture. If DatProvjere is empty or does not
+                    ' DatProvjere is read as a Croatian date (dd.MM.yyyy). If it is empty or does not
                     ' parse, d stays DateTime.MinValue, whose ToOADate is 0. The printed next date
                     ' is then counted from the OLE Automation base date instead of being left
                     ' blank.
-                    Date.TryParse(.DatProvjere, d)
+                    Date.TryParse(.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                     ' The next check is placed 1825 days later, that is five years of 365 days
                     ' with leap days ignored. When a 29 February falls in between, the result
                     ' lands one day before the same calendar date five years on.
@@ -1091,7 +1091,7 @@ Public Class clsRALLETIA
                 If actProvjera.DvaMjeseci = True Then
                     TempData(0) = .DatProvjere
                     TempData(1) = .Provjeritelj
-                    Date.TryParse(.DatProvjere, d)
+                    Date.TryParse(.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                     dat = d.ToOADate + 365
                     TempData(2) = Date.FromOADate(dat)
                     TempData(3) = .Napomena
@@ -1113,7 +1113,7 @@ Public Class clsRALLETIA
                 If actProvjera.TriMjeseca = True Then
                     TempData(0) = .DatProvjere
                     TempData(1) = .Provjeritelj
-                    Date.TryParse(.DatProvjere, d)
+                    Date.TryParse(.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                     dat = d.ToOADate + 90
                     TempData(2) = Date.FromOADate(dat)
                     TempData(3) = .Napomena
@@ -1246,7 +1246,7 @@ Public Class clsRALLETIA
                             If prov.PetGodina = True Then
                                 TempData(4) = prov.DatProvjere
                                 Dim d As DateTime
-                                Date.TryParse(prov.DatProvjere, d)
+                                Date.TryParse(prov.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                                 ' The check date plus 1825 days, with the same leap-day drift and
                                 ' the same unparsed-date behaviour as in VAEKbData.
                                 Dim dat As Double = d.ToOADate + 1825
@@ -1278,7 +1278,7 @@ Public Class clsRALLETIA
                 If actProvjera IsNot Nothing Then
                     If actProvjera.PetGodina = True Then
                         TempData(4) = actProvjera.DatProvjere
-                        Date.TryParse(actProvjera.DatProvjere, d)
+                        Date.TryParse(actProvjera.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                         ' Same 1825-day rule as VAKPData, applied to the single check passed in.
                         dat = d.ToOADate + 1825
                         TempData(5) = Date.FromOADate(dat)
@@ -1448,11 +1448,17 @@ Public Class clsRALLETIA
         End If
         Return TempData
     End Function
-    Public Function PRbData(ByVal actRadiliste As clsPriRadiliste) As String()
+    Public Function PRbData(ByVal actRadnik As clsRadnik) As String()
+        ' One authorised person (Ovlastenici) in the OPR-b / OPR-b-1 section, in the same order as
+        ' Rukovoditelj in PRaData.
         On Error Resume Next
-        Dim TempData(0) As String
-        If actRadiliste IsNot Nothing Then
-            With actRadiliste
+        Dim TempData(3) As String
+        If actRadnik IsNot Nothing Then
+            With actRadnik
+                TempData(0) = .Ime & " " & .Prezime
+                TempData(1) = .DatRodjenja
+                TempData(2) = .NazRadMjesta
+                TempData(3) = .StrSprema
             End With
         End If
         Return TempData
@@ -1797,7 +1803,7 @@ Public Class clsRALLETIA
                 End If
 
                 If .chkbOpaOdSteZracenja = True Then
-                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovandajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(0) = "Opasnosti od štetnih zračenja" Then TempData(3) = "Opasnosti od štetnih zračenja"
+                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(0) = "Opasnosti od štetnih zračenja" Then TempData(3) = "Opasnosti od štetnih zračenja"
                     If Not TempData(4) = "Opasnosti od električne struje" And Not TempData(4) = "Opasnosti od prašine te para i plinova" And Not TempData(4) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(4) = "Opasnosti od buke i/ili vibracija" And Not TempData(4) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(4) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(0) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od štetnih zračenja" Then TempData(4) = "Opasnosti od štetnih zračenja"
                     If Not TempData(5) = "Opasnosti od prašine te para i plinova" And Not TempData(5) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(5) = "Opasnosti od buke i/ili vibracija" And Not TempData(5) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(5) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(0) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(4) = "Opasnosti od štetnih zračenja" Then TempData(5) = "Opasnosti od štetnih zračenja"
                     If Not TempData(6) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(6) = "Opasnosti od buke i/ili vibracija" And Not TempData(6) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(6) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(0) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(4) = "Opasnosti od štetnih zračenja" And Not TempData(5) = "Opasnosti od štetnih zračenja" Then TempData(6) = "Opasnosti od štetnih zračenja"
@@ -1808,7 +1814,7 @@ Public Class clsRALLETIA
                 End If
 
                 If .chkbOpaOdPozIEksplozije = True Then
-                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovandajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(0) = "Opasnosti od požara i eksplozije" Then TempData(3) = "Opasnosti od požara i eksplozije"
+                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(0) = "Opasnosti od požara i eksplozije" Then TempData(3) = "Opasnosti od požara i eksplozije"
                     If Not TempData(4) = "Opasnosti od električne struje" And Not TempData(4) = "Opasnosti od prašine te para i plinova" And Not TempData(4) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(4) = "Opasnosti od buke i/ili vibracija" And Not TempData(4) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(4) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(4) = "Opasnosti od štetnih zračenja" And _
                         Not TempData(0) = "Opasnosti od požara i eksplozije" And Not TempData(3) = "Opasnosti od požara i eksplozije" Then TempData(4) = "Opasnosti od požara i eksplozije"
                     If Not TempData(5) = "Opasnosti od prašine te para i plinova" And Not TempData(5) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(5) = "Opasnosti od buke i/ili vibracija" And Not TempData(5) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(5) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(5) = "Opasnosti od štetnih zračenja" And Not TempData(0) = "Opasnosti od požara i eksplozije" And Not TempData(3) = "Opasnosti od požara i eksplozije" And Not TempData(4) = "Opasnosti od požara i eksplozije" Then TempData(5) = "Opasnosti od požara i eksplozije"
@@ -1822,7 +1828,7 @@ Public Class clsRALLETIA
                 End If
 
                 If .chkbBioOpaRizZaraze = True Then
-                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovandajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od požara i eksplozije" And Not TempData(0) = "Biološke opasnosti - rizici zaraze" Then TempData(3) = "Biološke opasnosti - rizici zaraze"
+                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od požara i eksplozije" And Not TempData(0) = "Biološke opasnosti - rizici zaraze" Then TempData(3) = "Biološke opasnosti - rizici zaraze"
                     If Not TempData(4) = "Opasnosti od električne struje" And Not TempData(4) = "Opasnosti od prašine te para i plinova" And Not TempData(4) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(4) = "Opasnosti od buke i/ili vibracija" And Not TempData(4) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(4) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(4) = "Opasnosti od štetnih zračenja" And Not TempData(4) = "Opasnosti od požara i eksplozije" And Not TempData(0) = "Biološke opasnosti - rizici zaraze" And Not TempData(3) = "Biološke opasnosti - rizici zaraze" Then TempData(4) = "Biološke opasnosti - rizici zaraze"
                     If Not TempData(5) = "Opasnosti od prašine te para i plinova" And Not TempData(5) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(5) = "Opasnosti od buke i/ili vibracija" And Not TempData(5) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(5) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(5) = "Opasnosti od štetnih zračenja" And Not TempData(5) = "Opasnosti od požara i eksplozije" And Not TempData(0) = "Biološke opasnosti - rizici zaraze" And Not TempData(3) = "Biološke opasnosti - rizici zaraze" And Not TempData(4) = "Biološke opasnosti - rizici zaraze" Then TempData(5) = "Biološke opasnosti - rizici zaraze"
                     If Not TempData(6) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(6) = "Opasnosti od buke i/ili vibracija" And Not TempData(6) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(6) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(6) = "Opasnosti od štetnih zračenja" And Not TempData(6) = "Opasnosti od požara i eksplozije" And Not TempData(0) = "Biološke opasnosti - rizici zaraze" And Not TempData(3) = "Biološke opasnosti - rizici zaraze" And Not TempData(4) = "Biološke opasnosti - rizici zaraze" And Not TempData(5) = "Biološke opasnosti - rizici zaraze" Then TempData(6) = "Biološke opasnosti - rizici zaraze"
@@ -1838,7 +1844,7 @@ Public Class clsRALLETIA
                 ' This is the last block. Its highest slot, 13, is the upper bound of TempData, so
                 ' another box would need a larger array and one more check in every block.
                 If .chkbTezTjeRadIRadUNefPolTijela = True Then
-                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovandajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od požara i eksplozije" And Not TempData(3) = "Biološke opasnosti - rizici zaraze" And Not TempData(0) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" Then TempData(3) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela"
+                    If Not TempData(3) = "Mehaničke opasnosti pri transportu i od pada" And Not TempData(3) = "Opasnosti od električne struje" And Not TempData(3) = "Opasnosti od prašine te para i plinova" And Not TempData(3) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(3) = "Opasnosti od buke i/ili vibracija" And Not TempData(3) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(3) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(3) = "Opasnosti od štetnih zračenja" And Not TempData(3) = "Opasnosti od požara i eksplozije" And Not TempData(3) = "Biološke opasnosti - rizici zaraze" And Not TempData(0) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" Then TempData(3) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela"
                     If Not TempData(4) = "Opasnosti od električne struje" And Not TempData(4) = "Opasnosti od prašine te para i plinova" And Not TempData(4) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(4) = "Opasnosti od buke i/ili vibracija" And Not TempData(4) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(4) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(4) = "Opasnosti od štetnih zračenja" And Not TempData(4) = "Opasnosti od požara i eksplozije" And Not TempData(4) = "Biološke opasnosti - rizici zaraze" And _
                         Not TempData(0) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" And Not TempData(3) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" Then TempData(4) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela"
                     If Not TempData(5) = "Opasnosti od prašine te para i plinova" And Not TempData(5) = "Opasnosti pri rukovanju opasnim radnim tvarima" And Not TempData(5) = "Opasnosti od buke i/ili vibracija" And Not TempData(5) = "Opasnosti od neodgovorajućih mikroklimatskih uvjeta" And Not TempData(5) = "Opasnosti od neprilagođene rasvjete, bliještanja i odsjaja" And Not TempData(5) = "Opasnosti od štetnih zračenja" And Not TempData(5) = "Opasnosti od požara i eksplozije" And Not TempData(5) = "Biološke opasnosti - rizici zaraze" And Not TempData(0) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" And Not TempData(3) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" And Not TempData(4) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela" Then TempData(5) = "Težak tjelesni rad i rad u nefiziološkom položaju tijela"
@@ -2124,7 +2130,7 @@ Public Class clsRALLETIA
                         For Each prov In .Provjere
                             If prov.TriMjeseca = True Then
                                 Dim d As DateTime
-                                Date.TryParse(prov.DatProvjere, d)
+                                Date.TryParse(prov.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                                 ' Val("3") * 30 is 90 days, the same interval as VAEKdData. Each
                                 ' TriMjeseca check in the loop overwrites slot 2, so the last such
                                 ' check in Provjere order decides. With no such check, slot 2
@@ -2152,7 +2158,7 @@ Public Class clsRALLETIA
                         For Each prov In .Provjere
                             If prov.DvaMjeseci = True Then
                                 Dim d As DateTime
-                                Date.TryParse(prov.DatProvjere, d)
+                                Date.TryParse(prov.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                                 ' Val("1") * 365 is 365 days, the same interval as VAEKcData. The
                                 ' last DvaMjeseci check in Provjere order decides slot 2.
                                 Dim dat As Double = d.ToOADate + (Val("1") * 365)
@@ -2178,7 +2184,7 @@ Public Class clsRALLETIA
                         For Each prov In .Provjere
                             If prov.PetGodina = True Then
                                 Dim d As DateTime
-                                Date.TryParse(prov.DatProvjere, d)
+                                Date.TryParse(prov.DatProvjere, New Globalization.CultureInfo("hr-HR"), Globalization.DateTimeStyles.None, d)
                                 ' Val("5") * 365 is 1825 days, the same interval as VAEKbData. The
                                 ' last PetGodina check in Provjere order decides slot 2.
                                 Dim dat As Double = d.ToOADate + (Val("5") * 365)

@@ -61,13 +61,13 @@ Partial Module modRALLETIA
                 mswApp.Run("FormDocument", ReportTemplatesPath, "OPR-b-1.dot", False)
             End If
 
+            'Put data in document ...
+            FillReportData(actProject.PRbData(actRadnik))
+
         Next
 
         'Create new document form template ...
         mswApp.Run("FormDocument", ReportTemplatesPath, "OPR-c.dot", False)
-
-        'Put data in document ...
-        FillReportData(actProject.PRbData(actRadiliste))
 
         'Delete not used bookmarks ...
         mswApp.Run("DelParagraphs", "DelParagraph")

@@ -92,6 +92,7 @@ ErrorHandler:
         For Each actPovredjeni In actProject.OzljBolPoremecaji
             If sbExtract(actPovredjeni.Datum1, ".", 2, False) = GIGodina Then
                 If actPovredjeni.Muski Then CountMuskarci = CountMuskarci + 1 Else CountZeny = CountZeny + 1
+                If Val(actPovredjeni.KolJeOsoPogNaMjeRadaOdnUmrNaPutuDoZdrUstanove) > 0 Then CountSmrtni = CountSmrtni + 1
                 ' pos restarts for every worker, so the same lookup entry always lands in the same
                 ' counter. The five lists together must hold no more than 164 entries.
                 pos = -1
