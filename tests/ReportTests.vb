@@ -61,4 +61,94 @@ Public Class ReportTests
         Assert.DoesNotContain(doc, Function(l) l.Contains("???"))
     End Sub
 
+    <Fact>
+    Public Sub EK2ForAWorker()
+        Prepare("EK2-a")
+        Dim ana As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .Spol = "Ž"}
+        ana.ZdrSposobnosti = New clsZdrSposobnosti
+        ana.ZdrSposobnosti.Add(New clsZdrSposobnost With {.BrojIDatSvjOZdrSpoRadnika = "12/2024", .UpiPodRadnik = New clsRadnik With {.Ime = "Ivo", .Prezime = "Kos"}})
+        ana.ZdrSposobnosti.Add(New clsZdrSposobnost With {.BrojIDatSvjOZdrSpoRadnika = "13/2024"})
+
+        modRALLETIA.CreateEK2(ana, True)
+
+        Dim doc = Report("EK2-a")
+        Assert.Equal({"Horvat Ana"}, At(doc, "Prezime Ime"))
+        Assert.Equal({"Ž"}, At(doc, "Spol"))
+        Assert.Equal({"12/2024", "13/2024"}, At(doc, "BrojIDatSvjOZdrSpoRadnika"))
+        Assert.Equal("Ivo Kos", At(doc, "UpiPodRadnik Ime Prezime")(0))
+    End Sub
+
+    ''' <summary>
+    ''' Printing every injury record from the EK-3 button: a record with no name is skipped, and
+    ''' the next one must still open the document rather than add to none.
+    ''' </summary>
+    <Fact>
+    Public Sub EK3ForEveryRecordSkipsOneWithoutName()
+        Prepare("EK3")
+        modRALLETIA.actProject.OzljBolPoremecaji.Add(New clsOzljBolPoremecaj With {.PreIIme = ""})
+        modRALLETIA.actProject.OzljBolPoremecaji.Add(New clsOzljBolPoremecaj With {.PreIIme = "Ana Horvat", .Muski = False, .PreIAdresa = "Ilica 1"})
+        modRALLETIA.actProject.OzljBolPoremecaji.Add(New clsOzljBolPoremecaj With {.PreIIme = "Ivan Babić", .Muski = True, .Da1 = True, .DaNe1 = "uz mjere"})
+        ' A form printed earlier in the session leaves its Word open.
+        modRALLETIA.CreateOZS(New clsRadnik)
+        Using f As New MainForm
+            Invoke(f, "tsmiEK3A_Click", f.tsmiEK3B, EventArgs.Empty)
+            Click(f, "stbbEK3_ButtonClick")
+        End Using
+
+        Dim doc = Report("EK3")
+        Assert.Equal({"Ana Horvat", "Ivan Babić"}, At(doc, "PreIIme"))
+        Assert.Equal({"ženski", "muški"}, At(doc, "Muski"))
+        Assert.Equal({"Ilica 1", ""}, At(doc, "PreIAdresa"))
+        Assert.Equal("DA uz mjere", At(doc, "DaNe1")(1))
+    End Sub
+
+    <Fact>
+    Public Sub EK4ForAMachine()
+        Prepare("EK4-a")
+        Dim stroj As New clsStrojIUreSPovOpasnostima With {.StvEviBroj = "3", .NazStrUredaja1 = "Dizalica", .TvoBroj1 = "T-100"}
+        stroj.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
+        stroj.PodOIspitivanju.Add(New clsStrIUreSPovOpaIspitivanje With {.Opis1 = "Prvo ispitivanje", .Da1 = True, .DatPonIspitivanja1 = "01.02.2025"})
+        stroj.PodOIspitivanju.Add(New clsStrIUreSPovOpaIspitivanje With {.Opis1 = "Drugo ispitivanje"})
+
+        modRALLETIA.CreateEK4(stroj, True)
+
+        Dim doc = Report("EK4-a")
+        Assert.Equal({"Dizalica"}, At(doc, "NazStrUredaja1"))
+        Assert.Equal({"T-100"}, At(doc, "TvoBroj1"))
+        Assert.Equal({"Prvo ispitivanje", "Drugo ispitivanje"}, At(doc, "Opis1"))
+        Assert.Equal({"DA", "NE"}, At(doc, "Da1"))
+        Assert.Equal({"01.02.2025", ""}, At(doc, "DatPonIspitivanja1"))
+    End Sub
+
+    <Fact>
+    Public Sub EK5ForAWorkEnvironment()
+        Prepare("EK5")
+        Dim okolis As New clsRadOkolis With {.NazRadProIliRadProstora = "Radionica", .Adresa = "Ilica 5"}
+        okolis.PodOIspitivanju.Add(New clsOkolisIspitivanje With {.Opis1 = "Buka u radionici", .chkbBuka = True, .NazIBrojIsprave = "Isprava 1"})
+        okolis.PodOIspitivanju.Add(New clsOkolisIspitivanje With {.Opis1 = "Rasvjeta", .Osvijetljenost = "300 lx", .NazIBrojIsprave = "Isprava 2"})
+
+        modRALLETIA.CreateEK5(okolis, True)
+
+        Dim doc = Report("EK5")
+        Assert.Equal({"Radionica"}, At(doc, "NazRadProIliRadProstora"))
+        Assert.Equal({"+", ""}, At(doc, "Buka"))
+        Assert.Equal({"", "300 lx"}, At(doc, "Osvijetljenost"))
+        Assert.Equal({"Isprava 1", "Isprava 2"}, At(doc, "NazIBrojIsprave"))
+    End Sub
+
+    <Fact>
+    Public Sub ProtectiveEquipmentCard()
+        Prepare("OZS-a")
+        Dim ana As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"}
+        ana.PodOsoZasSredstva.Add(New clsOsoZasSredstvo With {.EviBroj = 0, .Naziv = "Kaciga"})
+        ana.PodOsoZasSredstva.Add(New clsOsoZasSredstvo With {.EviBroj = 1, .Naziv = "Rukavice"})
+
+        modRALLETIA.CreateOZS(ana)
+
+        Dim doc = Report("OZS-a")
+        Assert.Equal({"Horvat Ana"}, At(doc, "Prezime Ime"))
+        Assert.Equal({"Kaciga", "Rukavice"}, At(doc, "Naziv"))
+        Assert.Equal({"1", "2"}, At(doc, "EviBroj"))
+    End Sub
+
 End Class
