@@ -151,4 +151,112 @@ Public Class ReportTests
         Assert.Equal({"1", "2"}, At(doc, "EviBroj"))
     End Sub
 
+    <Fact>
+    Public Sub TrainingRecordsOfAllWorkersAndOfOne()
+        Prepare("OR")
+        Dim ana As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .NazIspNaOsnKojeJeVidDaJeRadOsposobljen1 = "Uvjerenje 1", .BrojIsprave1 = "B-1"}
+        Dim ivan As New clsRadnik With {.Ime = "Ivan", .Prezime = "Babić", .NazIspNaOsnKojeJeVidDaJeRadOsposobljen1 = "Uvjerenje 2", .NazIspNaOsnKojeJeVidDaJeRadOsposobljen3 = "Ispit 3", .Neposredni = True}
+        modRALLETIA.actProject.Radnici.Add(ana)
+        modRALLETIA.actProject.Radnici.Add(ivan)
+
+        modRALLETIA.CreateOR()
+
+        Dim doc = Report("OR")
+        Assert.Equal({"Uvjerenje 1", "Uvjerenje 2"}, At(doc, "NazIspNaOsnKojeJeVidDaJeRadOsposobljen1"))
+        Assert.Equal({"B-1", ""}, At(doc, "BrojIsprave1"))
+        Assert.Equal({"Ispit 3"}, At(doc, "NazIspNaOsnKojeJeVidDaJeRadOsposobljen3"))
+        Assert.Equal({"neposredni"}, At(doc, "Neposredni"))
+        Assert.Equal({"Horvat Ana", "Babić Ivan", "Babić Ivan"}, At(doc, "Prezime Ime"))
+
+        modRALLETIA.CreateOR_b(ana)
+
+        doc = Report("OR")
+        Assert.Equal({"Horvat Ana"}, At(doc, "Prezime Ime").Distinct().ToArray())
+        Assert.Equal("Uvjerenje 1", At(doc, "NazIspNaOsnKojeJeVidDaJeRadOsposobljen1")(0))
+    End Sub
+
+    ''' <summary>
+    ''' The yearly injury report from its dialog: the year's records are counted by sex, by death
+    ''' and against the common database's code lists; another year's record is not.
+    ''' </summary>
+    <Fact>
+    Public Sub YearlyInjuryReport()
+        Prepare("GIO")
+        modRALLETIA.actDataBase.PrirodaOzljede.Add(New clsOzljeda With {.OzljedaID = "01"})
+        modRALLETIA.actDataBase.PrirodaOzljede.Add(New clsOzljeda With {.OzljedaID = "02"})
+        modRALLETIA.actDataBase.DioTijelaOzljede.Add(New clsOzljeda With {.OzljedaID = "10"})
+        With modRALLETIA.actProject.OzljBolPoremecaji
+            .Add(New clsOzljBolPoremecaj With {.PreIIme = "Ana Horvat", .Datum1 = "15.03.2024", .PriOzljede = "02*Prijelom", .OzlDioTijela = "10*Ruka"})
+            .Add(New clsOzljBolPoremecaj With {.PreIIme = "Ivan Babić", .Muski = True, .Datum1 = "02.07.2024", .PriOzljede = "02*Prijelom", .KolJeOsoPogNaMjeRadaOdnUmrNaPutuDoZdrUstanove = "1"})
+            .Add(New clsOzljBolPoremecaj With {.PreIIme = "Marko Marić", .Muski = True, .Datum1 = "02.07.2023", .PriOzljede = "01*Opeklina"})
+        End With
+        Using f As New frmGIOdabir
+            f.txtGodina.Text = "2024"
+            Click(f, "butDodaj_Click")
+        End Using
+
+        Dim doc = Report("GIO")
+        Assert.Equal({"2024."}, At(doc, "Godina"))
+        Assert.Equal({"2"}, At(doc, "Broj ozljeda u godini"))
+        Assert.Equal({"1"}, At(doc, "Muškarci"))
+        Assert.Equal({"1"}, At(doc, "Žene"))
+        Assert.Equal({"1"}, At(doc, "Smrtno stradali"))
+        Assert.Equal({""}, At(doc, "Brojač 0"))
+        Assert.Equal({"2"}, At(doc, "Brojač 1"))
+        Assert.Equal({"1"}, At(doc, "Brojač 2"))
+    End Sub
+
+    <Fact>
+    Public Sub OtherMachinesRegisterAndOneMachine()
+        Prepare("SU-a")
+        Dim dizalica As New clsOstStrIUredaj With {.NazStrUredaja2 = "Dizalica", .PodOIspitivanju = New clsOstStrIUreIspitivanja}
+        dizalica.PodOIspitivanju.Add(New clsOstStrIUreIspitivanje With {.NazOrgKojaJeObaIspitivanje2 = "Zavod A", .Da2 = True})
+        dizalica.PodOIspitivanju.Add(New clsOstStrIUreIspitivanje With {.NazOrgKojaJeObaIspitivanje2 = "Zavod B"})
+        modRALLETIA.actProject.OstStrIUredaji.Add(dizalica)
+        modRALLETIA.actProject.OstStrIUredaji.Add(New clsOstStrIUredaj With {.NazStrUredaja2 = "Preša"})
+
+        modRALLETIA.CreateSU(modRALLETIA.actProject.OstStrIUredaji)
+
+        Dim doc = Report("SU-a")
+        Assert.Equal({"1.", "2."}, At(doc, "ID"))
+        Assert.Equal({"Dizalica", "Preša"}, At(doc, "NazStrUredaja2"))
+        Assert.Equal({"Zavod B", ""}, At(doc, "NazOrgKojaJeObaIspitivanje2"))
+
+        modRALLETIA.CreateSUA(dizalica)
+
+        doc = Report("SU-a")
+        Assert.Equal({"Dizalica", "Dizalica"}, At(doc, "NazStrUredaja2"))
+        Assert.Equal({"Zavod A", "Zavod B"}, At(doc, "NazOrgKojaJeObaIspitivanje2"))
+        Assert.Equal({"DA", "NE"}, At(doc, "Da2"))
+    End Sub
+
+    <Fact>
+    Public Sub InstallationsRegisterAndOneInstallation()
+        Prepare("IN")
+        Dim razvodna As New clsEleInstalacija With {.ObjProstor = "Hala 1"}
+        razvodna.Ispitivanja.Add(New clsIspitivanje With {.DatObaIspitivanja = "01.02.2023"})
+        razvodna.Ispitivanja.Add(New clsIspitivanje With {.DatObaIspitivanja = "01.02.2024", .EleInstalacija = New strEleInstalacija With {.DirDodir = True, .OtpIzolacije = True}})
+        modRALLETIA.actProject.EleInstalacije.Add(razvodna)
+        modRALLETIA.actProject.EleInstalacije.Add(New clsEleInstalacija With {.ObjProstor = "Ured"})
+        Dim gromobran As New clsGroInstalacija With {.ObjProstor = "Krov", .Ispitivanja = New clsIspitivanja}
+        gromobran.Ispitivanja.Add(New clsIspitivanje With {.NazOrgKojaJeObaIspitivanje = "Zavod A"})
+        modRALLETIA.actProject.GroInstalacije.Add(gromobran)
+
+        modRALLETIA.CreateIN()
+
+        Dim doc = Report("IN")
+        Assert.Equal({"Hala 1", "Ured", "Krov"}, At(doc, "ObjProstor"))
+        Assert.Equal({"01.02.2024", ""}, At(doc, "DatObaIspitivanja").Take(2).ToArray())
+        Assert.Equal("direktan dodir, otpor izolacije", At(doc, "Vrste ispitivanja")(0))
+        Assert.Equal({"Zavod A"}, At(doc, "NazOrgKojaJeObaIspitivanje").Skip(2).ToArray())
+
+        modRALLETIA.actInput = "//Instalacije/EleInstalacija"
+        modRALLETIA.iSelEleInsItem = 0
+        modRALLETIA.CreateINA()
+
+        doc = Report("IN")
+        Assert.Equal({"Hala 1", "Hala 1"}, At(doc, "ObjProstor"))
+        Assert.Equal({"01.02.2023", "01.02.2024"}, At(doc, "DatObaIspitivanja"))
+    End Sub
+
 End Class
