@@ -259,4 +259,82 @@ Public Class ReportTests
         Assert.Equal({"01.02.2023", "01.02.2024"}, At(doc, "DatObaIspitivanja"))
     End Sub
 
+    <Fact>
+    Public Sub ExtinguisherBooklet()
+        Prepare("VAEK-a")
+        Dim aparat As New clsVatAparat With {.Oznaka = "S-9", .Tip = "prah"}
+        aparat.Provjere.Add(New clsProvjera With {.TriMjeseca = False, .PetGodina = True, .DatProvjere = "15.03.2020", .Provjeritelj = "Ivo Kos"})
+        aparat.Provjere.Add(New clsProvjera With {.DatProvjere = "10.01.2024", .Provjeritelj = "Ana Horvat"})
+        aparat.Provjere.Add(New clsProvjera With {.DatProvjere = "10.04.2024", .Provjeritelj = "Ana Horvat"})
+        modRALLETIA.actProject.VatAparati.Add(aparat)
+        modRALLETIA.iSelVatApaItem = 0
+
+        modRALLETIA.CreateVAEK()
+
+        Dim doc = Report("VAEK-a")
+        Assert.Equal({"S-9"}, At(doc, "Oznaka"))
+        Assert.Equal({"15.03.2020", "10.01.2024", "10.04.2024"}, At(doc, "DatProvjere"))
+        Assert.Equal({"Ivo Kos", "Ana Horvat", "Ana Horvat"}, At(doc, "Provjeritelj"))
+        ' Five years of 365 days after a date read as dd.MM.yyyy, then 90 days.
+        Assert.Equal({"14.03.2025", "09.04.2024", "09.07.2024"}, At(doc, "sljedeći datum").Select(Function(d) CDate(d).ToString("dd.MM.yyyy")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ExtinguisherRegisters()
+        Prepare("VA1-a")
+        Dim s9 As New clsVatAparat With {.Oznaka = "S-9"}
+        s9.Provjere.Add(New clsProvjera With {.DatProvjere = "10.01.2024", .Zahvati = "punjenje"})
+        s9.Provjere.Add(New clsProvjera With {.TriMjeseca = False, .DvaMjeseci = True, .DatProvjere = "10.02.2024", .Napomena = "bez primjedbi"})
+        s9.Provjere.Add(New clsProvjera With {.TriMjeseca = False, .PetGodina = True, .DatProvjere = "15.03.2020"})
+        modRALLETIA.actProject.VatAparati.Add(s9)
+        modRALLETIA.actProject.VatAparati.Add(New clsVatAparat With {.Oznaka = "CO2-4"})
+        modRALLETIA.iSelVatApaItem = 0
+        Dialogs.Answer("text:20.05.2024, Marko Marić", "text:21.05.2024, Marko Marić", "text:22.05.2024, Marko Marić")
+
+        modRALLETIA.CreateVARP()
+        Dim doc = File.ReadAllLines(Written("VA1-a"))
+        Assert.Equal({"S-9", "CO2-4"}, At(doc, "Oznaka"))
+        Assert.Equal({"punjenje", ""}, At(doc, "Zahvati"))
+        Assert.Equal({"20.05.2024"}, At(doc, "Datum ispisa"))
+        Assert.Equal({"Marko Marić"}, At(doc, "Voditelj upisnika").Select(Function(v) v.Trim()).ToArray())
+
+        File.Delete(Written("VA2-a"))
+        modRALLETIA.CreateVAPPa()
+        doc = File.ReadAllLines(Written("VA2-a"))
+        Assert.Equal({"S-9"}, At(doc, "Oznaka"))
+        Assert.Equal({"bez primjedbi"}, At(doc, "Napomena"))
+        Assert.Equal({"21.05.2024"}, At(doc, "Datum ispisa"))
+
+        File.Delete(Written("VA3-a"))
+        modRALLETIA.CreateVAKP()
+        doc = File.ReadAllLines(Written("VA3-a"))
+        Assert.Equal({"15.03.2020", ""}, At(doc, "DatProvjere"))
+        Assert.Equal("14.03.2025", CDate(At(doc, "sljedeći datum")(0)).ToString("dd.MM.yyyy"))
+        Assert.Equal({"22.05.2024"}, At(doc, "Datum ispisa"))
+        Assert.Equal(3, Dialogs.Seen.Count)
+    End Sub
+
+    <Fact>
+    Public Sub HazardousSubstancesAndProcessEvents()
+        Prepare("OT-a")
+        modRALLETIA.actProject.OpaTvari.Add(New clsOpaTvar With {.TrgNazKemTvari = "Aceton", .MDK = "500", .cmbMDK = "ppm"})
+        modRALLETIA.actProject.OpaTvari.Add(New clsOpaTvar With {.TrgNazKemTvari = "Klor", .cmbMDK = "Odaberi mj.jed."})
+
+        modRALLETIA.CreateOT(modRALLETIA.actProject.OpaTvari)
+
+        Dim doc = Report("OT-a")
+        Assert.Equal({"1.", "2."}, At(doc, "ID"))
+        Assert.Equal({"Aceton", "Klor"}, At(doc, "TrgNazKemTvari"))
+        Assert.Equal({"ppm", ""}, At(doc, "cmbMDK"))
+
+        modRALLETIA.actProject.OzljBolPoremecaji.Add(New clsOzljBolPoremecaj With {.DatPorUTehProcesu = "01.02.2024", .OpisDogadaja = "Izlijevanje"})
+        modRALLETIA.actProject.OzljBolPoremecaji.Add(New clsOzljBolPoremecaj With {.DatPorUTehProcesu = "03.04.2024", .Uzrok = "Kvar ventila"})
+
+        modRALLETIA.CreateTP(modRALLETIA.actProject.OzljBolPoremecaji)
+
+        doc = Report("TP-a")
+        Assert.Equal({"01.02.2024", "03.04.2024"}, At(doc, "DatPorUTehProcesu"))
+        Assert.Equal({"", "Kvar ventila"}, At(doc, "Uzrok"))
+    End Sub
+
 End Class
