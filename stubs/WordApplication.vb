@@ -4,7 +4,8 @@
 ' macros that the real Word templates hold (FormDocument, FillData, DelParagraphs,
 ' FinalizeReplacement) over the plain-text templates in Predlosci: a "???" marker is a slot, a line
 ' holding the DelParagraphs tag is deleted. FinalizeReplacement writes the finished document as
-' UTF-8 text to <temp>/Word/<first template>.txt (overwritten each time) and prints its path.
+' UTF-8 text to <temp>/Word/<first template>.txt (overwritten each time) and prints its path;
+' with no document open (an empty register) the closing macros write nothing.
 <ProgId("Word.Application")>
 Public Class WordApplication
 
@@ -57,6 +58,7 @@ Public Class WordApplication
                 doc = New Text.StringBuilder(String.Join(vbLf, lines))
                 cursor = Math.Min(cursor, doc.Length)
             Case "FinalizeReplacement"
+                If docName Is Nothing Then Return Nothing
                 doc.Replace("???", "")
                 Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "Word")
                 IO.Directory.CreateDirectory(folder)

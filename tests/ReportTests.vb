@@ -268,15 +268,22 @@ Public Class ReportTests
         aparat.Provjere.Add(New clsProvjera With {.DatProvjere = "10.04.2024", .Provjeritelj = "Ana Horvat"})
         modRALLETIA.actProject.VatAparati.Add(aparat)
         modRALLETIA.iSelVatApaItem = 0
-
-        modRALLETIA.CreateVAEK()
+        ' The program's dates are dd.MM.yyyy whatever the culture it runs in.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            modRALLETIA.CreateVAEK()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
 
         Dim doc = Report("VAEK-a")
         Assert.Equal({"S-9"}, At(doc, "Oznaka"))
         Assert.Equal({"15.03.2020", "10.01.2024", "10.04.2024"}, At(doc, "DatProvjere"))
         Assert.Equal({"Ivo Kos", "Ana Horvat", "Ana Horvat"}, At(doc, "Provjeritelj"))
         ' Five years of 365 days after a date read as dd.MM.yyyy, then 90 days.
-        Assert.Equal({"14.03.2025", "09.04.2024", "09.07.2024"}, At(doc, "sljedeći datum").Select(Function(d) CDate(d).ToString("dd.MM.yyyy")).ToArray())
+        Dim us = New Globalization.CultureInfo("en-US")
+        Assert.Equal({"14.03.2025", "09.04.2024", "09.07.2024"}, At(doc, "sljedeći datum").Select(Function(d) Date.Parse(d, us).ToString("dd.MM.yyyy")).ToArray())
     End Sub
 
     <Fact>
@@ -335,6 +342,130 @@ Public Class ReportTests
         doc = Report("TP-a")
         Assert.Equal({"01.02.2024", "03.04.2024"}, At(doc, "DatPorUTehProcesu"))
         Assert.Equal({"", "Kvar ventila"}, At(doc, "Uzrok"))
+    End Sub
+
+    <Fact>
+    Public Sub InjuryEventReport()
+        Prepare("OIR-a")
+        Dim dogadaj As New clsDogSmrtOzljeda With {.MjeDogadaja = "Gradilište Jarun", .DatDogadaja = "05.06.2024", .Opis = "Pad sa skele", .Izvjestitelj = "Ivo Kos"}
+        dogadaj.OzljRadnici.Add(New clsOzljRadnik With {.ImeIPrezime = "Ana Horvat", .MjeDatRodjenja = "Split, 01.01.1990", .PriOzljede = "02*Prijelom"})
+        dogadaj.OzljRadnici.Add(New clsOzljRadnik With {.ImeIPrezime = "Ivan Babić", .MjeBorNakOzljede = "KB Dubrava"})
+        dogadaj.PogRadnici.Add(New clsPogRadnik With {.ImeIPrezime = "Marko Marić"})
+
+        modRALLETIA.CreateDO(dogadaj)
+
+        Dim doc = Report("OIR-a")
+        Assert.Equal({"Gradilište Jarun"}, At(doc, "MjeDogadaja"))
+        Assert.Equal({"Ana Horvat", "Ivan Babić", "Marko Marić"}, At(doc, "ImeIPrezime MjeDatRodjenja").Select(Function(v) v.Trim()).ToArray())
+        Assert.Equal({"02", "", ""}, At(doc, "PriOzljede"))
+        Assert.Equal({"", "KB Dubrava", ""}, At(doc, "MjeBorNakOzljede"))
+        Assert.Equal({"Pad sa skele"}, At(doc, "Opis"))
+        Assert.Equal({"Ivo Kos"}, At(doc, "Izvjestitelj"))
+    End Sub
+
+    ''' <summary>The worksite notice prints each authorised person in a section of his own.</summary>
+    <Fact>
+    Public Sub WorksiteNoticeWithItsAuthorisedPersons()
+        Prepare("OPR-a")
+        Dim radiliste As New clsPriRadiliste With {.PunaAdresa = "Jarun bb, Zagreb", .VrsRadova = "Zidanje"}
+        radiliste.Rukovoditelj = New clsRadnik With {.Ime = "Ivo", .Prezime = "Kos"}
+        radiliste.Ovlastenici.Add(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .NazRadMjesta = "Poslovođa"})
+        radiliste.Ovlastenici.Add(New clsRadnik With {.Ime = "Ivan", .Prezime = "Babić", .StrSprema = "VSS"})
+
+        modRALLETIA.CreatePR(radiliste)
+
+        Dim doc = Report("OPR-a")
+        Assert.Equal({"Jarun bb, Zagreb"}, At(doc, "PunaAdresa"))
+        Assert.Equal({"Ivo Kos"}, At(doc, "Rukovoditelj Ime Prezime"))
+        Assert.Equal({"Ana Horvat", "Ivan Babić"}, At(doc, "Ime Prezime"))
+        Assert.Equal({"Poslovođa", ""}, At(doc, "NazRadMjesta"))
+        Assert.Equal({"", "VSS"}, At(doc, "StrSprema"))
+    End Sub
+
+    <Fact>
+    Public Sub RA1InBothLayouts()
+        Prepare("RA1")
+        modRALLETIA.actProject.OIBTvrtke = "12345678901"
+        Dim uputnica As New clsUpuRA1 With {.Broj = "17", .PreIIme = "Ana Horvat", .JMBG = "0101990330001", .DatIMjeRodenja = "01.01.1990, Split", .Prethodni = True}
+
+        modRALLETIA.CreateRA1(uputnica)
+
+        Dim doc = Report("RA1")
+        Assert.Equal({"12345678901"}, At(doc, "OIBTvrtke"))
+        Assert.Equal({"Ana Horvat"}, At(doc, "PreIIme"))
+        Assert.Equal({"X"}, At(doc, "Prethodni"))
+        Assert.Equal({" "}, At(doc, "Periodski"))
+
+        File.Delete(Written("RA1-a_2"))
+        modRALLETIA.CreateRA1_2(uputnica)
+
+        doc = Report("RA1-a_2")
+        Assert.Equal({"17"}, At(doc, "Broj"))
+        Assert.Equal({"0101990330001"}, At(doc, "JMBG"))
+        Assert.Equal({"01.01.1990, Split"}, At(doc, "DatIMjeRodenja"))
+    End Sub
+
+    ''' <summary>
+    ''' The training-check record lists every ticked hazard: the micro-climate one is not
+    ''' overwritten by a hazard ticked after it.
+    ''' </summary>
+    <Fact>
+    Public Sub TrainingCheckRecordListsEveryHazard()
+        Prepare("ZO-a")
+        Dim zapisnik As New clsZapOOsp With {.Ime = "Ana", .Prezime = "Horvat", .OceIme = "Ivo", .NazRadMjePoslova = "Zidar", .Da = True,
+            .chkbMehOpaPriTraIOdPada = True, .chkbOpaOdNeoMikUvjeta = True, .chkbOpaOdSteZracenja = True, .Da1 = True, .Je = True}
+        zapisnik.TeoProObaJe = New clsRadnik With {.Ime = "Ivo", .Prezime = "Kos"}
+        modRALLETIA.actProject.ZapOOspZapisnici.Add(zapisnik)
+        modRALLETIA.actInput = "//OstaliObrasci/ZapOProOsposobljenosti"
+        modRALLETIA.iSelCombo = 0
+        Using f As New MainForm
+            Click(f, "tbbZapOOsposobljenosti_Click")
+        End Using
+
+        Dim doc = Report("ZO-a")
+        Assert.Equal({"Horvat, Ivo, Ana"}, At(doc, "Prezime OceIme Ime"))
+        Dim opasnosti = doc.Where(Function(l) l.StartsWith("Opasnost") AndAlso l.Contains(": ")).Select(Function(l) l.Substring(l.IndexOf(": ") + 2)).Where(Function(v) v <> "").ToArray()
+        Assert.Equal({"Mehaničke opasnosti pri transportu i od pada", "Opasnosti od neodgovorajućih mikroklimatskih uvjeta", "Opasnosti od štetnih zračenja"}, opasnosti)
+        Assert.Equal({"DA"}, At(doc, "DA ili NE"))
+        Assert.Equal({"Ivo Kos"}, At(doc, "TeoProObaJe Ime Prezime"))
+        Assert.Equal({"DA"}, At(doc, "Da1"))
+        Assert.Equal({"JE"}, At(doc, "Je"))
+    End Sub
+
+    <Fact>
+    Public Sub RetestDeadlinesSummary()
+        Prepare("R")
+        Dim ana As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .OrgJedinica = "Uprava", .ZdrSposobnosti = New clsZdrSposobnosti}
+        ana.ZdrSposobnosti.Add(New clsZdrSposobnost With {.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika = "01.09.2025"})
+        modRALLETIA.actProject.Radnici.Add(ana)
+        modRALLETIA.actProject.Radnici.Add(New clsRadnik With {.Ime = "Ivan", .Prezime = "Babić"})
+        modRALLETIA.actProject.RadOkolisi.Add(New clsRadOkolis With {.NazRadProIliRadProstora = "Radionica"})
+
+        Using f As New MainForm
+            Click(f, "tbbRokZaPonIspIPreglede_Click")
+        End Using
+
+        Dim doc = Report("R")
+        Assert.Equal({"Ana Horvat", "Ivan Babić"}, At(doc, "Ime Prezime"))
+        Assert.Equal({"01.09.2025", ""}, At(doc, "DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika"))
+        Assert.Equal({"Radionica"}, At(doc, "NazRadProIliRadProstora"))
+    End Sub
+
+    ''' <summary>An empty register prints an empty form or nothing, with no error on the way.</summary>
+    <Fact>
+    Public Sub EmptyRegister()
+        Prepare("VA-c")
+        Dialogs.Answer("text:20.05.2024, Marko Marić")
+
+        modRALLETIA.CreateVARP()
+        modRALLETIA.CreateSU(modRALLETIA.actProject.OstStrIUredaji)
+        modRALLETIA.CreateTP(modRALLETIA.actProject.OzljBolPoremecaji)
+
+        Assert.Single(Dialogs.Seen)
+        Dialogs.Seen.Clear()
+        Dim doc = Report("VA-c")
+        Assert.Equal({"20.05.2024"}, At(doc, "Datum ispisa"))
+        Assert.DoesNotContain(doc, Function(l) l.StartsWith("Oznaka"))
     End Sub
 
 End Class
