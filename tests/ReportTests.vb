@@ -3,6 +3,16 @@
 ''' stand-in and the templates in Predlosci, then reads the document the stand-in wrote.
 ''' </summary>
 Public Class ReportTests
+    Implements IDisposable
+
+    ''' <summary>Puts back the selections a test made, so that no later test starts from them.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modRALLETIA.actInput = Nothing
+        modRALLETIA.iSelCombo = -1
+        modRALLETIA.iSelEleInsItem = -1
+        modRALLETIA.iSelVatApaItem = -1
+        modRALLETIA.mswApp = Nothing
+    End Sub
 
     ''' <summary>Points the reports at the templates copied beside the tests and clears the old document.</summary>
     Private Shared Sub Prepare(ByVal firstTemplate As String)
