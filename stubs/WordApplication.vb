@@ -62,7 +62,7 @@ Public Class WordApplication
                 doc.Replace("???", "")
                 Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "Word")
                 IO.Directory.CreateDirectory(folder)
-                Dim file As String = IO.Path.Combine(folder, If(docName, "Document") & ".txt")
+                Dim file As String = IO.Path.Combine(folder, docName & ".txt")
                 IO.File.WriteAllText(file, doc.ToString(), New Text.UTF8Encoding(False))
                 Console.WriteLine(file)
         End Select
