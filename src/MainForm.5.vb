@@ -237,6 +237,10 @@ err_:
                 ' name.
                 lName = CStr(sbExtract(myOrgUnit, "/", iLevel, True))
                 actProject.Report.Item(iOrgUnit).Name = lName + "/" + srgName
+                ' Sub-units take the new name into their paths, so they stay under it in the tree.
+                For Each subOrgUnit As clsOrgUnit In actProject.Report
+                    If Microsoft.VisualBasic.Left(subOrgUnit.Name, Len(myOrgUnit) + 1) = myOrgUnit + "/" Then subOrgUnit.Name = lName + "/" + srgName + Mid(subOrgUnit.Name, Len(myOrgUnit) + 1)
+                Next
                 IsChanged = True
                 Call miSaveReport_Click(Nothing, Nothing)
                 Call FillExplorer()

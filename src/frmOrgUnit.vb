@@ -104,11 +104,11 @@ Public Class frmOrgUnit
                     butSpremi.BackColor = Me.BackColor
 
                     IsChanged = True
+                    SaveProjectData()
                     Return True
                 End If
 
             Next
-            SaveProjectData()
         End With
         Return False
 rutError:
