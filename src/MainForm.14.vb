@@ -53,9 +53,9 @@ Partial Public Class MainForm
 	
 	    AppIsBusy(Cursors.WaitCursor)
 	    lngY = 1
-	    lngX = 1
 	
 	    For Each objWorkSheet In objWorkBook.Sheets
+		    lngX = 1
             System.Windows.Forms.Application.DoEvents()
 		    NOrg = objWorkSheet.Cells(lngX, 1).Value
 		    ' Rows are read until the first one whose column A is blank; any rows after such a gap

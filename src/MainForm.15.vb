@@ -39,12 +39,11 @@ Partial Public Class MainForm
 			Dim krow As Integer
 			Dim krow_vt As Integer
 			Dim kk As Integer
-			' krow is set to 3 only here, so on later sheets the header test reads whatever row
-			' the previous sheet's scan stopped at.
-			krow = 3
 			krow_vt = 0
 			kk = 0
 			For Each worksheet In Workbook.Sheets
+				' Each sheet's header test reads row 3.
+				krow = 3
 				' DoEvents runs pending UI messages, so clicks and other handlers can execute in
 				' the middle of the import.
 				System.Windows.Forms.Application.DoEvents()
@@ -68,6 +67,7 @@ Partial Public Class MainForm
 							' are filled.
 							stroj.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 							.AddItem(stroj)
+							IsChanged = True
 							stroj.StvEviBroj = worksheet.Cells(krow, 7).Value
 							stroj.NazStrUredaja1 = worksheet.Cells(krow, 2).Value
 							stroj.Proizvodac1 = worksheet.Cells(krow, 3).Value
@@ -104,6 +104,7 @@ Partial Public Class MainForm
 									stroj.OrgJedinica = sOrgUnit
 									stroj.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 									.AddItem(stroj)
+									IsChanged = True
 									' Wide layout: name 2, maker 3, serial 4, type 5, inventory 6,
 									' record number 8, start-up date 9.
 									stroj.StvEviBroj = worksheet.Cells(krow, 8).Value
@@ -137,6 +138,7 @@ Partial Public Class MainForm
 										stroj.OrgJedinica = sOrgUnit
 										stroj.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 										.AddItem(stroj)
+										IsChanged = True
 										stroj.StvEviBroj = worksheet.Cells(krow, 8).Value
 										stroj.NazStrUredaja1 = worksheet.Cells(krow, 2).Value
 										stroj.Proizvodac1 = worksheet.Cells(krow, 3).Value
@@ -165,6 +167,7 @@ Partial Public Class MainForm
 											stroj.OrgJedinica = sOrgUnit
 											stroj.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 											.AddItem(stroj)
+											IsChanged = True
 											stroj.StvEviBroj = worksheet.Cells(krow, 8).Value
 											stroj.NazStrUredaja1 = worksheet.Cells(krow, 2).Value
 											stroj.Proizvodac1 = worksheet.Cells(krow, 3).Value
@@ -193,6 +196,7 @@ Partial Public Class MainForm
 												stroj.OrgJedinica = sOrgUnit
 												stroj.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 												.AddItem(stroj)
+												IsChanged = True
 												stroj.StvEviBroj = worksheet.Cells(krow, 8).Value
 												stroj.NazStrUredaja1 = worksheet.Cells(krow, 2).Value
 												stroj.Proizvodac1 = worksheet.Cells(krow, 3).Value
@@ -225,6 +229,7 @@ Partial Public Class MainForm
 								stroj_vt.OrgJedinica = sOrgUnit
 								stroj_vt.StvEviBroj = (modRALLETIA.actProject.StrIUreSPovOpasnostima.Count + 1).ToString
 								.AddItem(stroj_vt)
+								IsChanged = True
 								stroj_vt.StvEviBroj = worksheet.Cells(krow, 8).Value
 								stroj_vt.NazStrUredaja1 = worksheet.Cells(krow, 2).Value
 								stroj_vt.Proizvodac1 = worksheet.Cells(krow, 3).Value

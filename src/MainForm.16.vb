@@ -44,14 +44,14 @@ Partial Public Class MainForm
 
         AppIsBusy(Cursors.WaitCursor)
 
-        ' x is not reset between sheets, so each later sheet is read from the row after the last
-        ' one read on the previous sheet.
-        x = 1
         i = 0
 
         For Each sheet In wbk.Sheets
 
             Application.DoEvents()
+
+            ' Each sheet is read from its row 1.
+            x = 1
 
             strLine = sheet.Cells(x, 1).Value
 
@@ -75,6 +75,7 @@ Partial Public Class MainForm
                 Radnik.EK2 = actProject.Radnici.Count + 1
 
                 rad.AddItem(Radnik)
+                IsChanged = True
 
                 Radnik.StvEviBroj = sheet.Cells(x, 1).Value
                 DatumStrLine = sheet.Cells(x, 2).Value

@@ -39,8 +39,9 @@ Partial Public Class MainForm
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
             xlWkBRadnici = .Workbooks.Open(strExcelFileName)
             Call AppIsBusy(Cursors.WaitCursor)
-            rowRadnici = 1 : personCount = 0
+            personCount = 0
             For Each xlWkSh In xlWkBRadnici.Sheets
+                rowRadnici = 1
                 ' ******** UČITAJ OPĆE PODATKE O OSOBAMA *****************************************
                 Application.DoEvents()
                 strIzvor = xlWkSh.Cells(rowRadnici, 1).Value
@@ -66,6 +67,7 @@ Partial Public Class MainForm
                         Osoba.DatZasRadOdnosa = xlWkSh.Cells(rowRadnici, 18).Value
                         Osoba.Spol = xlWkSh.Cells(rowRadnici, 7).Value
                         .AddItem(Osoba)
+                        IsChanged = True
                     End With
                     'DODAVANJE ORGANIZACIJSKIH JEDINICA-SAMO RADNI MJESTOF
                     With fgExplorer

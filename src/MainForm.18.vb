@@ -49,6 +49,7 @@ Partial Public Class MainForm
             Dim sNazivOrgu As String
             For Each xlWorkSheet In xlWorkBook.Sheets
                 Application.DoEvents()
+                iZapisRed = 2
 
                 ' The first empty cell in column A ends the current sheet. Column A is used only
                 ' as this end marker.

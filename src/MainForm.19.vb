@@ -56,12 +56,13 @@ Partial Public Class MainForm
 
         AppIsBusy(System.Windows.Forms.Cursors.WaitCursor)
 
-        ' Row 1 is only tested as non-empty and never imported. Data starts at row 2.
-        x = 1
         UceniRadnici = 0
 
         For Each objWorksheet In objWorkbook.Sheets
             System.Windows.Forms.Application.DoEvents()
+
+            ' Row 1 is only tested as non-empty and never imported. Data starts at row 2.
+            x = 1
 
             stByte = objWorksheet.Cells(x, 1).Value
 
@@ -95,6 +96,7 @@ Partial Public Class MainForm
                     objRadnik.DatZasRadOdnosa = Format(objWorksheet.Cells(x, 11).Value, "dd.MM.yyyy.")
 
                     .AddIfDifferentRalvenix(objRadnik, objRadnik.Ime + " " + objRadnik.Prezime)
+                    IsChanged = True
 
                 End With
 

@@ -47,14 +47,16 @@ Partial Public Class MainForm
 
 		For Each blnActiveSht In blnOpenWorkBook.Sheets
 			Application.DoEvents()
+			intStartRowClients = 1
 			tmpClientCtrl = blnActiveSht.Cells(intStartRowClients, 1).Value
 
 			' The row is advanced before it is read, so row 1 serves only as the stop check and
-			' data starts at row 2.
+			' data starts at row 2; the first row with column 1 empty ends the sheet.
 			Do Until tmpClientCtrl = ""
 
 				intStartRowClients = intStartRowClients + 1
 				tmpClientCtrl = blnActiveSht.Cells(intStartRowClients, 1).Value
+				If tmpClientCtrl = "" Then Exit Do
 
 				lblOrgUnit.Text = "Učitavam zaštitno sredstvo pod rednim brojem: " & intStartRowClients.ToString
 
@@ -89,8 +91,7 @@ Partial Public Class MainForm
 					If objClass_3.StvEviBroj = intStvEviBroj Then
 
 						objClass_3.PodOsoZasSredstva.Add(objClass_2)
-						' The worker is stored back in Radnici under its own EviBroj.
-						actProject.Radnici(objClass_3.EviBroj) = objClass_3
+						IsChanged = True
 
 						Exit For
 
@@ -181,12 +182,14 @@ Partial Public Class MainForm
 
 		For Each blnActiveSht In blnOpenWorkBook.Sheets
 			Application.DoEvents()
+			intStartRowClients = 1
 			tmpClientCtrl = blnActiveSht.Cells(intStartRowClients, 1).Value
 
 			Do Until tmpClientCtrl = ""
 
 				intStartRowClients = intStartRowClients + 1
 				tmpClientCtrl = blnActiveSht.Cells(intStartRowClients, 1).Value
+				If tmpClientCtrl = "" Then Exit Do
 
 				lblOrgUnit.Text = "Učitavam lječnički pregled pod rednim brojem: " & intStartRowClients.ToString
 
@@ -210,9 +213,10 @@ Partial Public Class MainForm
 							.ZdrUstIliOrdMedRadaKojaJeIzdSvjOZdrSpoRadnika = "DOM ZDRAVLJA KUTINA, Odjel medicine rada, Ordinacija medicine rada 1, A.G.Matoša 44, 44320 Kutina"
 						End With
 
+						If sampClass_1.ZdrSposobnosti Is Nothing Then sampClass_1.ZdrSposobnosti = New clsZdrSposobnosti
 						sampClass_1.ZdrSposobnosti.Add(objClassZdrSposobnost)
-
-						actProject.Radnici(sampClass_1.EviBroj) = sampClass_1
+						intNumOfImportClients += 1
+						IsChanged = True
 
 						Exit For
 

@@ -38,12 +38,11 @@ Partial Public Class MainForm
 
                 xlWorkbook = .Workbooks.Open(sFileName)
                 AppIsBusy(System.Windows.Forms.Cursors.WaitCursor)
-                ' iSheet is a row index, not a sheet index. It is not reset per sheet, so each
-                ' later sheet is read from the row where the previous one stopped.
-                iSheet = 1
                 iItems = 0
 
                 For Each xlSheet In xlWorkbook.Sheets
+                    ' iSheet is a row index, not a sheet index; each sheet starts at its row 1.
+                    iSheet = 1
                     System.Windows.Forms.Application.DoEvents()
                     sName = xlSheet.Cells(iSheet, 1).Value
                     While sName <> ""
@@ -58,6 +57,7 @@ Partial Public Class MainForm
                             rdn.EK1 = (actProject.Radnici.Count + 1)
                             rdn.EK2 = (actProject.Radnici.Count + 1)
                             .AddItem(rdn)
+                            IsChanged = True
                             rdn.StvEviBroj = xlSheet.Cells(iSheet, 1).Value
                             Dim strName As String = xlSheet.Cells(iSheet, 2).Value
                             rdn.Ime = sbExtract(strName, " ", False)

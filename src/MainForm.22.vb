@@ -44,6 +44,7 @@ Partial Public Class MainForm
 
             Application.DoEvents()
 
+            i = 1
             org_unit = excelSheet.Cells(i, 1).Value
 
             Dim strIUreSPovOpasnostima As clsStrojIUreSPovOpasnostima
@@ -59,6 +60,7 @@ Partial Public Class MainForm
                 strIUreSPovOpasnostima.OrgJedinica = sOrgUnit
                 strIUreSPovOpasnostima.StvEviBroj = (actProject.StrIUreSPovOpasnostima.Count + 1).ToString()
                 actProject.StrIUreSPovOpasnostima.AddItem(strIUreSPovOpasnostima)
+                IsChanged = True
                 ' The count+1 number is provisional and is replaced by column 1 once the machine
                 ' has been added.
                 strIUreSPovOpasnostima.StvEviBroj = excelSheet.Cells(i, 1).Value

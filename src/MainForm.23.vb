@@ -41,9 +41,9 @@ Partial Public Class MainForm
 		AppIsBusy(Cursors.WaitCursor)
 		
 		xlColumn = 1
-		xlRow = 1
 		For Each xlSheet In xlBook.Sheets
 			System.Windows.Forms.Application.DoEvents()
+			xlRow = 1
 			
 			ctrValue = xlSheet.Cells(xlRow, 1).Value
 			' Rows are read until the first row whose column A is empty, so a blank row ends the

@@ -44,11 +44,11 @@ Partial Public Class MainForm
 
         AppIsBusy(Cursors.WaitCursor)
 
-        nRed = 1
         nRec = 0
 
         For Each lista In svesci.Sheets
             Application.DoEvents()
+            nRed = 1
             sPolje = lista.Cells(nRed, 1).Value
             ' Option Compare Text makes the "Prezime" check case-insensitive. A row whose first
             ' column holds it is a header and is skipped. An empty first column ends the sheet.
@@ -67,6 +67,7 @@ Partial Public Class MainForm
                         .EK1 = actProject.Radnici.Count + 1
                         .EK2 = actProject.Radnici.Count + 1
                         actProject.Radnici.AddItem(oNewRadnik)
+                        IsChanged = True
                         .Ime = lista.Cells(nRed, 2).Value
                         .Prezime = lista.Cells(nRed, 1).Value
                         .DatRodjenja = lista.Cells(nRed, 3).Value

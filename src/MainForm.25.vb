@@ -54,9 +54,10 @@ Partial Public Class MainForm
             Dim sOU9 As String
             Dim sOU10 As String
             Dim sOU11 As String
-            ' Each sheet is read down from the current row until column 1 is empty.
+            ' Each sheet is read down from its row 1 until column 1 is empty.
             For Each oSheet In oWB.Sheets
                 Application.DoEvents()
+                row = 1
                 strValue = oSheet.Cells(row, 1).Value
                 ' An empty cell's Value is Nothing, and VB treats Nothing as equal to "", so a
                 ' blank column 1 ends the sheet.

@@ -58,12 +58,11 @@ Partial Public Class MainForm
             Call AppIsBusy(Cursors.WaitCursor)
 
             ' Row 1 must be non-empty to start a sheet, but the counter is raised before any
-            ' read, so data is taken from row 2 onward. The counter is not reset between
-            ' sheets.
-            intCount = 1
+            ' read, so data is taken from row 2 onward.
             intCount2 = 0
             For Each wksSheet In wkbExcel.Sheets
                 Application.DoEvents()
+                intCount = 1
                 sBuff = wksSheet.Cells(intCount, 1).Value
                 While (sBuff <> "")
                     intCount = intCount + 1
@@ -81,6 +80,7 @@ Partial Public Class MainForm
                         radnikX.EK2 = actProject.Radnici.Count + 1
 
                         .AddItem(radnikX)
+                        IsChanged = True
 
                         radnikX.StvEviBroj = wksSheet.Cells(intCount, 1).Value               'stvEv broj
                         radnikX.Ime = wksSheet.Cells(intCount, 2).Value                      'Ime
