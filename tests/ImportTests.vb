@@ -88,6 +88,7 @@ Public Class ImportTests
             fileTimer.Start()
         End If
         Click(f, handler)
+        pendingFile = Nothing
         Return f
     End Function
 
