@@ -58,26 +58,14 @@ Public Class HelpTests
     <Fact>
     Public Sub RegistrationTryIsRefusedAndDemoModeSet()
         FreshProject()
-        ' The registration window stays open while its own buttons are pressed, so it is driven
-        ' here; Dialogs answers the message boxes it opens.
-        Dim dlgTimer = CType(GetType(Dialogs).GetProperty("tim", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        Dim handled = CType(GetType(Dialogs).GetField("handled", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
-        dlgTimer.Stop()
-        Dim tim As New Timer With {.Interval = 20}
-        AddHandler tim.Tick,
-            Sub()
-                Dim reg = Application.OpenForms.OfType(Of RegisterForm)().FirstOrDefault()
-                If reg Is Nothing OrElse Not reg.Visible Then Exit Sub
-                tim.Stop()
-                handled.Add(reg)
-                dlgTimer.Start()
-                reg.txtCompany.Text = "Tvrtka d.o.o."
-                reg.txtAuthorizationKey.Text = "1234-5678-9012-3456"
-                reg.butRegister.PerformClick()
-                reg.butClose.PerformClick()
-            End Sub
-        Dialogs.Answer("OK", "OK")
-        tim.Start()
+        Dialogs.Answer(New Action(Of Form)(Sub(reg)
+                                               With CType(reg, RegisterForm)
+                                                   .txtCompany.Text = "Tvrtka d.o.o."
+                                                   .txtAuthorizationKey.Text = "1234-5678-9012-3456"
+                                                   .butRegister.PerformClick()
+                                                   .butClose.PerformClick()
+                                               End With
+                                           End Sub), "OK", "OK")
         Using f As New MainForm
             Click(f, "miShowAutorization_Click")
         End Using

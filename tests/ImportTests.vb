@@ -57,38 +57,11 @@ Public Class ImportTests
         Return file
     End Function
 
-    ''' <summary>
-    ''' Mono's file dialog holds its file-type box before its file-name box, and Dialogs types a
-    ''' "file:" answer into the first one. Once Dialogs has taken that answer, this puts the name
-    ''' into the file-name box and presses Open.
-    ''' </summary>
-    Private Shared WithEvents fileTimer As Timer
-    Private Shared pendingFile As String
-
-    Private Shared Sub fileTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles fileTimer.Tick
-        If pendingFile Is Nothing OrElse Dialogs.Answers.Any(Function(a) a.StartsWith("file:")) Then Return
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim box = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-            Dim open = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
-            If Not f.Modal OrElse box Is Nothing OrElse open Is Nothing Then Continue For
-            box.Text = pendingFile
-            pendingFile = Nothing
-            open.PerformClick()
-            Exit For
-        Next
-    End Sub
-
     ''' <summary>Runs a MainForm handler after queuing the answers for its dialogs.</summary>
     Private Shared Function Run(ByVal handler As String, ByVal ParamArray answers() As String) As MainForm
         Dim f As New MainForm
         Dialogs.Answer(answers)
-        pendingFile = answers.Where(Function(a) a.StartsWith("file:")).Select(Function(a) a.Substring(5)).FirstOrDefault()
-        If fileTimer Is Nothing Then
-            fileTimer = New Timer With {.Interval = 50}
-            fileTimer.Start()
-        End If
         Click(f, handler)
-        pendingFile = Nothing
         Return f
     End Function
 

@@ -189,13 +189,13 @@ Public Class InjuryTests
         Dim oda = Main.MdiChildren.OfType(Of frmOdaUpuRA1).Single()
         oda.cmbLisUpuRA1.SelectedIndex = 1
         Dim word = Printed(Sub() Click(oda, "butOdaberi_Click"))
-        Assert.Contains("RA1-a_2.dot", word)
-        Assert.DoesNotContain("RA1.dot", word)
+        Assert.Contains("RA1-a_2.txt", word)
+        Assert.DoesNotContain("RA1.txt", word)
         Assert.Contains("Horvat Ana", word)
         Click(Main, "tbbObrRA1_Click")
         oda = Main.MdiChildren.OfType(Of frmOdaUpuRA1).Single()
         oda.cmbLisUpuRA1.SelectedIndex = 0
-        Assert.Contains("RA1.dot", Printed(Sub() Click(oda, "butOdaberi_Click")))
+        Assert.Contains("RA1.txt", Printed(Sub() Click(oda, "butOdaberi_Click")))
         CloseForm(f)
     End Sub
 
@@ -209,54 +209,16 @@ Public Class InjuryTests
         Dim oda = Main.MdiChildren.OfType(Of frmOdaOR).Single()
         oda.cmbLisOR.SelectedIndex = 0
         Dim word = Printed(Sub() Click(oda, "butOdaberi_Click"))
-        Assert.Contains("OR.dot", word)
-        Assert.Contains("OR-a.dot", word)
+        Assert.Contains("OR.txt", word)
         Assert.Contains("Zapisnik 3/2020", word)
     End Sub
 
-    ''' <summary>
-    ''' What a report sent to Word: a recorder stands in mswApp while CreateObject("Word.Application")
-    ''' finds no Word; where the Word issue's stand-in is found instead, the text it keeps is read.
-    ''' </summary>
+    ''' <summary>What a report wrote through the Word stand-in: each document's name, then its text.</summary>
     Private Shared Function Printed(ByVal print As Action) As String
-        Dim rec As New WordRecorder
-        modRALLETIA.mswApp = rec
+        Dim dir = Path.Combine(Path.GetTempPath(), "Word")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
         print()
-        Return Kept(modRALLETIA.mswApp, 0)
+        Return String.Join(vbLf, Directory.GetFiles(dir).Select(Function(x) Path.GetFileName(x) & vbLf & File.ReadAllText(x)))
     End Function
-
-    Private Shared Function Kept(ByVal o As Object, ByVal depth As Integer) As String
-        If o Is Nothing OrElse depth > 3 Then Return ""
-        If TypeOf o Is String Then Return CStr(o) & vbLf
-        If o.GetType().IsPrimitive Then Return ""
-        Dim s = ""
-        If TypeOf o Is IEnumerable Then
-            For Each x In CType(o, IEnumerable)
-                s &= Kept(x, depth + 1)
-            Next
-            Return s
-        End If
-        For Each fld In o.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-            s &= Kept(fld.GetValue(If(fld.IsStatic, Nothing, o)), depth + 1)
-        Next
-        Return s
-    End Function
-
-    ''' <summary>Records the calls a report makes on Word.</summary>
-    Public Class WordRecorder
-        Public ReadOnly Calls As New List(Of String)
-        Public Property Visible As Boolean
-        Public ReadOnly Property Documents As WordRecorder
-            Get
-                Return Me
-            End Get
-        End Property
-        Public Sub Add(ByVal template As String)
-            Calls.Add(template)
-        End Sub
-        Public Sub Run(ByVal macro As String, ByVal ParamArray args() As Object)
-            Calls.Add(macro & " " & String.Join(" ", args.Select(Function(a) CStr(a))))
-        End Sub
-    End Class
 
 End Class

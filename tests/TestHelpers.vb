@@ -62,11 +62,12 @@ End Module
 ''' <summary>
 ''' Answers the modal windows the program opens, in order. Each answer is one of:
 ''' "Yes", "No", "OK", "Cancel" (the button with that DialogResult), "text:…" (typed into the
-''' window's text box, then OK), "file:…" (a file dialog's name, then Open/Save).
+''' window's text box, then OK), "file:…" (a file dialog's name, then Open/Save), or an
+''' Action(Of Form) that drives the window itself.
 ''' A window with no answer queued is cancelled. Seen holds the text of every window answered.
 ''' </summary>
 Public Class Dialogs
-    Public Shared ReadOnly Answers As New Queue(Of String)
+    Public Shared ReadOnly Answers As New Queue(Of Object)
     Public Shared ReadOnly Seen As New List(Of String)
     Private Shared WithEvents tim As Timer
     Private Shared ReadOnly handled As New HashSet(Of Form)
@@ -82,7 +83,7 @@ Public Class Dialogs
     End Sub
 
     ''' <summary>Queues answers for the next windows.</summary>
-    Public Shared Sub Answer(ByVal ParamArray answers() As String)
+    Public Shared Sub Answer(ByVal ParamArray answers() As Object)
         If tim Is Nothing Then Reset()
         For Each a In answers
             Dialogs.Answers.Enqueue(a)
@@ -112,7 +113,11 @@ Public Class Dialogs
             ' Answered after this tick returns, so a window the answer opens is answered too.
             f.BeginInvoke(New MethodInvoker(Sub()
                                                 Try
-                                                    AnswerForm(f, a)
+                                                    If TypeOf a Is Action(Of Form) Then
+                                                        CType(a, Action(Of Form))(f)
+                                                    Else
+                                                        AnswerForm(f, CStr(a))
+                                                    End If
                                                 Catch ex As Exception
                                                     Seen.Add("answer failed: " & ex.Message)
                                                     f.Close()
