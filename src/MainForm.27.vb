@@ -31,6 +31,7 @@ Partial Public Class MainForm
                 FileName = Nothing
             End If
         End If
+        SetDataEvents()
         FillExplorer()
 
         timMain.Enabled = True

@@ -49,8 +49,8 @@ Partial Public Class MainForm
     Private Sub miDataSorPoImenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDataSorPoImenu.Click
 
         actProject.Radnici.SortByName()
-        ' oldInput is reset before FillItemsCombo, as in the other sort handlers that reorder
-        ' several lists. The single-list sort handlers below do not reset it.
+        ' oldInput is reset before FillItemsCombo, as in the other sort handlers, so the lists are
+        ' built again in the new order.
         oldInput = "nema"
         FillItemsCombo()
     End Sub
@@ -122,36 +122,42 @@ Partial Public Class MainForm
     Private Sub miDataSreRadaVatApaSorPoOznaci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDataSreRadaVatApaSorPoOznaci.Click
 
         actProject.VatAparati.SortByMark()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
     Private Sub miDataSreRadaVatApaSorPoSmjestaju_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDataSreRadaVatApaSorPoSmjestaju.Click
 
         actProject.VatAparati.SortByLocation()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
     Private Sub miSreRadaStrIUreSPoveOpaSorPoNazivu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miSreRadaStrIUreSPoveOpaSorPoNazivu.Click
 
         actProject.StrIUreSPovOpasnostima.SortByMark()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
     Private Sub miSreRadaStrIUreSPoveOpaSorPoSmjestaju_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miSreRadaStrIUreSPoveOpaSorPoSmjestaju.Click
 
         actProject.StrIUreSPovOpasnostima.SortByLocation()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
     Private Sub miDataSreRadaOstStrIUreSorPoNazivu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDataSreRadaOstStrIUreSorPoNazivu.Click
 
         actProject.OstStrIUredaji.SortByMark()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
     Private Sub miDataSreRadaOstStrIUreSorPoSmjestaju_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDataSreRadaOstStrIUreSorPoSmjestaju.Click
 
         actProject.OstStrIUredaji.SortByLocation()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
@@ -162,6 +168,7 @@ Partial Public Class MainForm
         actProject.GroInstalacije.SortByMark()
         actProject.ProRasvjete.SortByMark()
         actProject.StaSustaviZaDojDetIGasPozara.SortByMark()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
@@ -172,6 +179,7 @@ Partial Public Class MainForm
         actProject.GroInstalacije.SortByLocation()
         actProject.ProRasvjete.SortByLocation()
         actProject.StaSustaviZaDojDetIGasPozara.SortByLocation()
+        oldInput = "nema"
         FillItemsCombo()
     End Sub
 
@@ -531,6 +539,7 @@ ParseLineError:
         BeforeClose("NewProject")
         HideOtherForms(Nothing)
         InitNewRalletia()
+        SetDataEvents()
         InitControls()
         FillExplorer()
 
@@ -641,6 +650,7 @@ ErrorInfo:
                     fsSource = New FileStream(FileName, FileMode.Open, FileAccess.Read)
                     xsSource = New XmlSerializer(GetType(clsRALLETIA))
                     actProject = CType(xsSource.Deserialize(fsSource), clsRALLETIA)
+                    SetDataEvents()
                     fsSource.Close()
 
                     If Dir(FileName & ".sav") <> "" Then Kill(FileName & ".sav")

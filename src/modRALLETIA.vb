@@ -242,6 +242,7 @@ Partial Module modRALLETIA
             Dim myStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open, IO.FileAccess.Read)
             Try
                 actProject = CType(New System.Xml.Serialization.XmlSerializer(GetType(clsRALLETIA)).Deserialize(myStream), clsRALLETIA)
+                MainForm.SetDataEvents()
             Finally
                 myStream.Close()
             End Try
@@ -273,6 +274,7 @@ Partial Module modRALLETIA
             .StrIUreSPovOpasnostima.Renumber()
             .VatAparati.Renumber()
             .UpuRA1i.Renumber()
+            .ZapOOspZapisnici.Renumber()
         End With
 
         Return True
