@@ -9,7 +9,8 @@ Public Class RegisterTests
 
     ''' <summary>
     ''' The program's main window is MainForm's default instance (the editors reach it as
-    ''' MainForm), with the register tree built from the template beside the program.
+    ''' MainForm), with the register tree built from the template beside the program, on a new
+    ''' project (File > New).
     ''' </summary>
     Public Sub New()
         FreshProject()
@@ -17,12 +18,15 @@ Public Class RegisterTests
         xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
         main.FillRegister()
         Dim h = main.Handle, t = main.trvDataExplorer.Handle
-        main.SetDataEvents()
+        Click(main, "miFileNew_Click")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' No section is left open and no record selected (SelectItem clears every index).
+        actInput = Nothing
+        oldInput = "nema"
+        Invoke(main, "SelectItem")
         Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
-        ' The editors went with the main window; no section is left open.
         For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
             fld.SetValue(Nothing, Nothing)
         Next
