@@ -42,6 +42,17 @@ Partial Public Class MainForm
         frmRegister.ShowDialog(Me)
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no Enter on an editor (an MDI child) when it becomes the active one, as Windows
+    ''' does; each editor's Enter handler sets the register and refills its lists, so it is passed
+    ''' on from here.
+    ''' </summary>
+    Private Sub MainForm_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        If ActiveMdiChild IsNot Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            GetType(Control).GetMethod("OnEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ActiveMdiChild, {EventArgs.Empty})
+        End If
+    End Sub
+
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If BeforeClose(Me) Then e.Cancel = True
     End Sub
