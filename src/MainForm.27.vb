@@ -38,8 +38,7 @@ Partial Public Class MainForm
         Me.WindowState = FormWindowState.Maximized
 
         ' The registration check runs when RegisterForm closes.
-        Dim frmRegister As New RegisterForm
-        frmRegister.ShowDialog(Me)
+        miShowAutorization_Click(Nothing, Nothing)
     End Sub
 
     ''' <summary>
