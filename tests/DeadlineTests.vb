@@ -154,4 +154,20 @@ Public Class DeadlineTests
         Assert.DoesNotContain("Ivo Kovač", lists(1))
     End Sub
 
+    <Fact>
+    Public Sub PrintDeadlinesGoesThroughWord()
+        FreshProject()
+        Dim doc = Path.Combine(Path.GetTempPath(), "Word", "R.txt")
+        If File.Exists(doc) Then File.Delete(doc)
+        Dim r As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .ZdrSposobnosti = New clsZdrSposobnosti}
+        r.ZdrSposobnosti.Add(New clsZdrSposobnost With {.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika = "01.09.2025"})
+        modRALLETIA.actProject.Radnici.Add(r)
+        Using f As New MainForm
+            f.miDataIspRokove.PerformClick()
+        End Using
+        Dim lines = File.ReadAllLines(doc)
+        Assert.Contains("Ime Prezime: Ana Horvat", lines)
+        Assert.Contains("DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika: 01.09.2025", lines)
+    End Sub
+
 End Class
