@@ -162,12 +162,14 @@ Public Class DeadlineTests
         Dim r As New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .ZdrSposobnosti = New clsZdrSposobnosti}
         r.ZdrSposobnosti.Add(New clsZdrSposobnost With {.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika = "01.09.2025"})
         modRALLETIA.actProject.Radnici.Add(r)
+        modRALLETIA.actProject.EleInstalacije.Add(New clsEleInstalacija With {.ObjProstor = "Hala 1"})
         Using f As New MainForm
             f.miDataIspRokove.PerformClick()
         End Using
         Dim lines = File.ReadAllLines(doc)
         Assert.Contains("Ime Prezime: Ana Horvat", lines)
         Assert.Contains("DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika: 01.09.2025", lines)
+        Assert.Contains("Vrsta: Električna instalacija", lines)
     End Sub
 
 End Class
