@@ -208,8 +208,9 @@ Partial Public Class MainForm
 						With objClassZdrSposobnost
 							.Opis = Format(blnActiveSht.Cells(intStartRowClients, 6).Value, "dd.MM.yyyy.")
 							.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika = Format(blnActiveSht.Cells(intStartRowClients, 9).Value, "dd.MM.yyyy.")
-							' Every imported examination names the worker chosen at the prompt.
-							.UpiPodRadnik = objClassRadnikRalvenix
+							' Every imported examination names the worker chosen at the prompt, by name only as
+							' the editor's recording clerks are: the worker himself would nest in his own record.
+							.UpiPodRadnik = New clsRadnik With {.Ime = objClassRadnikRalvenix.Ime, .Prezime = objClassRadnikRalvenix.Prezime}
 							.ZdrUstIliOrdMedRadaKojaJeIzdSvjOZdrSpoRadnika = "DOM ZDRAVLJA KUTINA, Odjel medicine rada, Ordinacija medicine rada 1, A.G.Matoša 44, 44320 Kutina"
 						End With
 
@@ -227,7 +228,7 @@ Partial Public Class MainForm
 
 		Next
 
-		txtInfo.AppendText("Dodano je: " & intNumOfImportClients.ToString & " zaštitnih sredstava." & vbCrLf)
+		txtInfo.AppendText("Dodano je: " & intNumOfImportClients.ToString & " liječničkih pregleda." & vbCrLf)
 
 		CurrentThread.CurrentCulture = SavedCultInfo
 

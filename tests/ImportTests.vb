@@ -260,7 +260,7 @@ Public Class ImportTests
     Public Sub MedicalChecksGoToTheirWorkers()
         FreshProject()
         For Each br In {"101", "102"}
-            modRALLETIA.actProject.Radnici.AddItem(New clsRadnik With {.StvEviBroj = br})
+            modRALLETIA.actProject.Radnici.AddItem(New clsRadnik With {.StvEviBroj = br, .Ime = "Ana", .Prezime = "Horvat"})
         Next
         Dim f = Run("miPodUciLjePregledeRalvenix_Click", "text:101", "file:" & Workbook(
             "MB|||||Pregled|||Sljedeći" & vbLf & "101|||||@10.01.2021|||@10.01.2023",
@@ -269,10 +269,13 @@ Public Class ImportTests
         Dim pregled As clsZdrSposobnost = Worker("102").ZdrSposobnosti(0)
         Assert.Equal("11.01.2021.", pregled.Opis)
         Assert.Equal("11.01.2022.", pregled.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika)
-        Assert.Same(Worker("101"), pregled.UpiPodRadnik)
+        Assert.Equal("Ana Horvat", pregled.UpiPodRadnik.Ime & " " & pregled.UpiPodRadnik.Prezime)
         Assert.Equal(1, Worker("101").ZdrSposobnosti.Count)
-        Assert.Contains("Dodano je: 2 ", f.txtInfo.Text)
+        Assert.Contains("Dodano je: 2 liječničkih pregleda.", f.txtInfo.Text)
         Assert.True(modRALLETIA.IsChanged)
+        ' The examination recorded by worker 101 about himself must not make the project unsavable.
+        modRALLETIA.FileName = Path.Combine(TempDir(), "p.zer")
+        Assert.True(modRALLETIA.SaveProjectData())
     End Sub
 
     <Fact>
