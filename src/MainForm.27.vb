@@ -48,7 +48,11 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub MainForm_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         If ActiveMdiChild IsNot Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            ' An editor's Enter keeps actInput in oldInput; when actInput is already its own (opened
+            ' or brought forward by ShowActiveInput), the register shown before is kept instead.
+            Dim keep As String = oldInput, was As String = actInput
             GetType(Control).GetMethod("OnEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ActiveMdiChild, {EventArgs.Empty})
+            If actInput = was Then oldInput = keep
         End If
     End Sub
 

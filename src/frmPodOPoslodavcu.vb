@@ -141,7 +141,8 @@ err_:
             txtNazTvrtke.Text = .NazTvrtke
             txtOIBTvrtke.Text = .OIBTvrtke
             txtUliIBroj.Text = .UliIBroj
-            txtPosBroj.Text = .PosBroj
+            ' Mono's MaskedTextBox throws on Nothing, which a project without company data holds.
+            txtPosBroj.Text = .PosBroj & ""
             txtMjesto.Text = .Mjesto
         End With
 

@@ -56,6 +56,7 @@ Public Class WorkerTests
             f.txtMjesto.Text = "Zagreb"
             Click(f, "butSpremi_Click")
         End Using
+        Assert.DoesNotContain(Dialogs.Seen, Function(s) s.Contains("FillData"))
         Assert.True(modRALLETIA.IsChanged)
         Assert.True(modRALLETIA.SaveProjectData())
         modRALLETIA.actProject = New clsRALLETIA
