@@ -44,16 +44,24 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Mono raises no Enter on an editor (an MDI child) when it becomes the active one, as Windows
     ''' does; each editor's Enter handler sets the register and refills its lists, so it is passed
-    ''' on from here.
+    ''' on from here. Nor does Mono raise MdiChildActivate when the active window closes and the
+    ''' one behind it (an editor under a helper list) becomes active, so a closing child passes
+    ''' it on too.
     ''' </summary>
     Private Sub MainForm_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
-        If ActiveMdiChild IsNot Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+        If ActiveMdiChild IsNot Nothing AndAlso ActiveMdiChild IsNot sender AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            RemoveHandler ActiveMdiChild.FormClosed, AddressOf MdiChild_FormClosed
+            AddHandler ActiveMdiChild.FormClosed, AddressOf MdiChild_FormClosed
             ' An editor's Enter keeps actInput in oldInput; when actInput is already its own (opened
             ' or brought forward by ShowActiveInput), the register shown before is kept instead.
             Dim keep As String = oldInput, was As String = actInput
             GetType(Control).GetMethod("OnEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ActiveMdiChild, {EventArgs.Empty})
             If actInput = was Then oldInput = keep
         End If
+    End Sub
+
+    Private Sub MdiChild_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        MainForm_MdiChildActivate(sender, e)
     End Sub
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
