@@ -52,6 +52,7 @@ Partial Public Class MainForm
         ' oldInput is reset before FillItemsCombo, as in the other sort handlers, so the lists are
         ' built again in the new order.
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -59,6 +60,7 @@ Partial Public Class MainForm
 
         oldInput = "nema"
         actProject.Radnici.SortByOrgUnit()
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -101,6 +103,7 @@ Partial Public Class MainForm
         actProject.StaSustaviZaDojDetIGasPozara.SortByMark()
 
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -116,6 +119,7 @@ Partial Public Class MainForm
         actProject.StaSustaviZaDojDetIGasPozara.SortByLocation()
 
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -123,6 +127,7 @@ Partial Public Class MainForm
 
         actProject.VatAparati.SortByMark()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -130,6 +135,7 @@ Partial Public Class MainForm
 
         actProject.VatAparati.SortByLocation()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -137,6 +143,7 @@ Partial Public Class MainForm
 
         actProject.StrIUreSPovOpasnostima.SortByMark()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -144,6 +151,7 @@ Partial Public Class MainForm
 
         actProject.StrIUreSPovOpasnostima.SortByLocation()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -151,6 +159,7 @@ Partial Public Class MainForm
 
         actProject.OstStrIUredaji.SortByMark()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -158,6 +167,7 @@ Partial Public Class MainForm
 
         actProject.OstStrIUredaji.SortByLocation()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -169,6 +179,7 @@ Partial Public Class MainForm
         actProject.ProRasvjete.SortByMark()
         actProject.StaSustaviZaDojDetIGasPozara.SortByMark()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -180,6 +191,7 @@ Partial Public Class MainForm
         actProject.ProRasvjete.SortByLocation()
         actProject.StaSustaviZaDojDetIGasPozara.SortByLocation()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -304,6 +316,7 @@ Partial Public Class MainForm
 
         actProject.RadOkolisi.SortByMark()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -311,6 +324,7 @@ Partial Public Class MainForm
 
         actProject.RadOkolisi.SortByLocation()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 
@@ -320,6 +334,7 @@ Partial Public Class MainForm
 
         actProject.UpuRA1i.SortByName()
         oldInput = "nema"
+        IsChanged = True
         FillItemsCombo()
     End Sub
 

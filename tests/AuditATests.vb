@@ -1,0 +1,56 @@
+''' <summary>
+''' Faults found by using the program from its start: a sorted register must reach the project
+''' file before an editor's save reads that file back.
+''' </summary>
+Public Class AuditATests
+    Implements IDisposable
+
+    Private ReadOnly main As MainForm
+
+    Public Sub New()
+        FreshProject()
+        main = Global.RALLETIA.My.MyProject.Forms.MainForm
+        xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
+        main.FillRegister()
+        Dim h = main.Handle, t = main.trvDataExplorer.Handle
+        Click(main, "miFileNew_Click")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' timMain_Tick switches the timers on; no later test may meet their ticks.
+        main.timMain.Enabled = False
+        main.timAutoReload.Enabled = False
+        actInput = Nothing
+        oldInput = "nema"
+        Invoke(main, "SelectItem")
+        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
+        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
+            fld.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EditingAWorkerAfterSortingByNameKeepsTheOtherWorkers()
+        FileName = Path.Combine(TempDir(), "a.zer")
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Zorić"})
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ivo", .Prezime = "Horvat"})
+        SaveProjectData()
+        For Each n As TreeNode In main.trvDataExplorer.Nodes
+            For Each c As TreeNode In n.Nodes
+                If CStr(c.Tag) = "//Radnici/OpciPodORadniku" Then main.trvDataExplorer.SelectedNode = c
+            Next
+        Next
+
+        Click(main, "miDataSorPoImenu_Click")
+        ' timMain's ticks, as they come in the running program (the first one never saves).
+        Invoke(main, "timMain_Tick", Nothing, EventArgs.Empty)
+        Invoke(main, "timMain_Tick", Nothing, EventArgs.Empty)
+        main.cmbDescriptions.SelectedIndex = 1
+        actFormOpciPodORadniku.txtIme.Text = "Anita"
+        Click(actFormOpciPodORadniku, "butSpremi_Click")
+
+        Dim saved As String = File.ReadAllText(FileName)
+        Assert.Contains("<Prezime>Horvat</Prezime>", saved)
+        Assert.Contains("<Ime>Anita</Ime>", saved)
+    End Sub
+End Class
