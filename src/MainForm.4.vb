@@ -562,9 +562,10 @@ ParseLineError:
     End Sub
 
     ''' <summary>
-    ''' Both timers are switched off while this tick runs, so an auto-reload cannot replace
-    ''' actProject in the middle of a save. On an error the jump to ErrorInfo skips the re-enable
-    ''' lines, and both timers stay off.
+    ''' timAutoReload is switched off only across the save, so an auto-reload cannot replace
+    ''' actProject in the middle of it; switched off and on at every tick, its 1.5-second countdown
+    ''' would start again each second and never run out (switching on a running timer leaves it
+    ''' be). On an error the jump to ErrorInfo skips the re-enable lines.
     ''' </summary>
     Private Sub timMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timMain.Tick
 
@@ -573,7 +574,6 @@ ParseLineError:
         Application.DoEvents()
 
         timMain.Enabled = False
-        timAutoReload.Enabled = False
 
         ' iAutoSave starts at 0, so the first tick never saves; saving starts from the second tick
         ' onward.

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Faults found by using the program from its start: a sorted register must reach the project
-''' file before an editor's save reads that file back.
+''' file before an editor's save reads that file back; the running timers reload a project file
+''' another instance saved.
 ''' </summary>
 Public Class AuditATests
     Implements IDisposable
@@ -52,5 +53,25 @@ Public Class AuditATests
         Dim saved As String = File.ReadAllText(FileName)
         Assert.Contains("<Prezime>Horvat</Prezime>", saved)
         Assert.Contains("<Ime>Anita</Ime>", saved)
+    End Sub
+
+    <Fact>
+    Public Sub WithTheTimersRunningAProjectSavedByAnotherInstanceIsReadBack()
+        FileName = Path.Combine(TempDir(), "a.zer")
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})
+        SaveProjectData()
+        ' Another instance saves the project some seconds later.
+        File.WriteAllText(FileName, File.ReadAllText(FileName).Replace("<Ime>Ana</Ime>", "<Ime>Anita</Ime>"))
+        File.SetLastWriteTime(FileName, Now.AddSeconds(10))
+
+        ' The timers as the start switches them on, left to tick for up to six seconds (a reload needs its second tick).
+        main.timMain.Enabled = True
+        Dim until As Date = Now.AddSeconds(6)
+        Do While Now < until And actProject.Radnici(0).Ime = "Ana"
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+
+        Assert.Equal("Anita", actProject.Radnici(0).Ime)
     End Sub
 End Class
