@@ -553,6 +553,11 @@ ParseLineError:
 
         If BeforeClose("NewProject") Then Exit Sub
         HideOtherForms(Nothing)
+        ' HideOtherForms closes nothing for Nothing; the editors, which show the old project's
+        ' records, close here before it is replaced.
+        For Each child As Form In MdiChildren
+            child.Close()
+        Next
         InitNewRalletia()
         SetDataEvents()
         InitControls()

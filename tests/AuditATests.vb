@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Faults found by using the program from its start: a sorted register must reach the project
 ''' file before an editor's save reads that file back; the running timers reload a project file
-''' another instance saved.
+''' another instance saved; File > New leaves no editor on the old project's records.
 ''' </summary>
 Public Class AuditATests
     Implements IDisposable
@@ -30,17 +30,22 @@ Public Class AuditATests
         Next
     End Sub
 
+    ''' <summary>Selects the tree node whose Tag is the section, as a click on it does.</summary>
+    Private Sub OpenSection(ByVal section As String)
+        For Each n As TreeNode In main.trvDataExplorer.Nodes
+            For Each c As TreeNode In n.Nodes
+                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
+            Next
+        Next
+    End Sub
+
     <Fact>
     Public Sub EditingAWorkerAfterSortingByNameKeepsTheOtherWorkers()
         FileName = Path.Combine(TempDir(), "a.zer")
         actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Zorić"})
         actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ivo", .Prezime = "Horvat"})
         SaveProjectData()
-        For Each n As TreeNode In main.trvDataExplorer.Nodes
-            For Each c As TreeNode In n.Nodes
-                If CStr(c.Tag) = "//Radnici/OpciPodORadniku" Then main.trvDataExplorer.SelectedNode = c
-            Next
-        Next
+        OpenSection("//Radnici/OpciPodORadniku")
 
         Click(main, "miDataSorPoImenu_Click")
         ' timMain's ticks, as they come in the running program (the first one never saves).
@@ -73,5 +78,16 @@ Public Class AuditATests
         Loop
 
         Assert.Equal("Anita", actProject.Radnici(0).Ime)
+    End Sub
+
+    <Fact>
+    Public Sub NewClosesTheEditorsOfTheOldProject()
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})
+        OpenSection("//Radnici/OpciPodORadniku")
+        Assert.NotEmpty(main.MdiChildren)
+
+        Click(main, "miFileNew_Click")
+
+        Assert.Empty(main.MdiChildren)
     End Sub
 End Class
