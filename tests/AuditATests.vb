@@ -1,0 +1,93 @@
+''' <summary>
+''' Faults found by using the program from its start: a sorted register must reach the project
+''' file before an editor's save reads that file back; the running timers reload a project file
+''' another instance saved; File > New leaves no editor on the old project's records.
+''' </summary>
+Public Class AuditATests
+    Implements IDisposable
+
+    Private ReadOnly main As MainForm
+
+    Public Sub New()
+        FreshProject()
+        main = Global.RALLETIA.My.MyProject.Forms.MainForm
+        xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
+        main.FillRegister()
+        Dim h = main.Handle, t = main.trvDataExplorer.Handle
+        Click(main, "miFileNew_Click")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' timMain_Tick switches the timers on; no later test may meet their ticks.
+        main.timMain.Enabled = False
+        main.timAutoReload.Enabled = False
+        actInput = Nothing
+        oldInput = "nema"
+        Invoke(main, "SelectItem")
+        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
+        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
+            fld.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
+    ''' <summary>Selects the tree node whose Tag is the section, as a click on it does.</summary>
+    Private Sub OpenSection(ByVal section As String)
+        For Each n As TreeNode In main.trvDataExplorer.Nodes
+            For Each c As TreeNode In n.Nodes
+                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EditingAWorkerAfterSortingByNameKeepsTheOtherWorkers()
+        FileName = Path.Combine(TempDir(), "a.zer")
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Zorić"})
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ivo", .Prezime = "Horvat"})
+        SaveProjectData()
+        OpenSection("//Radnici/OpciPodORadniku")
+
+        Click(main, "miDataSorPoImenu_Click")
+        ' timMain's ticks, as they come in the running program (the first one never saves).
+        Invoke(main, "timMain_Tick", Nothing, EventArgs.Empty)
+        Invoke(main, "timMain_Tick", Nothing, EventArgs.Empty)
+        main.cmbDescriptions.SelectedIndex = 1
+        actFormOpciPodORadniku.txtIme.Text = "Anita"
+        Click(actFormOpciPodORadniku, "butSpremi_Click")
+
+        Dim saved As String = File.ReadAllText(FileName)
+        Assert.Contains("<Prezime>Horvat</Prezime>", saved)
+        Assert.Contains("<Ime>Anita</Ime>", saved)
+    End Sub
+
+    <Fact>
+    Public Sub WithTheTimersRunningAProjectSavedByAnotherInstanceIsReadBack()
+        FileName = Path.Combine(TempDir(), "a.zer")
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})
+        SaveProjectData()
+        ' Another instance saves the project some seconds later.
+        File.WriteAllText(FileName, File.ReadAllText(FileName).Replace("<Ime>Ana</Ime>", "<Ime>Anita</Ime>"))
+        File.SetLastWriteTime(FileName, Now.AddSeconds(10))
+
+        ' The timers as the start switches them on, left to tick for up to six seconds (a reload needs its second tick).
+        main.timMain.Enabled = True
+        Dim until As Date = Now.AddSeconds(6)
+        Do While Now < until And actProject.Radnici(0).Ime = "Ana"
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+
+        Assert.Equal("Anita", actProject.Radnici(0).Ime)
+    End Sub
+
+    <Fact>
+    Public Sub NewClosesTheEditorsOfTheOldProject()
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})
+        OpenSection("//Radnici/OpciPodORadniku")
+        Assert.NotEmpty(main.MdiChildren)
+
+        Click(main, "miFileNew_Click")
+
+        Assert.Empty(main.MdiChildren)
+    End Sub
+End Class
