@@ -1,9 +1,9 @@
 ''' <summary>
-''' Faults found by using the program from its start: a sorted register must reach the project
+''' The project file under the running program: a sorted register must reach the project
 ''' file before an editor's save reads that file back; the running timers reload a project file
 ''' another instance saved; File > New leaves no editor on the old project's records.
 ''' </summary>
-Public Class AuditATests
+Public Class ProjectFileFaultTests
     Implements IDisposable
 
     Private ReadOnly main As MainForm

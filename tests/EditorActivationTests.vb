@@ -1,8 +1,8 @@
 ''' <summary>
-''' Second-round audit of issues 8-10: what the editors' Enter handlers do to the main window's
+''' What the editors' Enter handlers do to the main window's
 ''' lists when they run on Mono (raised from MainForm_MdiChildActivate).
 ''' </summary>
-Public Class AuditBTests
+Public Class EditorActivationTests
     Implements IDisposable
 
     Private ReadOnly main As MainForm
