@@ -3,39 +3,10 @@
 ''' lists when they run on Mono (raised from MainForm_MdiChildActivate).
 ''' </summary>
 Public Class EditorActivationTests
-    Implements IDisposable
+    Inherits MainWindowTest
 
-    Private ReadOnly main As MainForm
-
-    ''' <summary>The main window on the screen, without its start-up (Load asks for the
-    ''' registration), on a new project, as RegisterTests shows it.</summary>
     Public Sub New()
-        FreshProject()
-        main = Global.RALLETIA.My.MyProject.Forms.MainForm
-        xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
-        main.FillRegister()
-        Dim load = GetType(MainForm).GetMethod("MainForm_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, load))
-        Click(main, "miFileNew_Click")
-        main.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        actInput = Nothing
-        oldInput = "nema"
-        Invoke(main, "SelectItem")
-        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
-        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
-            fld.SetValue(Nothing, Nothing)
-        Next
-    End Sub
-
-    Private Sub OpenSection(ByVal section As String)
-        For Each n As TreeNode In main.trvDataExplorer.Nodes
-            For Each c As TreeNode In n.Nodes.Cast(Of TreeNode).Concat({n})
-                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
-            Next
-        Next
+        ShowMain()
     End Sub
 
     <Fact>

@@ -4,40 +4,7 @@
 ''' another instance saved; File > New leaves no editor on the old project's records.
 ''' </summary>
 Public Class ProjectFileFaultTests
-    Implements IDisposable
-
-    Private ReadOnly main As MainForm
-
-    Public Sub New()
-        FreshProject()
-        main = Global.RALLETIA.My.MyProject.Forms.MainForm
-        xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
-        main.FillRegister()
-        Dim h = main.Handle, t = main.trvDataExplorer.Handle
-        Click(main, "miFileNew_Click")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ' timMain_Tick switches the timers on; no later test may meet their ticks.
-        main.timMain.Enabled = False
-        main.timAutoReload.Enabled = False
-        actInput = Nothing
-        oldInput = "nema"
-        Invoke(main, "SelectItem")
-        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
-        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
-            fld.SetValue(Nothing, Nothing)
-        Next
-    End Sub
-
-    ''' <summary>Selects the tree node whose Tag is the section, as a click on it does.</summary>
-    Private Sub OpenSection(ByVal section As String)
-        For Each n As TreeNode In main.trvDataExplorer.Nodes
-            For Each c As TreeNode In n.Nodes
-                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
-            Next
-        Next
-    End Sub
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub EditingAWorkerAfterSortingByNameKeepsTheOtherWorkers()

@@ -3,50 +3,13 @@
 ''' select a record, delete, renumber, sort, search, the change events and the Window menu.
 ''' </summary>
 Public Class RegisterTests
-    Implements IDisposable
-
-    Private ReadOnly main As MainForm
-
-    ''' <summary>
-    ''' The program's main window is MainForm's default instance (the editors reach it as
-    ''' MainForm), with the register tree built from the template beside the program, on a new
-    ''' project (File > New).
-    ''' </summary>
-    Public Sub New()
-        FreshProject()
-        main = Global.RALLETIA.My.MyProject.Forms.MainForm
-        xmlTemplate.Load(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Registar.xml"))
-        main.FillRegister()
-        Dim h = main.Handle, t = main.trvDataExplorer.Handle
-        Click(main, "miFileNew_Click")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ' No section is left open and no record selected (SelectItem clears every index).
-        actInput = Nothing
-        oldInput = "nema"
-        Invoke(main, "SelectItem")
-        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
-        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
-            fld.SetValue(Nothing, Nothing)
-        Next
-    End Sub
+    Inherits MainWindowTest
 
     Private Shared Function Worker(ByVal ime As String, ByVal prezime As String) As clsRadnik
         Dim r As New clsRadnik With {.Ime = ime, .Prezime = prezime}
         actProject.Radnici.AddItem(r)
         Return r
     End Function
-
-    ''' <summary>Selects the tree node whose Tag is the section, as a click on it does.</summary>
-    Private Sub OpenSection(ByVal section As String)
-        For Each n As TreeNode In main.trvDataExplorer.Nodes
-            For Each c As TreeNode In n.Nodes.Cast(Of TreeNode).Concat({n})
-                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
-            Next
-        Next
-        Assert.Equal(section, actInput)
-    End Sub
 
     Private Shared Function Machine(ByVal naziv As String) As clsStrojIUreSPovOpasnostima
         Dim m As New clsStrojIUreSPovOpasnostima With {.NazStrUredaja1 = naziv, .EviBroj = actProject.StrIUreSPovOpasnostima.Count + 1}
@@ -172,11 +135,8 @@ Public Class RegisterTests
 
     <Fact>
     Public Sub TileVerticallyPutsTheOpenWindowsSideBySide()
-        ' Windows are arranged only in a main window on the screen; it is shown without its
-        ' start-up (Load asks for the registration).
-        Dim load = GetType(MainForm).GetMethod("MainForm_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, load))
-        main.Show()
+        ' Windows are arranged only in a main window on the screen.
+        ShowMain()
         Worker("Ana", "Horvat")
         OpenSection("//Radnici/OpciPodORadniku")
         Click(main, "miDataRadPrikazi_Click")

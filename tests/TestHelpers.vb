@@ -173,3 +173,55 @@ Public Class Dialogs
         End If
     End Sub
 End Class
+
+''' <summary>
+''' A test on the program's main window: MainForm's default instance (the editors reach it as
+''' MainForm), with the register tree built from the template beside the program, on a new project
+''' (File > New). Dispose leaves no section open, no timer running and no editor behind.
+''' </summary>
+Public MustInherit Class MainWindowTest
+    Implements IDisposable
+
+    Protected ReadOnly main As MainForm
+
+    Public Sub New()
+        FreshProject()
+        main = Global.RALLETIA.My.MyProject.Forms.MainForm
+        xmlTemplate.Load(Path.Combine(modRALLETIA.AppPath, "Registar.xml"))
+        main.FillRegister()
+        Dim h = main.Handle, t = main.trvDataExplorer.Handle
+        Click(main, "miFileNew_Click")
+    End Sub
+
+    ''' <summary>Puts the window on the screen without its start-up (Load asks for the registration).</summary>
+    Protected Sub ShowMain()
+        Dim load = GetType(MainForm).GetMethod("MainForm_Load", BindingFlags.NonPublic Or BindingFlags.Instance)
+        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, load))
+        main.Show()
+    End Sub
+
+    ''' <summary>Selects the tree node whose Tag is the section, as a click on it does.</summary>
+    Protected Sub OpenSection(ByVal section As String)
+        For Each n As TreeNode In main.trvDataExplorer.Nodes
+            For Each c As TreeNode In n.Nodes.Cast(Of TreeNode).Concat({n})
+                If CStr(c.Tag) = section Then main.trvDataExplorer.SelectedNode = c
+            Next
+        Next
+        Assert.Equal(section, actInput)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' timMain_Tick switches the timers on; no later test may meet their ticks.
+        main.timMain.Enabled = False
+        main.timAutoReload.Enabled = False
+        ' No section is left open and no record selected (SelectItem clears every index).
+        actInput = Nothing
+        oldInput = "nema"
+        Invoke(main, "SelectItem")
+        Global.RALLETIA.My.MyProject.Forms.MainForm = Nothing
+        For Each fld In GetType(modRALLETIA).GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
+            fld.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
+End Class
