@@ -106,7 +106,7 @@ Partial Public Class MainForm
             End If
         End With
 
-        HideOtherForms(Nothing)
+        HideOtherForms(Me)
         oldInput = "nema"
         FillExplorer()
         FillItemsCombo()

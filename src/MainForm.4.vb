@@ -552,12 +552,8 @@ ParseLineError:
     Private Sub NewProject()
 
         If BeforeClose("NewProject") Then Exit Sub
-        HideOtherForms(Nothing)
-        ' HideOtherForms closes nothing for Nothing; the editors, which show the old project's
-        ' records, close here before it is replaced.
-        For Each child As Form In MdiChildren
-            child.Close()
-        Next
+        ' Every editor closes, as none is the main window: they show the old project's records.
+        HideOtherForms(Me)
         InitNewRalletia()
         SetDataEvents()
         InitControls()
