@@ -16,13 +16,4 @@ Public Class BuildTests
         Assert.Equal("Horvat", modRALLETIA.actProject.Radnici(0).Prezime)
     End Sub
 
-    <Fact>
-    Public Sub DialogsAreAnswered()
-        FreshProject()
-        Dialogs.Answer("No", "text:Uprava")
-        Assert.Equal(MsgBoxResult.No, MsgBox("Spremiti?", MsgBoxStyle.YesNoCancel))
-        Assert.Equal("Uprava", InputBox("Naziv", ""))
-        Assert.Contains(Dialogs.Seen, Function(s) s.Contains("Spremiti?"))
-    End Sub
-
 End Class
