@@ -566,7 +566,7 @@ Partial Public Class MainForm
 
                     ' Godine udaljenosti od datuma proizvodnje
                     DateTime.TryParse("1.1." + VatAparat.GodProizvodnje, DateProizvodnje)
-                    DaniRazlika = DateDiff(DateInterval.Day, Today, DateProizvodnje)
+                    DaniRazlika = DateDiff(DateInterval.Day, DateProizvodnje, Today)
 
                     If VatAparat.Provjere.Count > 0 Then
 
@@ -587,16 +587,12 @@ Partial Public Class MainForm
 
                         If Not TromjMjPregled Is Nothing Then
 
-                            ' Misli se ukloniti 90 dana jer se vrši retroaktivna provjera
                             DateTime.TryParse(TromjMjPregled.DatProvjere, PonovnoIspitivanje)
 
-                            ' Umanjuje za 90 dana provjeru
+                            ' Sljedeća provjera je 90 dana nakon posljednje
 
                             GodMjRazlika = DateDiff(DateInterval.Day, Today, PonovnoIspitivanje)
-                            ' The day count to DatProvjere is reduced by a fixed 90 days. A check
-                            ' dated 10 days ahead gives 10 − 90 = −80 and is reported as overdue
-                            ' by 80 days; one dated 20 days ago gives −20 − 90 = −110.
-                            GodMjRazlika -= 90
+                            GodMjRazlika += 90
 
                         End If
 
@@ -643,9 +639,9 @@ Partial Public Class MainForm
 
                 ' The year is parsed as "1.1." followed by GodProizvodnje, using the current
                 ' culture's date order. If it does not parse, TryParse sets DateTime.MinValue and
-                ' DaniRazlika becomes a very large negative number.
+                ' DaniRazlika becomes a very large number.
                 DateTime.TryParse("1.1." + VatAparat.GodProizvodnje, DateProizvodnje)
-                DaniRazlika = DateDiff(DateInterval.Day, Today, DateProizvodnje)
+                DaniRazlika = DateDiff(DateInterval.Day, DateProizvodnje, Today)
 
                 ' With a null Provjere list, this section prints nothing for the item. The regular
                 ' and control sections print a not-inspected line for the same case.
@@ -666,12 +662,11 @@ Partial Public Class MainForm
                             DateTime.TryParse(DvogodPregled.DatProvjere, PonovnoIspitivanje)
                             GodMjRazlika = DateDiff(DateInterval.Day, Today, PonovnoIspitivanje)
                             ' This follows the same rule as the regular checks, but with 365 days.
-                            ' A DvaMjeseci check dated 100 days ahead gives 100 − 365 = −265.
-                            GodMjRazlika -= 365
+                            GodMjRazlika += 365
 
                         End If
 
-                        ' DaniRazlika is the day count from today to 1 January of GodProizvodnje.
+                        ' DaniRazlika is the day count from 1 January of GodProizvodnje to today.
                         ' An item gets a day count only when that exceeds 365 and GodMjRazlika is
                         ' under nDays.
                         If GodMjRazlika < nDays And DaniRazlika > 365 Then
@@ -715,7 +710,7 @@ Partial Public Class MainForm
                 PetogodPregled = Nothing
 
                 DateTime.TryParse("1.1." + VatAparat.GodProizvodnje, DateProizvodnje)
-                DaniRazlika = DateDiff(DateInterval.Day, Today, DateProizvodnje)
+                DaniRazlika = DateDiff(DateInterval.Day, DateProizvodnje, Today)
 
                 If Not VatAparat.Provjere Is Nothing Then
 
@@ -733,9 +728,8 @@ Partial Public Class MainForm
 
                             DateTime.TryParse(PetogodPregled.DatProvjere, PonovnoIspitivanje)
                             GodMjRazlika = DateDiff(DateInterval.Day, Today, PonovnoIspitivanje)
-                            ' 1825 is 5 × 365 days. A PetGodina check dated 200 days ahead gives
-                            ' 200 − 1825 = −1625.
-                            GodMjRazlika -= 1825
+                            ' 1825 is 5 × 365 days.
+                            GodMjRazlika += 1825
 
                         End If
 

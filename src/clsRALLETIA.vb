@@ -2203,6 +2203,14 @@ Public Class clsRALLETIA
         If actRadOkolis IsNot Nothing Then
             With actRadOkolis
                 TempData(0) = .NazRadProIliRadProstora
+                If .PodOIspitivanju IsNot Nothing Then
+                    If .PodOIspitivanju.Count > 0 Then
+                        With .PodOIspitivanju.Item(.PodOIspitivanju.Count - 1)
+                            TempData(1) = .Opis1
+                            TempData(2) = .DatPonIspitivanja
+                        End With
+                    End If
+                End If
             End With
         End If
         Return TempData

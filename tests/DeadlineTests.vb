@@ -1,3 +1,5 @@
+Imports System.Text.RegularExpressions
+
 ''' <summary>
 ''' The deadline checks of the Data menu's "Provjeri rokove" group and the toolbar's tbbCheck,
 ''' and the lists of workers without training. Each group gets one record due within the
@@ -79,18 +81,36 @@ Public Class DeadlineTests
         Assert.False(Due(t, "Ured"))
     End Sub
 
+    ''' <summary>The lines of one extinguisher section that name a record, with their spaces collapsed.</summary>
+    Private Shared Function ExtinguisherLines(ByVal text As String, ByVal section As String) As String()
+        Dim part = text.Split({"VATROGASNI APARATI "}, StringSplitOptions.None).First(Function(p) p.StartsWith(section))
+        Return part.Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("VA")).Select(Function(l) Regex.Replace(l, "\s+", " ")).ToArray()
+    End Function
+
     <Fact>
-    Public Sub FireExtinguishers()
+    Public Sub FireExtinguishersThreeMonthCheck()
         FreshProject()
         ' A three-monthly check is due 90 days after its date.
-        For Each m In {New With {.Ozn = "VA-1", .Dana = 100}, New With {.Ozn = "VA-2", .Dana = 200}}
-            Dim s As New clsVatAparat With {.Oznaka = m.Ozn, .Smjestaj = "Hodnik", .GodProizvodnje = "2020"}
+        For Each m In {New With {.Ozn = "VA1", .Smj = "Ulaz", .Dana = -100}, New With {.Ozn = "VA2", .Smj = "Izlaz", .Dana = -10}}
+            Dim s As New clsVatAparat With {.Oznaka = m.Ozn, .Smjestaj = m.Smj, .GodProizvodnje = "2015"}
             s.Provjere.Add(New clsProvjera With {.TriMjeseca = True, .DatProvjere = Dan(m.Dana)})
             modRALLETIA.actProject.VatAparati.Add(s)
         Next
         Dim t = Check(Function(f) f.VatrogasniAparatiToolStripMenuItem, "30")
-        Assert.True(Due(t, "VA-1, Hodnik"))
-        Assert.False(Due(t, "VA-2, Hodnik"))
+        Assert.Equal({"VA1, Ulaz /Datum ponovnog ispitivanja istekao prije 10 dana"}, ExtinguisherLines(t, "REDOVNI"))
+    End Sub
+
+    ''' <summary>The periodic (12-month) and control (5-year) checks count only for an extinguisher old enough.</summary>
+    <Fact>
+    Public Sub FireExtinguishersPeriodicAndControlChecks()
+        FreshProject()
+        Dim s As New clsVatAparat With {.Oznaka = "VA3", .Smjestaj = "Hodnik", .GodProizvodnje = CStr(Today.Year - 10)}
+        s.Provjere.Add(New clsProvjera With {.DvaMjeseci = True, .DatProvjere = Dan(-350)})
+        s.Provjere.Add(New clsProvjera With {.PetGodina = True, .DatProvjere = Dan(-1820)})
+        modRALLETIA.actProject.VatAparati.Add(s)
+        Dim t = Check(Function(f) f.VatrogasniAparatiToolStripMenuItem, "30")
+        Assert.Equal({"VA3, Hodnik /Datum ponovnog ispitivanja za 15 dana"}, ExtinguisherLines(t, "PERIODIČKI"))
+        Assert.Equal({"VA3, Hodnik /Datum ponovnog ispitivanja za 5 dana"}, ExtinguisherLines(t, "KONTROLNI"))
     End Sub
 
     <Fact>

@@ -449,7 +449,9 @@ Public Class ReportTests
         ana.ZdrSposobnosti.Add(New clsZdrSposobnost With {.DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika = "01.09.2025"})
         modRALLETIA.actProject.Radnici.Add(ana)
         modRALLETIA.actProject.Radnici.Add(New clsRadnik With {.Ime = "Ivan", .Prezime = "Babić"})
-        modRALLETIA.actProject.RadOkolisi.Add(New clsRadOkolis With {.NazRadProIliRadProstora = "Radionica"})
+        Dim okolis As New clsRadOkolis With {.NazRadProIliRadProstora = "Radionica"}
+        okolis.PodOIspitivanju.Add(New clsOkolisIspitivanje With {.Opis1 = "15.03.2024", .DatPonIspitivanja = "15.03.2026"})
+        modRALLETIA.actProject.RadOkolisi.Add(okolis)
 
         Using f As New MainForm
             Click(f, "tbbRokZaPonIspIPreglede_Click")
@@ -459,6 +461,8 @@ Public Class ReportTests
         Assert.Equal({"Ana Horvat", "Ivan Babić"}, At(doc, "Ime Prezime"))
         Assert.Equal({"01.09.2025", ""}, At(doc, "DatDoKadaSeMoraPriNovaSvjOZdrSpoRadnika"))
         Assert.Equal({"Radionica"}, At(doc, "NazRadProIliRadProstora"))
+        Assert.Equal({"15.03.2024"}, At(doc, "Opis1"))
+        Assert.Equal({"15.03.2026"}, At(doc, "DatPonIspitivanja"))
     End Sub
 
     ''' <summary>An empty register prints an empty form or nothing, with no error on the way.</summary>
