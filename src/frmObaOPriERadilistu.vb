@@ -314,7 +314,12 @@ Public Class frmObaOPriERadilistu
                 .Poslovodja.NazRadMjesta = Me.txtZanimanje2.Text
                 iSelData = Me.cmbOcjOspOvlRadnici.SelectedIndex
                 ' With no combo selection, the record keeps its previous authorised worker.
-                If iSelData >= 0 And actDataBase.OvlRadnici.Count > 0 Then .ProOvlRadnik = actDataBase.OvlRadnici(iSelData)
+                If iSelData >= 0 And actDataBase.OvlRadnici.Count > 0 Then
+                    .ProOvlRadnik = actDataBase.OvlRadnici(iSelData)
+                    ' The notice (CreatePR) prints the authorised persons of Ovlastenici: the one chosen here.
+                    .Ovlastenici.Clear()
+                    .Ovlastenici.Add(.ProOvlRadnik)
+                End If
 
             End With
 

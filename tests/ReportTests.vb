@@ -11,6 +11,7 @@ Public Class ReportTests
         modRALLETIA.iSelCombo = -1
         modRALLETIA.iSelEleInsItem = -1
         modRALLETIA.iSelVatApaItem = -1
+        modRALLETIA.iSelPriGradilista = -1
         modRALLETIA.mswApp = Nothing
     End Sub
 
@@ -373,23 +374,34 @@ Public Class ReportTests
         Assert.Equal({"Ivo Kos"}, At(doc, "Izvjestitelj"))
     End Sub
 
-    ''' <summary>The worksite notice prints each authorised person in a section of his own.</summary>
+    ''' <summary>The worksite notice prints the authorised person chosen on its form in its OPR-b section.</summary>
     <Fact>
-    Public Sub WorksiteNoticeWithItsAuthorisedPersons()
+    Public Sub WorksiteNoticeWithItsAuthorisedPerson()
         Prepare("OPR-a")
-        Dim radiliste As New clsPriRadiliste With {.PunaAdresa = "Jarun bb, Zagreb", .VrsRadova = "Zidanje"}
-        radiliste.Rukovoditelj = New clsRadnik With {.Ime = "Ivo", .Prezime = "Kos"}
-        radiliste.Ovlastenici.Add(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .NazRadMjesta = "Poslovođa"})
-        radiliste.Ovlastenici.Add(New clsRadnik With {.Ime = "Ivan", .Prezime = "Babić", .StrSprema = "VSS"})
-
-        modRALLETIA.CreatePR(radiliste)
+        modRALLETIA.FileName = TempDir().Replace("/", "\") & "\projekt.zer"
+        Assert.True(modRALLETIA.SaveProjectData())
+        modRALLETIA.actDataBase.OvlRadnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat", .NazRadMjesta = "Poslovođa"})
+        Dim main = Global.RALLETIA.My.MyProject.Forms.MainForm
+        modRALLETIA.actInput = "//OstaliObrasci/ObaOPocIzvRadova"
+        Invoke(main, "ShowActiveInput", modRALLETIA.actInput)
+        Dim f = CType(main.MdiChildren.First(Function(x) CStr(x.Tag) = modRALLETIA.actInput), frmObaOPriERadilistu)
+        Invoke(f, "frmObaOPriRadilistu_Enter", f, EventArgs.Empty)
+        Click(f, "butDodaj_Click")
+        f.txtAdresa.Text = "Jarun bb, Zagreb"
+        f.txtBrojZaposlenika.Text = "12"
+        f.txtIme1.Text = "Ivo"
+        f.txtPrezime1.Text = "Kos"
+        f.cmbOcjOspOvlRadnici.SelectedIndex = 0
+        Click(f, "butSpremi_Click")
+        Click(main, "tbbPriRadilista_Click")
+        Dim h = f.Handle
+        f.Close()
 
         Dim doc = Report("OPR-a")
         Assert.Equal({"Jarun bb, Zagreb"}, At(doc, "PunaAdresa"))
         Assert.Equal({"Ivo Kos"}, At(doc, "Rukovoditelj Ime Prezime"))
-        Assert.Equal({"Ana Horvat", "Ivan Babić"}, At(doc, "Ime Prezime"))
-        Assert.Equal({"Poslovođa", ""}, At(doc, "NazRadMjesta"))
-        Assert.Equal({"", "VSS"}, At(doc, "StrSprema"))
+        Assert.Equal({"Ana Horvat"}, At(doc, "Ime Prezime"))
+        Assert.Equal({"Poslovođa"}, At(doc, "NazRadMjesta"))
     End Sub
 
     <Fact>
