@@ -127,18 +127,38 @@ Partial Public Class MainForm
             ' Also reached when the group name is known but a different section is open.
             MsgBox("Odgovarajuća grupa podataka nije odabrana!")
         End If
-' Runs on every path, including after the message, and matches against Radnici whatever section is
-' open.
+' Runs on every path, including after the message: the pick of frmPriUpisanih (PrikazItemID) is
+' selected only when its register's section is open.
 PrikazForma:
-        If PrikazItemDescription = "Radnici" Then
+        If PrikazItemDescription = "Radnici" And actInput Like "//Radnici*" Then
             i = -1
             For Each Radnik As clsRadnik In actProject.Radnici
                 i = i + 1
-                If Radnik.EviBroj = SeaItemID Then
+                If Radnik.EviBroj = PrikazItemID Then
                     cmbIDs.SelectedIndex = i
                 End If
             Next
 
+        End If
+
+        If PrikazItemDescription = "StrIUreSPovOpasnostima" And actInput Like "//Sredstva_rada/StrIUreSPovOpasnostima*" Then
+            i = -1
+            For Each Stroj As clsStrojIUreSPovOpasnostima In actProject.StrIUreSPovOpasnostima
+                i = i + 1
+                If Stroj.EviBroj = PrikazItemID Then
+                    cmbIDs.SelectedIndex = i
+                End If
+            Next
+        End If
+
+        If PrikazItemDescription = "VatAparati" And actInput Like "//Sredstva_rada/VatAparati*" Then
+            i = -1
+            For Each VatAparat As clsVatAparat In actProject.VatAparati
+                i = i + 1
+                If VatAparat.EviBroj = PrikazItemID Then
+                    cmbIDs.SelectedIndex = i
+                End If
+            Next
         End If
 
 

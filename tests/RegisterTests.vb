@@ -101,6 +101,32 @@ Public Class RegisterTests
         Assert.Equal("Bušilica", main.cmbDescriptions.Text)
     End Sub
 
+    ''' <summary>The pick in "Prikaži upisane" is shown in its register's section, and in no other.</summary>
+    <Fact>
+    Public Sub ShowSearchSelectsTheListsPickInItsSectionOnly()
+        Worker("Ana", "Horvat")
+        Worker("Ivo", "Kovač")
+        Machine("Pila")
+        Machine("Bušilica")
+        ' No search made: its message is answered, the pick is still shown.
+        SeaItemDescription = Nothing
+        SeaItemID = 1
+        OpenSection("//Radnici/OpciPodORadniku")
+        Click(main, "miDataRadPrikazi_Click")
+        Dim list = main.MdiChildren.OfType(Of frmPriUpisanih).Single()
+        Invoke(list, "dgvPrikaz_CellClick", list.dgvPrikaz, New DataGridViewCellEventArgs(0, 1))
+        Click(main, "tbbShoSearch_Click")
+        Assert.Equal("Kovač Ivo", main.cmbDescriptions.Text)
+
+        OpenSection("//Sredstva_rada/StrIUreSPovOpasnostima")
+        main.cmbDescriptions.SelectedIndex = 0
+        Click(main, "tbbShoSearch_Click")
+        Assert.Equal("Pila", main.cmbDescriptions.Text)
+        OpenSection("//Sredstva_rada/OstStrIUredaji")
+        Click(main, "tbbShoSearch_Click")
+        Assert.Equal(-1, main.cmbIDs.SelectedIndex)
+    End Sub
+
     <Fact>
     Public Sub SearchWithoutAHitListsNothing()
         Machine("Pila")
