@@ -670,6 +670,10 @@ ErrorInfo:
                     fsSource.Close()
 
                     If Dir(FileName & ".sav") <> "" Then Kill(FileName & ".sav")
+                    ' The window shows the reloaded records: the unit tree and the open section's lists.
+                    oldInput = "nema"
+                    FillExplorer()
+                    FillItemsCombo()
                 End If
             End If
 

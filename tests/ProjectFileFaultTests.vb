@@ -31,9 +31,12 @@ Public Class ProjectFileFaultTests
     Public Sub WithTheTimersRunningAProjectSavedByAnotherInstanceIsReadBack()
         FileName = Path.Combine(TempDir(), "a.zer")
         actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})
+        AddOrgUnit("/Uprava")
         SaveProjectData()
-        ' Another instance saves the project some seconds later.
-        File.WriteAllText(FileName, File.ReadAllText(FileName).Replace("<Ime>Ana</Ime>", "<Ime>Anita</Ime>"))
+        main.FillExplorer()
+        OpenSection("//Radnici/OpciPodORadniku")
+        ' Another instance saves the project some seconds later, with a worker and a unit renamed.
+        File.WriteAllText(FileName, File.ReadAllText(FileName).Replace("<Ime>Ana</Ime>", "<Ime>Anita</Ime>").Replace("/Uprava", "/Nabava"))
         File.SetLastWriteTime(FileName, Now.AddSeconds(10))
 
         ' The timers as the start switches them on, left to tick for up to six seconds (a reload needs its second tick).
@@ -45,6 +48,8 @@ Public Class ProjectFileFaultTests
         Loop
 
         Assert.Equal("Anita", actProject.Radnici(0).Ime)
+        Assert.Equal({"Nabava"}, main.fgExplorer.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({"Horvat Anita"}, main.cmbDescriptions.Items.Cast(Of Object).Select(Function(x) CStr(x)))
     End Sub
 
     <Fact>
