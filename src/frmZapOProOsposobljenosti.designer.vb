@@ -175,6 +175,7 @@ Partial Class frmZapOProOsposobljenosti
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(612, 721)
         Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "Radnik i zapisnik"
         '
         'GroupBox9
         '
