@@ -22,10 +22,10 @@ Public Class InfoForm
         Dim workingArea As Rectangle = Screen.GetWorkingArea(New Point(0, 0))
         With Me
             ' StartPosition is Manual, so this position is kept on load.
-            .Top = 0
+            .Top = workingArea.Top
             ' Right-aligns the form's outer width, not its 312-pixel client width. For example, a
-            ' 1920-wide working area and a 328-wide form give Left = 1592.
-            .Left = workingArea.Width - .Width
+            ' working area ending at 1920 and a 328-wide form give Left = 1592.
+            .Left = workingArea.Right - .Width
         End With
     End Sub
 End Class
