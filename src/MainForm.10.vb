@@ -255,13 +255,13 @@ Partial Public Class MainForm
                     actFormOzljBolPoremecaji.FillData()
                 End If
             ' Unlike the other sections, this one reads from actDataBase rather than actProject.
-            ' It sets iSelData, and the loop count alone decides its value.
+            ' It sets iSelData from the loop count, or -1 when nothing is picked.
             Case "//ZasSredstva"
                 If Not actFormSredstva Is Nothing Then
                     ' The count stops at the combo position. With 3 records and SelectedIndex 1,
                     ' iSelData ends at 1. With an empty collection it stays -1. If SelectedIndex
-                    ' is -1 or past the end, the loop runs out and leaves the last position, 2 in
-                    ' this example.
+                    ' is past the end, the loop runs out and leaves the last position, 2 in
+                    ' this example. If SelectedIndex is -1, iSelData is set back to -1.
                     For Each objItem As clsZasSredstvo In actDataBase.ZasSredstva
                         iSelData += 1
                         iSelCombo += 1
@@ -269,10 +269,11 @@ Partial Public Class MainForm
                             Exit For
                         End If
                     Next
+                    If cmbIDs.SelectedIndex < 0 Then iSelData = -1
                     actFormSredstva.FillData()
                 End If
-            ' Here and in the three branches below, no assignment from SelectedIndex follows the
-            ' loop, so the index is whatever the count reached, as worked out for iSelData above.
+            ' Here and in the three branches below, the index is whatever the count reached, or -1
+            ' when nothing is picked, as worked out for iSelData above.
             Case "//OstaliObrasci/ObaOPocIzvRadova"
                 If Not actFormObaOPrivRadilistu Is Nothing Then
                     ' The loop walks actProject.PriRadilista, but the form refreshed afterwards is
@@ -284,6 +285,7 @@ Partial Public Class MainForm
                             Exit For
                         End If
                     Next
+                    If cmbIDs.SelectedIndex < 0 Then iSelPriGradilista = -1
                     actFormObaOPrivRadilistu.FillData()
                 End If
             Case "//OstaliObrasci/ObaOOzljNaRadu"
@@ -297,6 +299,7 @@ Partial Public Class MainForm
                             Exit For
                         End If
                     Next
+                    If cmbIDs.SelectedIndex < 0 Then iSelDogSmrtOzljeda = -1
                     actFormDogadaji.FillData()
                 End If
             Case "//OstaliObrasci/UpuRA1"
@@ -308,6 +311,7 @@ Partial Public Class MainForm
                             Exit For
                         End If
                     Next
+                    If cmbIDs.SelectedIndex < 0 Then iSelUpuRA1Item = -1
                     actFormUpuRA1.FillData()
                 End If
             Case "//OstaliObrasci/ZapOProOsposobljenosti"
@@ -319,6 +323,7 @@ Partial Public Class MainForm
                             Exit For
                         End If
                     Next
+                    If cmbIDs.SelectedIndex < 0 Then iSelZapOOspItem = -1
                     actFormZapOProOsposobljenosti.FillData()
                 End If
         End Select
