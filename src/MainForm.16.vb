@@ -40,6 +40,7 @@ Partial Public Class MainForm
         ' culture is restored after all sheets are read.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
 
+        Try
         wbk = tmp.Workbooks.Open(sExcelFile)
 
         AppIsBusy(Cursors.WaitCursor)
@@ -119,11 +120,13 @@ Partial Public Class MainForm
 
         txtInfo.AppendText("Dodano je: " + i.ToString + " radnika." + vbCrLf)
 
+        Finally
         Threading.Thread.CurrentThread.CurrentCulture = culture
 
         tmp.Quit()
 
         AppIsBusy(Cursors.Default)
+        End Try
 
         tmp = Nothing
 
