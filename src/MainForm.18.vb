@@ -64,9 +64,9 @@ Partial Public Class MainForm
                         lblOrgUnit.Text = "Učitavam organizacijsku strukturu broj: " & iZapisRed.ToString
                         Application.DoEvents()
                         'Korak 1 
-                        sBrojOrg = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 1).Value + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 3).Value + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 5).Value + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 7).Value + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 9).Value
+                        sBrojOrg = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 1).Value & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 3).Value & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 5).Value & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 7).Value & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 9).Value
                         With Me.fgExplorer
-                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 1).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 2).Value
+                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 1).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 2).Value
                             ' Each path starts with "/" and each level appends "/code name".
                             ' C="01", D="Uprava", E="02", F="Prodaja" gives "/01 Uprava" and then
                             ' "/01 Uprava/02 Prodaja".
@@ -82,7 +82,7 @@ Partial Public Class MainForm
                         ' shared by several rows reaches DodOrgUnit once per row.
                         If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 3).Value <> "" Then
                             With Me.fgExplorer
-                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 3).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 4).Value
+                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 3).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 4).Value
                                 sNazivOrgu = BrojOrgNiv1 & "/" & sNazivOrgu
                                 DodOrgUnit(sNazivOrgu, sBrojOrg)
                             End With
@@ -91,7 +91,7 @@ Partial Public Class MainForm
                             'KORAK 3 Ako postoji treći dio podataka  
                             If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 5).Value <> "" Then
                                 With Me.fgExplorer
-                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 5).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 6).Value
+                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 5).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 6).Value
                                     sNazivOrgu = BrojOrgNiv2 & "/" & sNazivOrgu
                                     DodOrgUnit(sNazivOrgu, sBrojOrg)
                                 End With
@@ -100,7 +100,7 @@ Partial Public Class MainForm
                                 'KORAK 4 Ako postoji cetvrti dio podataka
                                 If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 7).Value <> "" Then
                                     With Me.fgExplorer
-                                        sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 7).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 8).Value
+                                        sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 7).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 8).Value
                                         sNazivOrgu = BrojOrgNiv3 & "/" & sNazivOrgu
                                         DodOrgUnit(sNazivOrgu, sBrojOrg)
                                     End With
@@ -109,7 +109,7 @@ Partial Public Class MainForm
                                     'KORAK 5 Ako postoji peti dio podataka   
                                     If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 9).Value <> "" Then
                                         With Me.fgExplorer
-                                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 9).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 10).Value
+                                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 9).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 10).Value
                                             sNazivOrgu = BrojOrgNiv4 & "/" & sNazivOrgu
                                             DodOrgUnit(sNazivOrgu, sBrojOrg)
                                         End With
@@ -118,7 +118,7 @@ Partial Public Class MainForm
                                         'KORAK 6 Ako postoji šesti dio podataka 
                                         If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 11).Value <> "" Then
                                             With Me.fgExplorer
-                                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 11).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 12).Value
+                                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 11).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 12).Value
                                                 sNazivOrgu = BrojOrgNiv5 & "/" & sNazivOrgu
                                                 DodOrgUnit(sNazivOrgu, sBrojOrg)
                                             End With
@@ -127,7 +127,7 @@ Partial Public Class MainForm
                                             'KORAK 7 AKo postoji sedmi dio podataka 
                                             If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 13).Value <> "" Then
                                                 With Me.fgExplorer
-                                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 13).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 14).Value
+                                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 13).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 14).Value
                                                     sNazivOrgu = BrojOrgNiv6 & "/" & sNazivOrgu
                                                     DodOrgUnit(sNazivOrgu, sBrojOrg)
                                                 End With
@@ -136,7 +136,7 @@ Partial Public Class MainForm
                                                 'KORAK 8 Ako postoji osmi dio podataka 
                                                 If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 15).Value <> "" Then
                                                     With Me.fgExplorer
-                                                        sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 15).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 16).Value
+                                                        sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 15).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 16).Value
                                                         sNazivOrgu = BrojOrgNiv7 & "/" & sNazivOrgu
                                                         DodOrgUnit(sNazivOrgu, sBrojOrg)
                                                     End With
@@ -145,7 +145,7 @@ Partial Public Class MainForm
                                                     'KORAK 9 Ako postoji deveti dio podataka 
                                                     If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 17).Value <> "" Then
                                                         With Me.fgExplorer
-                                                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 17).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 18).Value
+                                                            sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 17).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 18).Value
                                                             sNazivOrgu = BrojOrgNiv8 & "/" & sNazivOrgu
                                                             DodOrgUnit(sNazivOrgu, sBrojOrg)
                                                         End With
@@ -154,7 +154,7 @@ Partial Public Class MainForm
                                                         'KORAK 10 Ako postoji deseti dio podataka 
                                                         If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 19).Value <> "" Then
                                                             With Me.fgExplorer
-                                                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 19).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 20).Value
+                                                                sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 19).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 20).Value
                                                                 sNazivOrgu = BrojOrgNiv9 & "/" & sNazivOrgu
                                                                 DodOrgUnit(sNazivOrgu, sBrojOrg)
                                                             End With
@@ -163,7 +163,7 @@ Partial Public Class MainForm
                                                             'KORAK 11 Ako postoji jedanaesti dio podataka 
                                                             If xlWorkSheet.Cells(iZapisRed, iZapisKolona + 21).Value <> "" Then
                                                                 With Me.fgExplorer
-                                                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 21).Value + " " + xlWorkSheet.Cells(iZapisRed, iZapisKolona + 22).Value
+                                                                    sNazivOrgu = xlWorkSheet.Cells(iZapisRed, iZapisKolona + 21).Value & " " & xlWorkSheet.Cells(iZapisRed, iZapisKolona + 22).Value
                                                                     sNazivOrgu = BrojOrgNiv10 & "/" & sNazivOrgu
                                                                     DodOrgUnit(sNazivOrgu, sBrojOrg)
                                                                 End With
