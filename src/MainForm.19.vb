@@ -52,6 +52,7 @@ Partial Public Class MainForm
         ' Cell reads and Format below run under en-US. The saved culture is put back once every
         ' sheet is read.
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+        Try
         objWorkbook = objExcel.Workbooks.Open(fileExcel)
 
         AppIsBusy(System.Windows.Forms.Cursors.WaitCursor)
@@ -124,6 +125,7 @@ Partial Public Class MainForm
 
         txtInfo.AppendText("Dodano je: " + UceniRadnici.ToString + " radnika." + vbCrLf)
 
+        Finally
         System.Threading.Thread.CurrentThread.CurrentCulture = cultureInfo__6
         objExcel.Quit()
         lblOrgUnit.Text = "Organizacijska jedinica:"
@@ -131,6 +133,7 @@ Partial Public Class MainForm
         AppIsBusy(System.Windows.Forms.Cursors.Default)
 
         objExcel = Nothing
+        End Try
 
     End Sub
 
