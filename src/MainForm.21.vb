@@ -36,6 +36,7 @@ Partial Public Class MainForm
                 ' machine culture. The saved culture is restored before Quit.
                 System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
+                Try
                 xlWorkbook = .Workbooks.Open(sFileName)
                 AppIsBusy(System.Windows.Forms.Cursors.WaitCursor)
                 iItems = 0
@@ -89,18 +90,23 @@ Partial Public Class MainForm
                     FillExplorer()
                 Next
                 Me.txtInfo.AppendText("Dodano je: " & iItems.ToString & " radnika." & CR & LF)
+                Finally
                 System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
                 .Quit()
                 AppIsBusy(System.Windows.Forms.Cursors.Default)
+                End Try
             End With
         End If
 
     End Sub
 
     Private Sub miPodUciPodORadnicima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miPodUciPodORadnicima.Click
-        ' Any error raised during the import ends it here without a message.
-        On Error Resume Next
-        UciPodORadnicimaALVADEX()
+        ' Any error raised during the import ends it here and is shown to the user.
+        Try
+            UciPodORadnicimaALVADEX()
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 #End Region
