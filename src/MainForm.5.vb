@@ -88,12 +88,14 @@ err_:
             Else
                 If Node.NextNode Is Nothing Then
                     Node = Node.Parent
+                    If Node Is Nothing Then Return Nothing
                     iLevel = CInt(sbLevel(CStr(Node.Tag), "/"))
                     If Not Node.NextNode Is Nothing Then
                         Node = Node.NextNode
                     Else
                         iLevel = iLevel + 1
                         Node = Node.Parent
+                        If Node Is Nothing Then Return Nothing
                         iLevel = CInt(sbLevel(CStr(Node.Tag), "/"))
                         If Not Node.NextNode Is Nothing Then
                             Node = Node.NextNode
@@ -185,8 +187,8 @@ err_:
         Dim srgName As String
 
         With fgExplorer
-            ' With an empty tree there is no node to hang a subunit under.
-            If .Nodes.Count < 1 Then Exit Sub
+            ' With an empty tree or no selection there is no node to hang a subunit under.
+            If .Nodes.Count < 1 OrElse .SelectedNode Is Nothing Then Exit Sub
             iLevel = CInt(sbLevel(CStr(.SelectedNode.Tag), "/"))
             srgName = InputBox("Unesi naziv Organizacijske podjedinice", "")
             If srgName = "" Then
