@@ -11,7 +11,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub tbbRemItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbbRemItem.Click
 
-        If Me.cmbIDs.SelectedItem < 0 Then Exit Sub
+        If Me.cmbIDs.SelectedIndex < 0 Then Exit Sub
         If Me.cmbDescriptions.SelectedIndex >= 0 Then
             Select Case MsgBox("Želite li izbrisati " & cmbDescriptions.Text & " iz evidencije?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
                 Case MsgBoxResult.Yes
@@ -196,8 +196,8 @@ Partial Public Class MainForm
                     Exit Sub
             End Select
         End If
-        ' This line is reached after Yes, and also when no description is selected. In the second
-        ' case nothing is removed but the report is still saved.
+        ' This line is reached after Yes, and also when an ID but no description is selected. In
+        ' the second case nothing is removed but the report is still saved.
         SaveReport()
     End Sub
 
