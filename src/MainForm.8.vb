@@ -191,6 +191,9 @@ PrikazForma:
         Call trvDataExplorer_AfterSelect(Nothing, Nothing)
     End Sub
 
+    Private ReadOnly fntTrvNodeRegular As New Font("Tahoma", 11, FontStyle.Regular)
+    Private ReadOnly fntTrvNodeSelected As New Font("Tahoma", 10, FontStyle.Bold)
+
     Private Sub trvDataExplorer_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvDataExplorer.AfterSelect
         Dim Parent As TreeNode, Child As TreeNode
 
@@ -209,16 +212,16 @@ PrikazForma:
                 ' Only nodes that already carry their own font are reset, and only on the top two
                 ' levels, so a bold node deeper in the tree stays bold.
                 With Parent
-                    If Not .NodeFont Is Nothing Then .NodeFont = New Font("Tahoma", 11, FontStyle.Regular)
+                    If Not .NodeFont Is Nothing Then .NodeFont = fntTrvNodeRegular
                     For Each Child In Parent.Nodes
                         With Child
-                            If Not .NodeFont Is Nothing Then .NodeFont = New Font("Tahoma", 11, FontStyle.Regular)
+                            If Not .NodeFont Is Nothing Then .NodeFont = fntTrvNodeRegular
                         End With
                     Next
                 End With
             Next
 
-            trvDataExplorer.SelectedNode.NodeFont = New Font("Tahoma", 10, FontStyle.Bold)
+            trvDataExplorer.SelectedNode.NodeFont = fntTrvNodeSelected
         End With
     End Sub
 End Class
