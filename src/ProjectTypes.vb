@@ -12,8 +12,8 @@ Public Class clsPriRadilista
         RaiseEvent ActiveDataChanged(iSelPriGradilista)
     End Sub
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
-        ' Any error, such as an unreadable folder or a malformed lock file, ends the function with
-        ' the default False.
+        ' Any error, such as an unreadable folder, ends the function with the default False. A lock
+        ' file that cannot be read is skipped and the remaining ones are still checked.
         On Error GoTo me_kenn
         ' Index is the 1-based EviBroj. Values below 1 return False.
         If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
@@ -25,24 +25,18 @@ Public Class clsPriRadilista
         ' All *.OIR-4 files in the project folder are read, including the current user's own. The
         ' entry counts as in use if any of them holds this EviBroj.
         Dim obj As IO.FileInfo() = dir.GetFiles("*.OIR-4")
-        Dim fs As IO.FileStream = Nothing
-        Dim mySerializer As System.Xml.Serialization.XmlSerializer = Nothing
         Dim PriRadilista As clsPriRadiliste
         For Each f1 In obj
-            fs = New IO.FileStream(f1.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(clsPriRadiliste))
-            PriRadilista = CType(mySerializer.Deserialize(fs), clsPriRadiliste)
-            If PriRadilista.EviBroj = Index Then
-                fs.Close()
+            PriRadilista = ReadLockFile(Of clsPriRadiliste)(f1.FullName)
+            If PriRadilista IsNot Nothing AndAlso PriRadilista.EviBroj = Index Then
                 Return True
             End If
         Next
-        fs.Close()
         Return False
 me_kenn:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
+        If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False
         Dim PriRadilista As clsPriRadiliste = Me(Index - 1)
         ' Project data is reloaded from disk first, so only this one entry overwrites what is
         ' stored. Entries saved by other users in the meantime are kept.
@@ -66,7 +60,7 @@ me_kenn:
         Return True
     End Function
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
+        If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False
         Dim PriRadilista As clsPriRadiliste = Me(Index - 1)
         Dim FilePath As String
         FilePath = modStrings.sbExtract(modRALLETIA.FileName, "\", True)
@@ -112,10 +106,11 @@ me_kenn:
         ' the end. In the example above, the entry goes to position 2, and that position becomes
         ' the selection.
         Me.List.Insert(liLoopVar - 1, value)
+        NewIndex = liLoopVar - 1
         Return NewIndex
     End Function
     Public Overridable Overloads Function Add(ByVal value As clsPriRadiliste) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
     Default Public Overridable Property Item(ByVal index As Integer) As clsPriRadiliste
         Get
@@ -163,6 +158,9 @@ Public Class clsProRasvjete
         ' makes the match case-insensitive. Characters such as ?, # or [ in the keyword act as
         ' pattern symbols.
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         ' The search always covers modRALLETIA.actProject.ProRasvjete, whatever instance it is
         ' called on.
         For Each liProRas As clsProRasvjeta In modRALLETIA.actProject.ProRasvjete
@@ -181,24 +179,18 @@ Public Class clsProRasvjete
         dir = New IO.DirectoryInfo(FilePath)
         ' Every *.pr file counts as a lock, including the current user's own.
         Dim obj As IO.FileInfo() = dir.GetFiles("*.pr")
-        Dim fs As IO.FileStream = Nothing
-        Dim mySerializer As System.Xml.Serialization.XmlSerializer = Nothing
         Dim ProRasvjeta As clsProRasvjeta
         For Each f1 In obj
-            fs = New IO.FileStream(f1.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(clsProRasvjeta))
-            ProRasvjeta = CType(mySerializer.Deserialize(fs), clsProRasvjeta)
-            If ProRasvjeta.EviBroj = Index Then
-                fs.Close()
+            ProRasvjeta = ReadLockFile(Of clsProRasvjeta)(f1.FullName)
+            If ProRasvjeta IsNot Nothing AndAlso ProRasvjeta.EviBroj = Index Then
                 Return True
             End If
         Next
-        fs.Close()
         Return False
 me_kenn:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
+        If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False
         Dim ProRasvjeta As clsProRasvjeta = Me(Index - 1)
         ' Reloading before the merge keeps entries that other users have saved since.
         If Not modRALLETIA.LoadProjectData() Then Return False
@@ -216,7 +208,7 @@ me_kenn:
         Return True
     End Function
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
+        If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False
         Dim ProRasvjeta As clsProRasvjeta = Me(Index - 1)
         Dim FilePath As String
         FilePath = modStrings.sbExtract(modRALLETIA.FileName, "\", True)
@@ -334,6 +326,7 @@ me_kenn:
         value.EviBroj = liTestVar
         modRALLETIA.iSelProRasItem = liLoopVar - 1
         Me.List.Insert(liLoopVar - 1, value)
+        NewIndex = liLoopVar - 1
         Return NewIndex
     End Function
     Default Public Overridable Property Item(ByVal index As Integer) As clsProRasvjeta

@@ -253,6 +253,22 @@ Partial Module modRALLETIA
         End Try
     End Function
 
+    ''' <summary>
+    ''' Reads the record held in one user's lock file, written by MarkAsReadOnly. Returns Nothing
+    ''' when the file cannot be read, for example while it is still being written.
+    ''' </summary>
+    Function ReadLockFile(Of T As Class)(ByVal LockPath As String) As T
+        Dim fs As System.IO.FileStream = Nothing
+        Try
+            fs = New System.IO.FileStream(LockPath, System.IO.FileMode.Open, IO.FileAccess.Read)
+            Return CType(New System.Xml.Serialization.XmlSerializer(GetType(T)).Deserialize(fs), T)
+        Catch
+            Return Nothing
+        Finally
+            If fs IsNot Nothing Then fs.Close()
+        End Try
+    End Function
+
     Function Renumber() As Boolean
         ' A failure in one collection does not stop the rest, and True is returned regardless.
         On Error Resume Next
