@@ -12,7 +12,7 @@ Option Strict On
         RaiseEvent ActiveDataChanged(iSelItem)
     End Sub
     Public Overridable Overloads Function Add(ByVal value As clsPosao) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
     Default Public Overridable Property Item(ByVal index As Integer) As clsPosao
         Get
@@ -66,7 +66,7 @@ End Class
         RaiseEvent ActiveDataChanged(iSelItem)
     End Sub
     Public Overridable Overloads Function Add(ByVal value As clsProizvodacStrUredaja) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
     Default Public Overridable Property Item(ByVal index As Integer) As clsProizvodacStrUredaja
         Get
@@ -120,7 +120,7 @@ End Class
     End Sub
 
     Public Overridable Overloads Function Add(ByVal value As clsProizvodacVatAparata) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
 
     Default Public Overridable Property Item(ByVal index As Integer) As clsProizvodacVatAparata
