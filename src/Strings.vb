@@ -41,7 +41,7 @@ Public Shared Function bvbIF(ByVal Variable As Integer, ByVal Length As Integer)
     If Integer.TryParse(Variable, Variable) Then
     retValue = Variable.ToString()
         If retValue.Length > Length Then
-            retValue = Mid$(retValue, retValue.Length - Length, Length)
+            retValue = Mid$(retValue, retValue.Length - Length + 1, Length)
         Else
             ' Runs zero times when the text already has exactly Length characters.
             For ii = 1 To Length - retValue.Length
@@ -60,7 +60,7 @@ Public Shared Function bvbIF(ByVal Variable As Integer, ByVal Length As Integer,
     If Integer.TryParse(Variable, Variable) Then
     retValue = Variable.ToString()
         If retValue.Length > Length Then
-            retValue = Mid$(retValue, retValue.Length - Length, Length)
+            retValue = Mid$(retValue, retValue.Length - Length + 1, Length)
         ElseIf AddSpaces Then
             For ii = 1 To Length - retValue.Length
                 retValue = " " & retValue
@@ -172,7 +172,7 @@ Public Shared Function bvbAF(ByVal Variable As String, ByVal Length As Integer)
     Dim retValue As String = " "
     retValue = Variable.ToString()
     If retValue.Length > Length Then
-        retValue = Mid$(retValue, retValue.Length - Length, Length)
+        retValue = Mid$(retValue, retValue.Length - Length + 1, Length)
     Else
         For ii = 1 To Length - retValue.Length
             retValue = " " & retValue
@@ -282,13 +282,14 @@ Public Shared Function sbCalendarAdd(ByVal ActiveDate As String, ByVal Days As I
     Else
         Return ActiveDate
     End If
-    Dim retValue As String = (yy + Days).ToString() & "." & (mm + Months).ToString() & "." & (dd + Years).ToString()
+    Dim newDate As Date = DateSerial(dd + Years, mm + Months, yy + Days)
+    Dim retValue As String = newDate.Day.ToString() & "." & newDate.Month.ToString() & "." & newDate.Year.ToString()
     Return retValue
 End Function
 Public Shared Function sbLevel(ByVal actString As String, ByVal chSeparator As String)
-    Dim retValue As Integer, Delta As Integer = -Len(chSeparator)
+    Dim retValue As Integer, Delta As Integer = -1
     For ii = Len(actString) To 1 Step Delta
-        If Mid(actString, ii, Len(chSeparator)) Like chSeparator Then retValue = retValue + 1
+        If Mid(actString, ii, Len(chSeparator)) Like chSeparator Then retValue = retValue + 1 : ii = ii - Len(chSeparator) + 1
     Next
     Return retValue
 End Function
@@ -304,7 +305,7 @@ Public Shared Function sbExtract(ByVal actString As String, ByVal chSeparator As
         If Mid(actString, ii, Len(chSeparator)) = chSeparator Then
             nSeparators = nSeparators - 1
             If nSeparators = 0 Then
-                If leftPart Then actString = Mid(actString, 1, ii - 1) Else actString = Mid(actString, ii + 1)
+                If leftPart Then actString = Mid(actString, 1, ii - 1) Else actString = Mid(actString, ii + Len(chSeparator))
                 Return actString
             End If
         End If
@@ -327,7 +328,7 @@ Public Shared Function bvbDivide(ByVal actString As String, ByVal chSeparator As
         retValue(1) = ""
     Else
         retValue(0) = Mid$(actString, 1, sbstr)
-        retValue(1) = Mid$(actString, sbstr + 2) 'LEN(CHSEPARATOR) (ZABUNA U TZV.)
+        retValue(1) = Mid$(actString, sbstr + Len(chSeparator) + 1)
     End If
     Return retValue
 End Function
