@@ -7,7 +7,7 @@ Public Class clsStrIUreSPovOpaIspitivanja
     Inherits System.Collections.CollectionBase
 
     Public Overridable Function Add(ByVal value As clsStrIUreSPovOpaIspitivanje) As Integer
-        MyBase.List.Add(value)
+        Return MyBase.List.Add(value)
     End Function
 
     ''' <summary>
