@@ -12,7 +12,7 @@ Public Class clsAdrese
 
     Public Overridable Function Add(ByVal value As clsAdresa) As _
                             Integer
-        List.Add(value)
+        Return List.Add(value)
     End Function 'Add
 
     Default Public Overridable Property Item(ByVal index As Integer) As _
