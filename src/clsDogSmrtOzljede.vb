@@ -20,8 +20,8 @@ Public Class clsDogSmrtOzljede
     ''' </summary>
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
 
-        ' Any error, such as an unreadable mark file, jumps to the empty handler and returns
-        ' False.
+        ' An unreadable mark file is skipped. Any other error jumps to the empty handler and
+        ' returns False.
         On Error GoTo CheckIsInUse_Error
 
         If ((Index - 1) > Me.Count Or (Index - 1) < 0) Then Return False
@@ -31,20 +31,13 @@ Public Class clsDogSmrtOzljede
         Dim di As DirectoryInfo = _
         New DirectoryInfo(DirName)
         Dim aryFi As FileInfo() = di.GetFiles("*.OIR-1")
-        Dim fs As FileStream = Nothing
-        Dim XMLserial As XmlSerializer = Nothing
         Dim actDogSmrtOzljeda As clsDogSmrtOzljeda
         For Each mFi In aryFi
-            fs = New FileStream(mFi.FullName, FileMode.Open, FileAccess.Read)
-            XMLserial = New XmlSerializer(GetType(clsDogSmrtOzljeda))
-            actDogSmrtOzljeda = CType(XMLserial.Deserialize(fs), clsDogSmrtOzljeda)
-            If actDogSmrtOzljeda.EviBroj = Index Then
-                fs.Close()
+            actDogSmrtOzljeda = ReadLockFile(Of clsDogSmrtOzljeda)(mFi.FullName)
+            If actDogSmrtOzljeda IsNot Nothing AndAlso actDogSmrtOzljeda.EviBroj = Index Then
                 Return True
             End If
-            fs.Close()
         Next
-        fs.Close()
         Return False
 
 CheckIsInUse_Error:
@@ -52,7 +45,7 @@ CheckIsInUse_Error:
 
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
 
-        If ((Index - 1) > Me.Count Or (Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count Or (Index - 1) < 0) Then Return False
 
         Dim actDogSmrtOzljeda As clsDogSmrtOzljeda = Me.Item(Index - 1)
         ' Returns False without touching the mark file when the project cannot be loaded.
@@ -78,7 +71,7 @@ CheckIsInUse_Error:
 
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
 
-        If ((Index - 1) > Me.Count Or (Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count Or (Index - 1) < 0) Then Return False
 
         Dim actDogSmrtOzljeda As clsDogSmrtOzljeda = Me.Item(Index - 1)
 
