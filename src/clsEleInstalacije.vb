@@ -23,6 +23,9 @@ Public Class clsEleInstalacije
         ' Option Compare Text makes the match case-insensitive. An empty keyword matches every
         ' record, and ?, # and [ in the keyword act as Like wildcards.
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         Dim actEleInstalacija As clsEleInstalacija
         For Each actEleInstalacija In actProject.EleInstalacije
             If actEleInstalacija.ObjProstor Like KeyWord Then
@@ -33,8 +36,8 @@ Public Class clsEleInstalacije
     End Function
 
     ''' <summary>
-    ''' Uses the same marking scheme as clsDogSmrtOzljede with *.ei files. Any error jumps to the
-    ''' empty handler and returns False.
+    ''' Uses the same marking scheme as clsDogSmrtOzljede with *.ei files. A mark file that cannot
+    ''' be read is skipped; any other error jumps to the empty handler and returns False.
     ''' </summary>
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
 
@@ -47,20 +50,13 @@ Public Class clsEleInstalacije
         Dim di As DirectoryInfo = _
         New DirectoryInfo(DirName)
         Dim aryFi As FileInfo() = di.GetFiles("*.ei")
-        Dim fs As FileStream = Nothing
-        Dim XMLserial As XmlSerializer = Nothing
         Dim actEleInstalacija As clsEleInstalacija
         For Each mFi In aryFi
-            fs = New FileStream(mFi.FullName, FileMode.Open, FileAccess.Read)
-            XMLserial = New XmlSerializer(GetType(clsEleInstalacija))
-            actEleInstalacija = CType(XMLserial.Deserialize(fs), clsEleInstalacija)
-            If actEleInstalacija.EviBroj = Index Then
-                fs.Close()
+            actEleInstalacija = ReadLockFile(Of clsEleInstalacija)(mFi.FullName)
+            If actEleInstalacija IsNot Nothing AndAlso actEleInstalacija.EviBroj = Index Then
                 Return True
             End If
-            fs.Close()
         Next
-        fs.Close()
         Return False
 
 CheckIsInUse_Error:
@@ -68,7 +64,7 @@ CheckIsInUse_Error:
 
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
 
-        If ((Index - 1) > Me.Count Or (Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count Or (Index - 1) < 0) Then Return False
 
         Dim actEleInstalacija As clsEleInstalacija = Me.Item(Index - 1)
         If Not LoadProjectData() Then Return False
@@ -93,7 +89,7 @@ CheckIsInUse_Error:
 
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
 
-        If ((Index - 1) > Me.Count Or (Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count Or (Index - 1) < 0) Then Return False
 
         Dim actEleInstalacija As clsEleInstalacija = Me.Item(Index - 1)
 
