@@ -27,8 +27,6 @@ Public Class clsOpaTvari
         Dim objDirectory As DirectoryInfo
         Dim objFile As FileInfo
         Dim objFiles() As FileInfo
-        Dim objFileStream As FileStream = Nothing
-        Dim objXmlSerilizer As XmlSerializer = Nothing
         Dim objOpaTvar As clsOpaTvar
         ActDirectory = modStrings.sbExtract(FileName, "\", True)
         objDirectory = New DirectoryInfo(ActDirectory)
@@ -36,28 +34,25 @@ Public Class clsOpaTvari
         ' Every *.ot file is read, including the current user's own marker. An item this user is
         ' editing therefore also counts as in use.
         For Each objFile In objFiles
-            objFileStream = New FileStream(objFile.FullName, FileMode.Open, FileAccess.Read)
-            objXmlSerilizer = New XmlSerializer(GetType(clsOpaTvar))
-            objOpaTvar = CType(objXmlSerilizer.Deserialize(objFileStream), clsOpaTvar)
+            objOpaTvar = ReadLockFile(Of clsOpaTvar)(objFile.FullName)
             ' The match is on EviBroj, so Index must be the item's number. That number equals its
             ' position only after Renumber.
-            If objOpaTvar.EviBroj = Index Then
-                objFileStream.Close()
+            If objOpaTvar IsNot Nothing AndAlso objOpaTvar.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
         Next
-        objFileStream.Close()
         CheckIsInUse = False
         Exit Function
-' Any error, such as an unreadable marker or a missing folder, ends here and returns False.
+' An unreadable marker is skipped. Any other error, such as a missing folder, ends here and
+' returns False.
 Err_Routine:
         Exit Function
     End Function
 
     'Saves changes done on chosen item
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then
             SaveChanges = False
             Exit Function
         End If
@@ -87,7 +82,7 @@ Err_Routine:
     'Marks the chosen item as read only (currently modified by some user)
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
 
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then
             MarkAsReadOnly = False
             Exit Function
         End If
