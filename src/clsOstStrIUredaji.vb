@@ -23,6 +23,9 @@ Public Class clsOstStrIUredaji
         ' it ignore case. Wildcards typed by the user (?, #, [ ]) still act as patterns, and an
         ' empty keyword matches every item.
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         For Each actOstStrIUredaj In modRALLETIA.actProject.OstStrIUredaji
             If actOstStrIUredaj.NazStrUredaja2 Like KeyWord Then
                 tmpCollection.Add(actOstStrIUredaj)
@@ -59,8 +62,6 @@ Skok:
         Dim objDirectory As DirectoryInfo
         Dim objFile As FileInfo
         Dim objFiles() As FileInfo
-        Dim objFileStream As FileStream = Nothing
-        Dim objXmlSerilizer As XmlSerializer = Nothing
         Dim objOstStrIUredaj As clsOstStrIUredaj
         ActDirectory = modStrings.sbExtract(FileName, "\", True)
         objDirectory = New DirectoryInfo(ActDirectory)
@@ -68,28 +69,25 @@ Skok:
         ' Every *.osiu file is read, including the current user's own marker. An item this user is
         ' editing therefore also counts as in use.
         For Each objFile In objFiles
-            objFileStream = New FileStream(objFile.FullName, FileMode.Open, FileAccess.Read)
-            objXmlSerilizer = New XmlSerializer(GetType(clsOstStrIUredaj))
-            objOstStrIUredaj = CType(objXmlSerilizer.Deserialize(objFileStream), clsOstStrIUredaj)
+            objOstStrIUredaj = ReadLockFile(Of clsOstStrIUredaj)(objFile.FullName)
             ' The match is on EviBroj, so Index must be the item's number. That number equals its
             ' position only after Renumber or a sort.
-            If objOstStrIUredaj.EviBroj = Index Then
-                objFileStream.Close()
+            If objOstStrIUredaj IsNot Nothing AndAlso objOstStrIUredaj.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
         Next
-        objFileStream.Close()
         CheckIsInUse = False
         Exit Function
-' Any error, such as an unreadable marker or a missing folder, ends here and returns False.
+' An unreadable marker is skipped. Any other error, such as a missing folder, ends here and
+' returns False.
 Err_Routine:
         Exit Function
     End Function
 
     'Saves changes done on chosen item
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then
             SaveChanges = False
             Exit Function
         End If
@@ -120,7 +118,7 @@ Err_Routine:
     '2007.06.06.
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
 
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then
             MarkAsReadOnly = False
             Exit Function
         End If
