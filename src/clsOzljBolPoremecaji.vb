@@ -25,26 +25,18 @@ Public Class clsOzljBolPoremecaji
         ' Every lock file is opened and deserialized, so the cost grows with the number of
         ' users who hold a lock.
         Dim fiArr As System.IO.FileInfo() = DirInfoX.GetFiles("*.obiputp")
-        Dim rsFS As System.IO.FileStream = Nothing
-        Dim rsXML As System.Xml.Serialization.XmlSerializer = Nothing
         Dim rsds As clsOzljBolPoremecaj
 
         For Each fi In fiArr
-            rsFS = New System.IO.FileStream(fi.FullName, _
-           System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            rsXML = New System.Xml.Serialization.XmlSerializer(GetType(clsOzljBolPoremecaj))
-            rsds = CType(rsXML.Deserialize(rsFS), clsOzljBolPoremecaj)
-            If rsds.EviBroj = Index Then
-                rsFS.Close()
+            rsds = ReadLockFile(Of clsOzljBolPoremecaj)(fi.FullName)
+            If rsds IsNot Nothing AndAlso rsds.EviBroj = Index Then
                 Return True
             End If
-            rsFS.Close()
         Next
-        If Not rsFS Is Nothing Then rsFS.Close()
         Return False
 
-' Any error jumps here, and the function returns False. An unreadable lock file or a missing
-' folder therefore reads as "not in use".
+' Any error jumps here, and the function returns False. A missing folder therefore reads as
+' "not in use"; an unreadable lock file is skipped.
 errH:
 
     End Function
@@ -53,7 +45,7 @@ errH:
     ''' stored data and not a stale copy.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         Dim sValue As clsOzljBolPoremecaj = Me(Index - 1)
         If Not LoadProjectData() Then Return False
 
@@ -79,7 +71,7 @@ errH:
     ''' report at a time.
     ''' </summary>
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
 
         Dim rsds As clsOzljBolPoremecaj = Me(Index - 1)
         Dim FileX As String = sbExtract(FileName, "\", True)
