@@ -24,6 +24,9 @@ Public Class clsPliInstalacije
         ' Text makes the match case-insensitive. Characters such as ?, # and [ in the keyword
         ' still act as Like patterns.
         KeyWord = "*" & KeyWord & "*" 'Get objects wich contains KeyWord
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         For Each iTempPliInstalacija In ActProject.PliInstalacije
             If iTempPliInstalacija.ObjProstor Like KeyWord Then mTempPliInstalacije.Add(iTempPliInstalacija)
         Next
@@ -32,8 +35,8 @@ Public Class clsPliInstalacije
 
     'Check if record is in use
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
-        ' Any error, including an unreadable marker file, jumps to err_ and the function returns
-        ' False.
+        ' An unreadable marker file is skipped. Any other error jumps to err_ and the function
+        ' returns False.
         On Error GoTo err_
         Dim iFileInfo As System.IO.FileInfo
         ' Lock markers are the *.pi files in the project file's directory, one per user, written
@@ -41,8 +44,6 @@ Public Class clsPliInstalacije
         Dim iDirName As String = sbExtract(FileName, "\", True)
         Dim iDirInfo As New System.IO.DirectoryInfo(iDirName)
         Dim iFiles() As System.IO.FileInfo = iDirInfo.GetFiles("*.pi")
-        Dim iFileStream As System.IO.FileStream = Nothing
-        Dim iXmlSerializer As System.Xml.Serialization.XmlSerializer = Nothing
         Dim iTempPliInstalacija As clsPliInstalacija
 
         'Check if index is within the bound of List
@@ -52,19 +53,14 @@ Public Class clsPliInstalacije
         For Each iFileInfo In iFiles
             ' Each marker holds one serialized item. Index is matched against its EviBroj, not a
             ' list position, and the first match wins.
-            iFileStream = New System.IO.FileStream(iFileInfo.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            iXmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(clsPliInstalacija))
-
             'Deserialize file
-            iTempPliInstalacija = CType(iXmlSerializer.Deserialize(iFileStream), clsPliInstalacija)
+            iTempPliInstalacija = ReadLockFile(Of clsPliInstalacija)(iFileInfo.FullName)
 
             'Test for presence of requested ID
-            If iTempPliInstalacija.EviBroj = Index Then
-                iFileStream.Close()
+            If iTempPliInstalacija IsNot Nothing AndAlso iTempPliInstalacija.EviBroj = Index Then
                 Return True 'Requested ID is in use
             End If
         Next
-        iFileStream.Close()
         Return False 'Requested ID is free
 err_:
     End Function
@@ -78,7 +74,7 @@ err_:
         Dim DirName As String
         
         'Check if index is within the bound of List
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         
         'Get object to save
         iTempPliInstalacija = Me(Index - 1)
@@ -114,7 +110,7 @@ err_:
         Dim DirName As String
 
         'Check if index is within the bound of List
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
 
         'Get object to save
         iTempPliInstalacija = Me(Index - 1)
