@@ -11,7 +11,7 @@ Imports System.Xml.Serialization
         RaiseEvent ActiveDataChanged(iSelItem)
     End Sub
     Public Overridable Function Add(ByVal value As clsProvjera) As Integer
-        MyBase.List.Add(value)
+        Return MyBase.List.Add(value)
     End Function
 
     Default Public Overridable Property Item(ByVal index As Integer) As clsProvjera
