@@ -31,21 +31,15 @@ Option Explicit On
         di = New System.IO.DirectoryInfo(strFileName)
         Dim rgFiles() As System.IO.FileInfo
         rgFiles = di.GetFiles("*.ro")
-        Dim fs As System.IO.FileStream = Nothing
-        Dim xsSer As System.Xml.Serialization.XmlSerializer = Nothing
         For Each ProjectInfo In rgFiles
-            fs = New System.IO.FileStream(ProjectInfo.FullName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            xsSer = New System.Xml.Serialization.XmlSerializer(GetType(clsRadOkolis))
             Dim tmpRadOkolis As clsRadOkolis
-            tmpRadOkolis = CType(xsSer.Deserialize(fs), clsRadOkolis)
+            tmpRadOkolis = ReadLockFile(Of clsRadOkolis)(ProjectInfo.FullName)
             ' This matches on the record number, not the position. It equals Index only while
             ' numbers follow list order, as Renumber and the sorts leave them.
-            If tmpRadOkolis.EviBroj = Index Then
-                fs.Close()
+            If tmpRadOkolis IsNot Nothing AndAlso tmpRadOkolis.EviBroj = Index Then
                 Return True
             End If
         Next
-        fs.Close()
         Return False
 ErrorCheckIsInUse:
     End Function
@@ -58,7 +52,7 @@ ErrorCheckIsInUse:
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
         Dim actRadOkolis As clsRadOkolis
         Dim strFileName As String
-        If ((Index - 1) > Me.Count) Or ((Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count) Or ((Index - 1) < 0) Then Return False
         actRadOkolis = Me(Index - 1)
         If Not LoadProjectData() Then Return False
         ' An entry beyond the end of the reloaded project list is new, so it is appended rather
@@ -83,7 +77,7 @@ ErrorCheckIsInUse:
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
         Dim actRadOkolis As clsRadOkolis
         Dim strFileName As String
-        If ((Index - 1) > Me.Count) Or ((Index - 1) < 0) Then Return False
+        If ((Index - 1) >= Me.Count) Or ((Index - 1) < 0) Then Return False
         actRadOkolis = Me(Index - 1)
         strFileName = sbExtract(FileName, "\", True)
         Dim fs As New System.IO.FileStream(strFileName & "\" & UserName & ".ro", System.IO.FileMode.Create, System.IO.FileAccess.Write)
