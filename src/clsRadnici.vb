@@ -16,7 +16,7 @@ Imports System.Math
     End Sub
     ''' <summary>
     ''' Returns True when any .rad file in the data folder holds a worker with this EviBroj. Any
-    ''' error jumps to EH and returns False.
+    ''' error jumps to EH and returns False. A .rad file that cannot be read is skipped.
     ''' </summary>
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
         On Error GoTo EH
@@ -29,21 +29,15 @@ Imports System.Math
         Dim directory As DirectoryInfo
         directory = New DirectoryInfo(tmpDir)
         Dim fiArr As FileInfo() = directory.GetFiles("*.rad")
-        Dim fileStream As FileStream = Nothing
-        Dim serializer As XmlSerializer = Nothing
         Dim tmpRadnik As clsRadnik
         Dim file As FileInfo
         For Each file In fiArr
-            fileStream = New FileStream(file.FullName, FileMode.Open, FileAccess.Read)
-            serializer = New XmlSerializer(GetType(clsRadnik))
-            tmpRadnik = serializer.Deserialize(fileStream)
+            tmpRadnik = ReadLockFile(Of clsRadnik)(file.FullName)
             ' Matches on the stored EviBroj, not on the list position.
-            If tmpRadnik.EviBroj = Index Then
-                fileStream.Close()
+            If tmpRadnik IsNot Nothing AndAlso tmpRadnik.EviBroj = Index Then
                 Return True
             End If
         Next
-        fileStream.Close()
         Return False
 EH:
     End Function
@@ -52,7 +46,7 @@ EH:
     ''' Returns False on a failed load or save, and the user's .rad file is then kept.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > List.Count Or Index - 1 < 0 Then
+        If Index - 1 >= List.Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim clsTmp As clsRadnik
@@ -82,7 +76,7 @@ EH:
     ''' file. CheckIsInUse reads these files.
     ''' </summary>
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > List.Count Or Index - 1 < 0 Then
+        If Index - 1 >= List.Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim clsTmp As clsRadnik
@@ -103,6 +97,9 @@ EH:
 Public Function ReturnByKeyWord(ByVal KeyWord As String) As clsRadnici
     Dim clsTmpRadnici As New clsRadnici
     KeyWord = "*" & KeyWord & "*"
+    ' An opening bracket with no closing bracket after it is matched as itself.
+    Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+    If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
     For Each clsTmp As clsRadnik In actProject.Radnici
         If clsTmp.Prezime Like KeyWord Then
             clsTmpRadnici.Add(clsTmp)
