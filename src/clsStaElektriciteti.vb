@@ -25,6 +25,9 @@ Imports System.Xml.Serialization
         Dim oStaEleL As New clsStaElektriciteti
         Dim oStaEle As clsStaElektricitet
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         For Each oStaEle In actProject.StaElektriciteti
             If oStaEle.ObjProstor Like KeyWord Then
                 oStaEleL.Add(oStaEle)
@@ -34,8 +37,8 @@ Imports System.Xml.Serialization
     End Function
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
 
-        ' Any error, such as an unreadable .se file, ends the function with the default result
-        ' False.
+        ' Any error, such as an unreadable project folder, ends the function with the default
+        ' result False. An unreadable .se file is skipped.
         On Error GoTo ErrHandler
 
         If Index - 1 > Count Or Index - 1 < 0 Then
@@ -47,8 +50,6 @@ Imports System.Xml.Serialization
         Dim dirInfo As DirectoryInfo
         Dim files() As FileInfo
         Dim file As FileInfo
-        Dim fs As FileStream = Nothing
-        Dim ser As XmlSerializer = Nothing
         Dim proRas As New clsStaElektricitet
         sEviBroj = CStr(Index)
         dirB = CStr(sbExtract(FileName, "\", True))
@@ -57,22 +58,18 @@ Imports System.Xml.Serialization
         ' entry counts as in use when any lock holds an EviBroj equal to Index.
         files = dirInfo.GetFiles("*.se")
         For Each file In files
-            fs = New FileStream(file.FullName, FileMode.Open, FileAccess.Read)
-            ser = New XmlSerializer(GetType(clsStaElektricitet))
-            proRas = CType(ser.Deserialize(fs), clsStaElektricitet)
-            If proRas.EviBroj = Index Then
-                fs.Close()
+            proRas = ReadLockFile(Of clsStaElektricitet)(file.FullName)
+            If proRas IsNot Nothing AndAlso proRas.EviBroj = Index Then
                 Return True
             End If
         Next
-        fs.Close()
         Return False
 
 ErrHandler:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
 
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim item As clsStaElektricitet
@@ -105,7 +102,7 @@ ErrHandler:
         Return True
     End Function
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim item As clsStaElektricitet
