@@ -25,6 +25,9 @@ Imports System.Xml.Serialization
         Dim oStaSusZaDojDetIGasPozL As New clsStaSustaviZaDojDetIGasPozara
         Dim oStaSusZaDojDetIGasPoz As clsStaSusZaDojDetIGasPozara
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         For Each oStaSusZaDojDetIGasPoz In actProject.StaSustaviZaDojDetIGasPozara
             If oStaSusZaDojDetIGasPoz.ObjProstor Like KeyWord Then
                 oStaSusZaDojDetIGasPozL.Add(oStaSusZaDojDetIGasPoz)
@@ -34,8 +37,8 @@ Imports System.Xml.Serialization
     End Function
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
 
-        ' Any error, such as an unreadable .sszddigp file, ends the function with the default
-        ' result False.
+        ' Any error, such as an unreadable project folder, ends the function with the default
+        ' result False. An unreadable .sszddigp file is skipped.
         On Error GoTo ErrHandler
 
         If Index - 1 > Count Or Index - 1 < 0 Then
@@ -47,8 +50,6 @@ Imports System.Xml.Serialization
         Dim dirInfo As DirectoryInfo
         Dim files() As FileInfo
         Dim file As FileInfo
-        Dim fs As FileStream = Nothing
-        Dim ser As XmlSerializer = Nothing
         Dim proRas As New clsStaSusZaDojDetIGasPozara
         sEviBroj = CStr(Index)
         dirB = CStr(sbExtract(FileName, "\", True))
@@ -57,22 +58,18 @@ Imports System.Xml.Serialization
         ' Its own extension keeps these locks apart from the electrical ones in the same folder.
         files = dirInfo.GetFiles("*.sszddigp")
         For Each file In files
-            fs = New FileStream(file.FullName, FileMode.Open, FileAccess.Read)
-            ser = New XmlSerializer(GetType(clsStaSusZaDojDetIGasPozara))
-            proRas = CType(ser.Deserialize(fs), clsStaSusZaDojDetIGasPozara)
-            If proRas.EviBroj = Index Then
-                fs.Close()
+            proRas = ReadLockFile(Of clsStaSusZaDojDetIGasPozara)(file.FullName)
+            If proRas IsNot Nothing AndAlso proRas.EviBroj = Index Then
                 Return True
             End If
         Next
-        fs.Close()
         Return False
 
 ErrHandler:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
 
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim item As clsStaSusZaDojDetIGasPozara
@@ -105,7 +102,7 @@ ErrHandler:
         Return True
     End Function
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             Return False
         End If
         Dim item As clsStaSusZaDojDetIGasPozara
