@@ -33,26 +33,19 @@ Imports System.Xml.Serialization
         Dim info As New IO.DirectoryInfo(sProjectPath)
         Dim fileInfo() As IO.FileInfo = info.GetFiles("*.siuspo")
 
-        Dim oFS As IO.FileStream = Nothing
-        Dim oXS As XmlSerializer = Nothing
         Dim oClsSIUSPO As clsStrojIUreSPovOpasnostima
 
         For Each f As IO.FileInfo In fileInfo
-            oFS = New IO.FileStream(f.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            oXS = New XmlSerializer(GetType(clsStrojIUreSPovOpasnostima))
-            oClsSIUSPO = CType(oXS.Deserialize(oFS), clsStrojIUreSPovOpasnostima)
+            oClsSIUSPO = ReadLockFile(Of clsStrojIUreSPovOpasnostima)(f.FullName)
 
             ' A mark is matched by number, not by content, so renumbering changes which entry a
             ' mark points at.
-            If oClsSIUSPO.EviBroj = Index Then
-                oFS.Close()
+            If oClsSIUSPO IsNot Nothing AndAlso oClsSIUSPO.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
-            oFS.Close()
         Next
 
-        oFS.Close()
         CheckIsInUse = False
 
 
@@ -66,7 +59,7 @@ err_Renamed:
     ''' saves it. Returns False if loading or saving fails.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             SaveChanges = False
             Exit Function
         End If
@@ -112,7 +105,7 @@ err_Renamed:
     ''' IO errors are not caught here.
     ''' </summary>
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             MarkAsReadOnly = False
             Exit Function
         End If
@@ -143,6 +136,9 @@ err_Renamed:
         ' case-insensitive. An empty keyword matches every entry, and ?, # and [ in the keyword
         ' act as pattern characters.
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
 
         ' Searches the project list, not this instance. ElseIf adds each entry at most once, and
         ' the result holds the same objects, not copies.
