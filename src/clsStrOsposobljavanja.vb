@@ -9,7 +9,7 @@ Option Explicit On
     Inherits System.Collections.CollectionBase
 
     Public Overridable Overloads Function Add(ByVal value As clsStrOsposobljavanje) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
     Default Public Overridable Overloads Property Item(ByVal index As Integer) As clsStrOsposobljavanje
         Get
