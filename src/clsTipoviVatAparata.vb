@@ -11,7 +11,7 @@ Option Explicit On
     End Sub
 
     Public Overridable Overloads Function Add(ByVal value As clsTipVatAparata) As Integer
-        Me.List.Add(value)
+        Return Me.List.Add(value)
     End Function
     Default Public Overridable Overloads Property Item(ByVal index As Integer) As clsTipVatAparata
         Get
