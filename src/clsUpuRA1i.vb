@@ -29,26 +29,18 @@ Option Compare Text
         Dim info As New IO.DirectoryInfo(sProjectPath)
         Dim fileInfo() As IO.FileInfo = info.GetFiles("*.RA-1")
 
-        Dim oFS As IO.FileStream = Nothing
-        Dim oXS As Xml.Serialization.XmlSerializer = Nothing
         Dim oClsSIUSPO As clsUpuRA1
 
         For Each f As IO.FileInfo In fileInfo
-            oFS = New IO.FileStream(f.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            ' Every .RA-1 file in the folder must deserialize as clsUpuRA1; one that does not ends
-            ' the scan with False.
-            oXS = New Xml.Serialization.XmlSerializer(GetType(clsUpuRA1))
-            oClsSIUSPO = CType(oXS.Deserialize(oFS), clsUpuRA1)
+            ' A .RA-1 file that does not deserialize as clsUpuRA1 is skipped.
+            oClsSIUSPO = ReadLockFile(Of clsUpuRA1)(f.FullName)
 
-            If oClsSIUSPO.EviBroj = Index Then
-                oFS.Close()
+            If oClsSIUSPO IsNot Nothing AndAlso oClsSIUSPO.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
-            oFS.Close()
         Next
 
-        oFS.Close()
         CheckIsInUse = False
 
 
@@ -62,7 +54,7 @@ err_Renamed:
     ''' AddItem when the reloaded list is shorter than Index; otherwise it replaces that position.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             SaveChanges = False
             Exit Function
         End If
@@ -104,7 +96,7 @@ err_Renamed:
     ''' reach the caller.
     ''' </summary>
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             MarkAsReadOnly = False
             Exit Function
         End If
