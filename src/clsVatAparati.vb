@@ -29,25 +29,16 @@ Imports System.Xml.Serialization
         Dim actDir As String = modStrings.sbExtract(FileName, "\", True)
         Dim di As New DirectoryInfo(actDir)
         Dim diArr As FileInfo() = di.GetFiles("*.va")
-        Dim stWriter As FileStream = Nothing
-        Dim xsSerializer As XmlSerializer = Nothing
         'deserijalizacija
         Dim actdata As clsVatAparat
         For Each fiProjectFile In diArr
-            'otvaranje projektne datoteke kao stream objekta
-            stWriter = New FileStream(fiProjectFile.FullName, FileMode.Open, FileAccess.Read)
-            'specijalizacija serijalizatora
-            xsSerializer = New XmlSerializer(GetType(clsVatAparat))
             'deserijalizacija
-            actdata = xsSerializer.Deserialize(stWriter)
+            actdata = ReadLockFile(Of clsVatAparat)(fiProjectFile.FullName)
             ' Compares against EviBroj, not against the item's position in the list.
-            If actdata.EviBroj = Index Then
-                stWriter.Close()
+            If actdata IsNot Nothing AndAlso actdata.EviBroj = Index Then
                 Return True
             End If
-            stWriter.Close()
         Next
-        stWriter.Close()
         Return False
 Err_Renamed:
     End Function
@@ -57,7 +48,7 @@ Err_Renamed:
     ''' load or save fails, the lock file is kept.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         Dim actData As clsVatAparat = Me.Item(Index - 1)
         'ucitavanje projektnih podataka
         If LoadProjectData() = False Then Return False
@@ -83,7 +74,7 @@ Err_Renamed:
     End Function
 
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         Dim actData As clsVatAparat = Me.Item(Index - 1)
         'serijaliziranje podataka na putanju
         Dim SendToPath As String = modStrings.sbExtract(FileName, "\", True)
@@ -106,6 +97,9 @@ Err_Renamed:
         Dim actDataItem As clsVatAparat
         Dim returnvatapa As New clsVatAparati
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         For Each actDataItem In actProject.VatAparati
             If actDataItem.Oznaka Like KeyWord Then
                 returnvatapa.Add(actDataItem)
