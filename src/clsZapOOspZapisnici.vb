@@ -32,24 +32,15 @@ Imports System.Xml.Serialization
         Dim actDir As String = modStrings.sbExtract(FileName, "\", True)
         Dim di As New DirectoryInfo(actDir)
         Dim diArr As FileInfo() = di.GetFiles("*.zopozrnsn")
-        Dim stWriter As FileStream = Nothing
-        Dim xsSerializer As XmlSerializer = Nothing
         'deserijalizacija
         Dim actdata As clsZapOOsp
         For Each fiProjectFile In diArr
-            'otvaranje projektne datoteke kao stream objekta
-            stWriter = New FileStream(fiProjectFile.FullName, FileMode.Open, FileAccess.Read)
-            'specijalizacija serijalizatora
-            xsSerializer = New XmlSerializer(GetType(clsZapOOsp))
             'deserijalizacija
-            actdata = xsSerializer.Deserialize(stWriter)
-            If actdata.EviBroj = Index Then
-                stWriter.Close()
+            actdata = ReadLockFile(Of clsZapOOsp)(fiProjectFile.FullName)
+            If actdata IsNot Nothing AndAlso actdata.EviBroj = Index Then
                 Return True
             End If
-            stWriter.Close()
         Next
-        stWriter.Close()
         Return False
 Err_Renamed:
     End Function
@@ -59,7 +50,7 @@ Err_Renamed:
     ''' or save fails, the method returns False and the lock file is kept.
     ''' </summary>
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         Dim actData As clsZapOOsp = Me.Item(Index - 1)
         'ucitavanje projektnih podataka
         If LoadProjectData() = False Then Return False
@@ -85,7 +76,7 @@ Err_Renamed:
     End Function
 
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Me.Count Or Index - 1 < 0 Then Return False
+        If Index - 1 >= Me.Count Or Index - 1 < 0 Then Return False
         Dim actData As clsZapOOsp = Me.Item(Index - 1)
 
         'serijaliziranje podataka na putanju
@@ -152,6 +143,7 @@ Err_Renamed:
         value.EviBroj = iPos
         iSelZapOOspItem = i - 1
         List.Insert(i - 1, value)
+        Return i - 1
     End Function
 
     ''' <summary>
