@@ -283,8 +283,8 @@ Public Class frmDogadaji
     End Sub
 
     ''' <summary>
-    ''' Adds an event and goes straight into edit mode on it. Spremi is enabled again because
-    ''' butPromijeni_Click may have exited early. SaveChanges persists the new empty event before
+    ''' Adds an event and goes straight into edit mode on it. Spremi is enabled only when
+    ''' butPromijeni_Click entered edit mode. SaveChanges persists the new empty event before
     ''' anything is typed.
     ''' </summary>
     Private Sub butDodaj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDodaj.Click
@@ -294,7 +294,7 @@ Public Class frmDogadaji
         butPromijeni_Click(sender, e)
         Integer.TryParse(Me.txtEviBroj.Text, eviBroj)
         'ima iznimke ako je prazna lista
-        butSpremi.Enabled = True
+        If Not butPromijeni.Enabled Then butSpremi.Enabled = True
         actProject.Dogadaji.SaveChanges(eviBroj)
         If butSpremi.Enabled Then DataChanged = True
         If butSpremi.Enabled Then butSpremi.BackColor = Color.SkyBlue
@@ -336,6 +336,7 @@ Public Class frmDogadaji
         If sender Is Nothing Then
             'ne provjeravaj i nemoj pozivati fillData
         Else
+            DataChanged = False
             FillData()
         End If
         'A.Mode
@@ -1004,7 +1005,7 @@ Err_Handler:
 
         If DataChanged Then
             If actProject.AutoStoreData = True Then
-                SaveData()
+                Me.butSpremi_Click(Nothing, Nothing)
             Else
                 answer = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
                 Select Case answer
