@@ -79,7 +79,6 @@ Public Class frmObaOPriERadilistu
             Me.txtDatPocRadova.ReadOnly = False
             Me.txtDatRodenja1.ReadOnly = False
             Me.txtDatrodenja2.ReadOnly = False
-            Me.txtEviBroj.ReadOnly = False
             Me.txtIme1.ReadOnly = False
             Me.txtIme2.ReadOnly = False
             Me.txtPredRokRadova.ReadOnly = False
@@ -95,7 +94,6 @@ Public Class frmObaOPriERadilistu
             Me.txtDatPocRadova.Cursor = System.Windows.Forms.Cursors.IBeam
             Me.txtDatRodenja1.Cursor = System.Windows.Forms.Cursors.IBeam
             Me.txtDatrodenja2.Cursor = System.Windows.Forms.Cursors.IBeam
-            Me.txtEviBroj.Cursor = System.Windows.Forms.Cursors.IBeam
             Me.txtIme1.Cursor = System.Windows.Forms.Cursors.IBeam
             Me.txtIme2.Cursor = System.Windows.Forms.Cursors.IBeam
             Me.txtPredRokRadova.Cursor = System.Windows.Forms.Cursors.IBeam
@@ -126,6 +124,7 @@ Public Class frmObaOPriERadilistu
     End Sub
 
     Private Sub butSpremi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSpremi.Click
+        If Not SaveData() Then Exit Sub
         Me.butSpremi.Enabled = False
         Me.butOdustani.Enabled = False
         Me.butDodaj.Enabled = True
@@ -165,7 +164,6 @@ Public Class frmObaOPriERadilistu
         Me.txtZvanje2.Cursor = System.Windows.Forms.Cursors.No
         Me.cmbOcjOspOvlRadnici.Enabled = False
         butSpremi.BackColor = Me.BackColor
-        SaveData()
     End Sub
 
     ''' <summary>
@@ -177,8 +175,7 @@ Public Class frmObaOPriERadilistu
         DodajPriRadiliste()
         butPromijeni_Click(sender, e)
         Integer.TryParse(txtEviBroj.Text, iSelRadiliste)
-        butSpremi.Enabled = True
-
+        If Not butPromijeni.Enabled Then butSpremi.Enabled = True
         actProject.PriRadilista.SaveChanges(iSelRadiliste)
         If Me.butSpremi.Enabled = True Then
             DataChanged = True
@@ -205,6 +202,7 @@ Public Class frmObaOPriERadilistu
     ''' FillData from calling BeforeSelectionChange again while DataChanged is still set.
     ''' </summary>
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
+        DataChanged = False
         If sender IsNot Nothing Then FillData()
         With Me
             .txtAdresa.ReadOnly = True
@@ -293,13 +291,13 @@ Public Class frmObaOPriERadilistu
             Dim iSelData, iSelRadiliste As Integer
             Integer.TryParse(txtEviBroj.Text, iSelRadiliste)
             If iSelRadiliste <= 0 Then Return False
+            ' CInt throws on an empty or non-numeric headcount. Nothing is written by then, and
+            ' the Catch shows the error and returns False.
+            Dim iMaxBrZaposlenih As Integer = CInt(Me.txtBrojZaposlenika.Text)
             With actProject.PriRadilista(iSelRadiliste - 1)
                 .PunaAdresa = Me.txtAdresa.Text
                 .VrsRadova = Me.txtVrstaRadova.Text
-                ' CInt throws on an empty or non-numeric headcount. The address and type of works
-                ' above are already written by then, and the Catch shows the error and returns
-                ' False.
-                .MaxBrZaposlenih = CInt(Me.txtBrojZaposlenika.Text)
+                .MaxBrZaposlenih = iMaxBrZaposlenih
                 .DatPocRadova = Me.txtDatPocRadova.Text
                 .RokIzvodjenja = Me.txtPredRokRadova.Text
                 .Rukovoditelj.Ime = Me.txtIme1.Text
@@ -399,7 +397,7 @@ Public Class frmObaOPriERadilistu
 
         If Me.DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Answer = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 Select Case Answer
