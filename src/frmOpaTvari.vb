@@ -208,6 +208,8 @@ Public Class frmOpaTvari
             txtCASBroj.ReadOnly = False
             txtPotrosnja.ReadOnly = False
             txtMjeUpotrebe.ReadOnly = False
+            txtTrgNazKemTvari.ReadOnly = False
+            txtOznOpasnosti.ReadOnly = False
             txtProizvodjac.ReadOnly = False
             txtSkladistenje.ReadOnly = False
             cmbSkladistenje.Enabled = True
@@ -377,7 +379,7 @@ Err_Load:
         ' Otherwise the user chooses: Yes runs the full Spremi path, No the cancel path.
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim x = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
                 Select Case x
@@ -402,6 +404,7 @@ Err_Load:
 
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
         'Cancel current unsaved changes, put in read mode, and exit function.
+        DataChanged = False
         If Not sender Is Nothing Then FillData()
         txtNazKemTvari.ReadOnly = True
         txtCASBroj.ReadOnly = True
