@@ -117,6 +117,14 @@ Public Class frmOpciPodORadniku
     End Sub
     '-------------------------------------------------------------------------
     Private Sub butSpremi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSpremi.Click
+        ' Lookup texts are added before SaveData runs, so they are stored even when SaveData
+        ' returns False.
+        actDataBase.RadMjesta.AddToDatabase(cmbNazRadMjesta.Text)
+        actDataBase.OrgJedinice.AddToDatabase(cmbOrgJedinica.Text)
+        actDataBase.Poslovi.AddToDatabase(cmbPosKojeRadObavlja.Text)
+        ' The controls are locked only after SaveData succeeds. If SaveData fails, the form stays
+        ' editable while DataChanged is still True.
+        If Not SaveData() Then Exit Sub
         txtStvEviBroj.ReadOnly = True
         txtIme.ReadOnly = True
         txtPrezime.ReadOnly = True
@@ -144,14 +152,6 @@ Public Class frmOpciPodORadniku
         butSpremi.Enabled = False
         butOdustani.Enabled = False
         butDodaj.Enabled = True
-        ' Lookup texts are added before SaveData runs, so they are stored even when SaveData
-        ' returns False.
-        actDataBase.RadMjesta.AddToDatabase(cmbNazRadMjesta.Text)
-        actDataBase.OrgJedinice.AddToDatabase(cmbOrgJedinica.Text)
-        actDataBase.Poslovi.AddToDatabase(cmbPosKojeRadObavlja.Text)
-        ' The controls are locked before saving. If SaveData fails, the form stays read-only while
-        ' DataChanged is still True.
-        SaveData()
     End Sub
     '-------------------------------------------------------------------------
     Private Sub butDodaj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDodaj.Click
@@ -206,6 +206,7 @@ Public Class frmOpciPodORadniku
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
         Dim iIdx As Int32
         '-------------------------------------------------------------------
+        DataChanged = False
         If Not sender Is Nothing Then FillData()
         Int32.TryParse(txtEviBroj.Text, iIdx)
         If iIdx > 0 Then
@@ -346,7 +347,7 @@ err_:
     Public Function BeforeSelectionChange() As Boolean
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim sSysAns As Object
                 sSysAns = (MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question + MsgBoxStyle.YesNo))
