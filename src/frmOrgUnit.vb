@@ -63,6 +63,7 @@ Public Class frmOrgUnit
         ' A user click reloads the stored text first. The calls from BeforeSelectionChange pass
         ' Nothing, which skips the reload and keeps FillData, BeforeSelectionChange and this
         ' handler from calling each other in a loop.
+        DataChanged = False
         If sender IsNot Nothing Then FillData()
         butSpremi.Enabled = False : butOdustani.Enabled = False : butPromijeni.Enabled = True
 
