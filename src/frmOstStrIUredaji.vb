@@ -165,6 +165,7 @@ Public Class frmOstStrIUredaji
         ' because FillData calls BeforeSelectionChange again while DataChanged is still True,
         ' which would loop.
         If Nothing IsNot sender Then
+            DataChanged = False
             FillData()
         End If
 
@@ -173,6 +174,7 @@ Public Class frmOstStrIUredaji
         txtTvoBroj2.ReadOnly = True
         txtInvBroj2.ReadOnly = True
         cmbSmjStrUredaja2.Enabled = False
+        butAddOvlUstTrgDrustvo.Enabled = False
         cmbOdaDatIspitivanja2.Enabled = False
         butAddDatIspitivanja2.Enabled = False
         butDelDatIspitivanja2.Enabled = False
@@ -460,11 +462,12 @@ Error_Handler:
                 Exit Sub
             End If
 
-            Date.TryParse(.Opis2, datDatPonIspitivanja)
-            ' Adds 730 days, not two calendar years. A test on 1.1.2023 gives a next test on
-            ' 31.12.2024, because 2024 has a leap day; 15.3.2024 gives 15.3.2026.
-            dDatPonIspitivanja = datDatPonIspitivanja.ToOADate + 730
-            .DatPonIspitivanja2 = Date.FromOADate(dDatPonIspitivanja)
+            If Date.TryParse(.Opis2, datDatPonIspitivanja) Then
+                ' Adds 730 days, not two calendar years. A test on 1.1.2023 gives a next test on
+                ' 31.12.2024, because 2024 has a leap day; 15.3.2024 gives 15.3.2026.
+                dDatPonIspitivanja = datDatPonIspitivanja.ToOADate + 730
+                .DatPonIspitivanja2 = Date.FromOADate(dDatPonIspitivanja)
+            End If
         End With
 
         OstStrIUredaj = actProject.OstStrIUredaji(iData - 1)
@@ -592,7 +595,7 @@ Error_Handler:
         If DataChanged = True Then
             ' With AutoStoreData on, changes are saved without asking.
             If actProject.AutoStoreData = True Then
-                Call SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 FileData = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 Select Case FileData
