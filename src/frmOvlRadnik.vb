@@ -8,6 +8,7 @@ Public Class frmOvlRadnik
         ' Edits only highlight Save when InterMode is on.
         If Not actDataBase.InterMode Then Exit Sub
 
+        If butSpremi.Enabled Then DataChanged = True
         If butSpremi.Enabled Then butSpremi.BackColor = Color.SkyBlue
     End Sub
 
