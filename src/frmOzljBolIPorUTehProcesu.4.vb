@@ -275,7 +275,10 @@ ErrFill:
             ' all four pages, No cancels all four, and any other result leaves them as they are.
             f = actProject.AutoStoreData
             If f Then
-                SaveData()
+                butSpremi1_Click(Nothing, Nothing)
+                butSpremi2_Click(Nothing, Nothing)
+                butSpremi3_Click(Nothing, Nothing)
+                butSpremi4_Click(Nothing, Nothing)
             Else
                 result = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                 Select Case result
@@ -306,7 +309,7 @@ ErrFill:
     Private Sub butOdustani1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani1.Click
         ' A Nothing sender means BeforeSelectionChange made the call. The reload is skipped there
         ' because FillData is already running.
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
         txtPreIIme.ReadOnly = True
         rbMuski.Enabled = False
         rbZenski.Enabled = False
@@ -361,7 +364,7 @@ ErrFill:
     End Sub
 
     Private Sub butOdustani2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani2.Click
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
         txtPosKojiJeRadObaKadaJeOzlijeden.ReadOnly = True
         txtKolJeSatiRadRadKadaSeOzlijedio.ReadOnly = True
         rbDa4.Enabled = False
@@ -428,7 +431,7 @@ ErrFill:
     End Sub
 
     Private Sub butOdustani3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani3.Click
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
         txtNazNadZdrUstIDatKadaJeUstDaJeRadObolio.ReadOnly = True
         txtNazProBolPreZakOListiProBolesti.ReadOnly = True
         rbDa6.Enabled = False
@@ -500,7 +503,7 @@ ErrFill:
     End Sub
 
     Private Sub butOdustani4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani4.Click
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
         txtDatPorUTehProcesu.ReadOnly = True
         txtOpisDogadaja.ReadOnly = True
         txtUzrok.ReadOnly = True
