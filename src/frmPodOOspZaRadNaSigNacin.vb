@@ -294,7 +294,7 @@ Public Class frmPodOOspZaRadNaSigNacin
         Dim Value As Integer
         ' Nothing as sender means the call came from BeforeSelectionChange. Skipping FillData
         ' avoids re-entering it, since FillData starts by calling BeforeSelectionChange.
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
 
         Integer.TryParse(txtEviBroj.Text, Value)
         ' Called on cancel too, so the worker is released even when nothing is stored.
@@ -327,7 +327,7 @@ Public Class frmPodOOspZaRadNaSigNacin
 
         ' Nothing as sender means the call came from BeforeSelectionChange. Skipping FillData then
         ' avoids re-entering it, because FillData itself starts with BeforeSelectionChange.
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
 
         Integer.TryParse(txtEviBroj.Text, Value)
         If Value > 0 Then actProject.Radnici.SaveChanges(Value)
@@ -369,7 +369,7 @@ Public Class frmPodOOspZaRadNaSigNacin
 
         ' Restores the unsaved-changes flag that was parked when a helper form was opened from the
         ' training tab.
-        DataChanged = TempDataChanged
+        If TempDataChanged = True Then DataChanged = True
         TempDataChanged = False
     End Sub
 
@@ -560,9 +560,9 @@ Kraj:
         Dim OSP As clsOsposobljavanje
 
         ' InterMode is set False first so the Text and Checked writes below do not mark the form
-        ' changed. It is left False on exit, so the tab-one change handlers stay silent until
-        ' FillData, cmbProZnaZasNaRadu_SelectedIndexChanged or a Promijeni click sets it True
-        ' again.
+        ' changed. Its earlier value is restored after loading, so the tab-one change handlers
+        ' keep working in edit mode.
+        Dim OldInterMode As Boolean = actProject.InterMode
         actProject.InterMode = False
         If iSelItem < 0 Then Exit Sub
         RN = actProject.Radnici.Item(iSelItem)
@@ -599,6 +599,7 @@ Kraj:
             DataChanged = True
             butSpremi2.BackColor = Color.SkyBlue
         End If
+        actProject.InterMode = OldInterMode
 
     End Sub
 
@@ -625,6 +626,7 @@ Kraj:
                 If OSP.Poslodavac2 = True Then
                     Me.rbPoslodavac2.Checked = True
                     cmbProZnaOvlRadnici.Text = OSP.ProOvlRadnik.Ime & " " & OSP.ProOvlRadnik.Prezime
+                    cmbOvlUstIliTrgDrustvo2.Text = ""
                     cmbOvlUstIliTrgDrustvo2.Enabled = False
                     butAddOvlUstTrgDrustvo2.Enabled = False
                 Else
@@ -1117,7 +1119,8 @@ Kraj:
         If DataChanged = True Then
             ' With AutoStoreData set, changes are saved without asking.
             If actProject.AutoStoreData = True Then
-                SaveData()
+                butSpremi2_Click(Nothing, Nothing)
+                butSpremi3_Click(Nothing, Nothing)
             Else
                 Rez = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 Select Case Rez
