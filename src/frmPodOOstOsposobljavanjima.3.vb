@@ -249,6 +249,7 @@ Partial Public Class frmPodOOstOsposobljavanjima
         ' A caller passing Nothing as sender gets the controls reset without reloading the data
         ' from the record.
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         Integer.TryParse(txtEviBroj.Text, iItemID)
@@ -621,6 +622,17 @@ err_SaveData:
                     txtIspJeIzdao5.Text = itemStrOsposobljavanje.IspJeIzdao5
                     txtBrojIsprave5.Text = itemStrOsposobljavanje.BrojIsprave5
                     txtDatIzdIsprave5.Text = itemStrOsposobljavanje.DatIzdIsprave5
+                    If cmbStrOsposobljavanja.Enabled Then
+                        butDelStrOsposobljavanje.Enabled = True
+                        txtNazIspNaOsnKojeJeVidDaJeRadOsposobljen5.ReadOnly = False
+                        txtIspJeIzdao5.ReadOnly = False
+                        txtBrojIsprave5.ReadOnly = False
+                        txtDatIzdIsprave5.ReadOnly = False
+                        txtNazIspNaOsnKojeJeVidDaJeRadOsposobljen5.Cursor = Cursors.IBeam
+                        txtIspJeIzdao5.Cursor = Cursors.IBeam
+                        txtBrojIsprave5.Cursor = Cursors.IBeam
+                        txtDatIzdIsprave5.Cursor = Cursors.IBeam
+                    End If
             End Select
 
         End With
