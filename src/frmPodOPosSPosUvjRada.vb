@@ -157,7 +157,10 @@ Public Class frmPodOPosSPosUvjRada
         ' A Nothing sender means the call came from BeforeSelectionChange. FillData is skipped
         ' then because FillData calls BeforeSelectionChange itself, and with DataChanged still
         ' True that would ask again and recurse.
-        If (Not sender Is Nothing) Then FillData()
+        If (Not sender Is Nothing) Then
+            DataChanged = False
+            FillData()
+        End If
 
         Integer.TryParse(txtEviBroj.Text, iEviBroj)
         If iEviBroj > 0 Then
@@ -205,7 +208,7 @@ Public Class frmPodOPosSPosUvjRada
         butPromijeni.Enabled = True
         butSpremi.Enabled = False
         butOdustani.Enabled = False
-        ' DataChanged is cleared only here, after FillData. Reloading the fields fires the
+        ' DataChanged is cleared again here, after FillData. Reloading the fields fires the
         ' TextChanged handler while butSpremi is still enabled, which sets the flag again.
         DataChanged = False
         butSpremi.BackColor = Me.BackColor
@@ -525,7 +528,7 @@ ErrHandler:
             ' AutoStoreData saves without asking. Otherwise Yes runs the full save path and No the
             ' cancel path, both with a Nothing sender.
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim iRes As Object
                 iRes = (MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question + MsgBoxStyle.YesNo))
