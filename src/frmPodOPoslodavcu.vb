@@ -61,7 +61,10 @@ Private Sub txtNazTvrtke_KeyDown(ByVal sender As Object, ByVal e As System.Windo
         ' A Nothing sender means the call came from BeforeSelectionChange, so the reload is
         ' skipped; FillData would call BeforeSelectionChange again while DataChanged is still set
         ' and repeat the prompt.
-        If sender IsNot Nothing Then FillData()
+        If sender IsNot Nothing Then
+            DataChanged = False
+            FillData()
+        End If
 
         txtNazTvrtke.ReadOnly = True
         txtOIBTvrtke.ReadOnly = True
