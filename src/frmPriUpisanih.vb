@@ -148,6 +148,7 @@ Public Class frmPriUpisanih
     ''' the order they were added.
     ''' </summary>
     Private Sub dgvPrikaz_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPrikaz.CellClick
+        If e.RowIndex < 0 OrElse dgvPrikaz.Rows(e.RowIndex).IsNewRow Then Exit Sub
         If PrikazItemDescription = "Radnici" Then
             Dim RadnikIndex As Integer = e.RowIndex
             Dim Radnik As clsRadnik = PriRadnici.Item(RadnikIndex)
