@@ -440,8 +440,10 @@ Public Class frmRadOkolis
                     .NazIBrojIsprave = txtNazIBrojIsprave.Text
                     ' The person's full name is split at a space into Ime and Prezime. FillData
                     ' joins them back with one space.
-                    .OsobaKojaJeUpiPodatke.Ime = sbExtract(cmbOsobaKojaJeUpiPodatke.Text, " ", True)
-                    .OsobaKojaJeUpiPodatke.Prezime = sbExtract(cmbOsobaKojaJeUpiPodatke.Text, " ", False)
+                    If cmbOsobaKojaJeUpiPodatke.Text <> "Upisani radnici..." AndAlso cmbOsobaKojaJeUpiPodatke.Text <> "Upisani ovlašteni radnici..." Then
+                        .OsobaKojaJeUpiPodatke.Ime = sbExtract(cmbOsobaKojaJeUpiPodatke.Text, " ", True)
+                        .OsobaKojaJeUpiPodatke.Prezime = sbExtract(cmbOsobaKojaJeUpiPodatke.Text, " ", False)
+                    End If
 
                 End With
             End If
@@ -542,7 +544,7 @@ PROC_ERR:
         Dim MyString As String
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim iAns
                 iAns = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
@@ -567,15 +569,18 @@ PROC_ERR:
     End Sub
 
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
+        DataChanged = False
         ' Skipped when called from BeforeSelectionChange, which would otherwise be entered again.
         If sender IsNot Nothing Then BeforeSelectionChange()
-        DataChanged = False
         ' Reloads the stored values, dropping the unsaved edits.
         If sender IsNot Nothing Then FillData()
         txtNazRadProIliRadProstora.ReadOnly = True
         cmbLokacija.Enabled = False
         cmbAdresa.Enabled = False
         txtDatPocRadKojiUvjeIspitivanje.ReadOnly = True
+        butAddDatIspitivanja.Enabled = False
+        butDelDatIspitivanja.Enabled = False
+        cmbOdaDatIspitivanja.Enabled = False
         chkbMikParametri.Enabled = False
         txtMikParametri.ReadOnly = True
         txtMikParametri.BackColor = Color.OldLace
@@ -643,12 +648,13 @@ PROC_ERR:
 
             If .Opis1 = "" Then Exit Sub
             Dim datum As Date
-            Date.TryParse(.Opis1, datum)
-            ' OLE Automation dates count days, so adding 730 gives the re-inspection date two
-            ' years on. A span that includes 29 February lands one day before the same calendar
-            ' date.
-            Dim _newDate As Double = datum.ToOADate + 730
-            .DatPonIspitivanja = Date.FromOADate(_newDate)
+            If Date.TryParse(.Opis1, datum) Then
+                ' OLE Automation dates count days, so adding 730 gives the re-inspection date two
+                ' years on. A span that includes 29 February lands one day before the same calendar
+                ' date.
+                Dim _newDate As Double = datum.ToOADate + 730
+                .DatPonIspitivanja = Date.FromOADate(_newDate)
+            End If
 
         End With
 
@@ -664,6 +670,17 @@ PROC_ERR:
 
             actProject.RadOkolisi(iRes - 1) = clsOkolis
         End With
+        ' Deleting the last inspection disabled these; the new one needs them again.
+        butDelDatIspitivanja.Enabled = True
+        chkbMikParametri.Enabled = True
+        chkbOsvijetljenost.Enabled = True
+        chkbBuka.Enabled = True
+        chkbAeroZagadenje.Enabled = True
+        chkbZracenje.Enabled = True
+        cmbOvlUstIliTrgDrustvo.Enabled = True
+        butAddOvlUstTrgDrustvo.Enabled = True
+        cmbOsobaKojaJeUpiPodatke.Enabled = True
+        butAddOsobaKojaJeUpiPodatke.Enabled = True
         ' Refilling the combo selects the inspection just added, since it is the last one.
         FillOdaDatIspitivanjaCombo()
 
@@ -697,6 +714,13 @@ PROC_ERR:
             ' Selecting the last date loads that inspection through SelectedIndexChanged. With 3
             ' dates the index is 2; an empty list gives -1 and loads nothing.
             cmbOdaDatIspitivanja.SelectedIndex = cmbOdaDatIspitivanja.Items.Count - 1
+            If cmbOdaDatIspitivanja.Items.Count > 0 Then
+                txtMikParametri.Enabled = True
+                txtOsvijetljenost.Enabled = True
+                txtBuka.Enabled = True
+                txtAeroZagadenje.Enabled = True
+                txtZracenje.Enabled = True
+            End If
         End If
 
     End Sub
