@@ -188,6 +188,7 @@ Public Class frmStrIUreSPovOpasnostima
         ' BeforeSelectionChange, so reloading here would recurse. Only a real button click reloads
         ' the stored values.
         If sender IsNot Nothing Then
+            Me.DataChanged = False
             FillData()
         End If
 
@@ -198,6 +199,7 @@ Public Class frmStrIUreSPovOpasnostima
         Me.txtInvBroj1.ReadOnly = True
         Me.cmbSmjStrUredaja1.Enabled = False
         Me.txtDatStaUPogon.ReadOnly = True
+        Me.butAddOvlUstTrgDrustvo.Enabled = False
 
         Me.cmbOdaDatIspitivanja.Enabled = False
         Me.butAddDatIspitivanja.Enabled = False
@@ -515,13 +517,13 @@ ErrorHandler:
             Dim d As Double
             Dim dt As Date
 
-            Date.TryParse(.Opis1, dt)
             ' The next inspection is set 730 days after the entered date, which is two years minus
             ' any leap day in between. In OLE Automation day numbers, 43000 gives 43730. Text that
-            ' does not parse leaves dt at Date.MinValue, whose OADate is 0, so the result is day
-            ' 730 instead of an error.
-            d = dt.ToOADate + 730
-            .DatPonIspitivanja1 = Date.FromOADate(d)
+            ' does not parse leaves the next inspection empty.
+            If Date.TryParse(.Opis1, dt) Then
+                d = dt.ToOADate + 730
+                .DatPonIspitivanja1 = Date.FromOADate(d)
+            End If
 
         End With
 
@@ -660,7 +662,7 @@ ErrorHandler:
 
         If DataChanged = True Then
             If actProject.AutoStoreData = True Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim Answer = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 Select Case Answer
