@@ -46,10 +46,10 @@ Public Class frmUpiRadUpuRA1
         Dim oRadnik As clsRadnik
         Dim oItem As clsUpuRA1
 
-        ' Finds the worker at position EviBroj - 1; if the worker there has another number,
-        ' nothing is copied.
-        oRadnik = actProject.Radnici.Item(UpiRadnikID - 1)
-        If oRadnik.EviBroj = UpiRadnikID Then
+        ' The list holds the workers in list order, so its index is the worker's position. With
+        ' nothing chosen, Item(-1) gives Nothing and nothing is copied.
+        oRadnik = actProject.Radnici.Item(cmbLisUpiRadnika.SelectedIndex)
+        If oRadnik IsNot Nothing Then
             ' Negative means no referral is selected, so the window closes with nothing changed.
             If iSelUpuRA1Item < 0 Then
                 Me.Close()
