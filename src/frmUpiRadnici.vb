@@ -46,10 +46,10 @@ Public Class frmUpiRadnici
         Dim oRadnik As clsRadnik
         Dim oItem As clsOzljBolPoremecaj
 
-        ' Finds the worker at position EviBroj - 1; if the worker there has another number,
-        ' nothing is copied.
-        oRadnik = actProject.Radnici.Item(UpiRadnikID - 1)
-        If oRadnik.EviBroj = UpiRadnikID Then
+        ' The list holds the workers in list order, so its index is the worker's position. With
+        ' nothing chosen, Item(-1) gives Nothing and nothing is copied.
+        oRadnik = actProject.Radnici.Item(cmbLisUpiRadnika.SelectedIndex)
+        If oRadnik IsNot Nothing Then
             ' Negative means no report is selected.
             If iSelOzljBolPorItem < 0 Then
                 Me.Close()
@@ -63,7 +63,7 @@ Public Class frmUpiRadnici
                 ' "a".
                 Dim Spol As String = Mid(oRadnik.Ime, Math.Max(Len(oRadnik.Ime), 1))
 
-                If oRadnik.Spol Like "ž*" Or oRadnik.Spol Like "Ž*" Or Spol = "a" Or Spol = "A" Then
+                If oRadnik.Spol Like "ž*" Or oRadnik.Spol Like "Ž*" Or (oRadnik.Spol = "" And (Spol = "a" Or Spol = "A")) Then
                     .Zenski = True
                 Else
                     .Muski = True
