@@ -474,9 +474,9 @@ Partial Public Class frmUpuRA1
         ' Reuses the edit-mode logic, including the in-use check. If that check or the number test
         ' fails, butPromijeni_Click returns early.
         butPromijeni_Click(sender, e)
-        ' Runs even when butPromijeni_Click returned early, so the save button is enabled in every
-        ' case.
-        butSpremi.Enabled = True
+        ' The save button is enabled only when butPromijeni_Click actually entered edit mode,
+        ' which leaves butPromijeni disabled.
+        If Not butPromijeni.Enabled Then butSpremi.Enabled = True
         txtBroj.Focus()
         Dim iBroj As Integer
         ' If txtEviBroj does not hold a number, iBroj stays 0 and SaveChanges receives 0.
