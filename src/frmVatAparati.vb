@@ -428,6 +428,12 @@ ErrorHandler:
         rb12Mjeseci.Checked = False
         rb5Godina.Checked = False
         txtProvjeritelj.Text = ""
+        txtUocljivost.Text = ""
+        txtKompletnost.Text = ""
+        txtStaPlombe.Text = ""
+        txtZahvati.Text = ""
+        txtOpceStanje.Text = ""
+        txtNapomena.Text = ""
 
         Dim curProvjera As New clsProvjera
         For Each curProvjera In actVatAparat.Provjere
@@ -507,7 +513,7 @@ ErrorHandler:
     Function BeforeSelectionChange() As Boolean
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 ' A Yes/No box returns only Yes or No.
                 Dim Ans = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
@@ -533,6 +539,7 @@ ErrorHandler:
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
         ' Reload runs only for a real click. A call with sender Nothing only locks the fields.
         If Not IsNothing(sender) Then
+            DataChanged = False
             FillData()
         End If
         txtOznaka.ReadOnly = True
