@@ -66,7 +66,7 @@ Public Class frmZasSredstva
     End Sub
 
     Private Sub butSpremi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSpremi.Click
-        SaveData()
+        If Not SaveData() Then Exit Sub
         cmbDosZasSredstva.Enabled = False
         txtVodUpisnika.ReadOnly = True
         txtVodUpisnika.Cursor = Cursors.No
@@ -87,6 +87,7 @@ Public Class frmZasSredstva
         ' avoids a loop: FillData calls BeforeSelectionChange, and DataChanged is still True at
         ' that point.
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         Dim iEviBr As Integer
@@ -158,8 +159,8 @@ Public Class frmZasSredstva
             ' are lost.
             If cmbZadZasSredstva.SelectedIndex < 0 Or cmbZadZasSredstva.SelectedIndex > actRadnik.PodOsoZasSredstva.Count - 1 Then
                 MsgBox("Zaštitno sredstvo nije odabrano.", MsgBoxStyle.Information)
-                FillData()
                 DataChanged = False
+                FillData()
                 butSpremi.BackColor = Me.BackColor
                 Return False
             End If
@@ -384,7 +385,7 @@ errHandler:
         ' or to cancel the edits.
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim msgRes = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                 Select Case msgRes
