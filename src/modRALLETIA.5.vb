@@ -1,8 +1,7 @@
 Partial Module modRALLETIA
 
     Public Sub CreateOR()
-        ' Resume Next continues at the statement after the one that failed, so each error shows
-        ' its message and the report carries on; the cursor is still reset at the end.
+        ' An error shows its message once, resets the cursor and stops the report.
         On Error GoTo Err_Renamed
         AppIsBusy(Cursors.WaitCursor)
         mswApp = CreateObject("Word.Application")
@@ -139,8 +138,7 @@ Partial Module modRALLETIA
         Exit Sub
 Err_Renamed:
         MsgBox(Err.Description)
-
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 
