@@ -196,12 +196,16 @@ Partial Module modRALLETIA
             ' FileMode.Create truncates an existing file, so a failure during Serialize leaves it
             ' partly written.
             Dim myStream As System.IO.FileStream = New System.IO.FileStream(FileName, System.IO.FileMode.Create, IO.FileAccess.Write)
-            Dim xmlSer As New System.Xml.Serialization.XmlSerializer(GetType(clsRALLETIA))
+            Try
+                Dim xmlSer As New System.Xml.Serialization.XmlSerializer(GetType(clsRALLETIA))
 
-            'Write time when project is saved
-            actProject.SaveDateTime = Now.ToString
-            xmlSer.Serialize(myStream, actProject)
-            myStream.Close()
+                'Write time when project is saved
+                actProject.SaveDateTime = Now.ToString
+                xmlSer.Serialize(myStream, actProject)
+            Finally
+                myStream.Close()
+                If Dir(FileName & ".sav") <> "" Then Kill(FileName & ".sav")
+            End Try
 
             ' The difference is in seconds between the file's last write time and the stamp.
             ' Now.ToString drops fractions of a second: stamp 10:00:00 and write time 10:00:01.4
@@ -213,9 +217,6 @@ Partial Module modRALLETIA
             difSaveTime = tSpan.TotalSeconds
 
             IsChanged = False
-            ' Reached only when serialization succeeded. An exception above leaves the marker in
-            ' place, and the next save then stops at the 1000-poll limit.
-            If Dir(FileName & ".sav") <> "" Then Kill(FileName & ".sav")
             IsChanged = False
             AppIsBusy(Cursors.Default)
         End If
