@@ -287,9 +287,9 @@ Module modStrings
 		Else
 			Return ActiveDate
 		End If
-		' Fields shift independently, without carry or zero padding: "30.12.2020" plus 5 days and
-		' 1 month gives "35.13.2020".
-		Return (CurrentDay + Days).ToString & "." & (CurrentMonth + Months).ToString & "." & (CurrentYear + Years).ToString
+		' Overflowing fields carry into the next month or year and the result is zero padded:
+		' "30.12.2020" plus 5 days and 1 month gives "04.02.2021".
+		Return DateSerial(CurrentYear + Years, CurrentMonth + Months, CurrentDay + Days).ToString(D1)
 	End Function
 
 	Public Function sbCalendarReduce(ByVal ActiveDate As String, ByVal Days As Integer, ByVal Months As Integer, ByVal Years As Integer)
@@ -310,19 +310,18 @@ Module modStrings
 		Else
 			Return ActiveDate
 		End If
-		' No carry here either, so fields can reach zero or below: "03.01.2020" less 5 days gives
-		' "-2.1.2020".
-		Return (CurrentDay - Days).ToString & "." & (CurrentMonth - Months).ToString & "." & (CurrentYear - Years).ToString
+		' Fields borrow from the previous month or year: "03.01.2020" less 5 days gives
+		' "29.12.2019".
+		Return DateSerial(CurrentYear - Years, CurrentMonth - Months, CurrentDay - Days).ToString(D1)
 	End Function
 
 	Public Function sbLevel(ByVal actString As String, ByVal chSeparator As String)
 		Dim nLocpos As Integer
 		Dim nSeparators As Integer = 0
-		' Steps back by the separator length, so a longer separator is tested only at positions
-		' aligned to the string end.
-		For nLocpos = Len(actString) To 1 Step -Len(chSeparator)
+		For nLocpos = Len(actString) To 1 Step -1
 			If Mid(actString, nLocpos, Len(chSeparator)) Like chSeparator Then
 				nSeparators = nSeparators + 1
+				nLocpos = nLocpos - Len(chSeparator) + 1
 			End If
 		Next
 		sbLevel = nSeparators
@@ -343,7 +342,7 @@ Module modStrings
 					If leftPart Then
 						actString = Mid(actString, 1, nLocpos - 1)
 					Else
-						actString = Mid(actString, nLocpos + 1)
+						actString = Mid(actString, nLocpos + Len(chSeparator))
 					End If
 					Exit For
 				End If
@@ -356,12 +355,12 @@ Module modStrings
 	''' </summary>
 	Public Function sbExtract(ByVal actString As String, ByVal chSeparator As String, ByVal leftPart As Boolean)
 		Dim nLocpos As Integer
-		For nLocpos = Len(actString) To 1 Step -Len(chSeparator)
+		For nLocpos = Len(actString) To 1 Step -1
 			If Mid(actString, nLocpos, Len(chSeparator)) Like chSeparator Then
 				If leftPart Then
 					actString = Mid(actString, 1, nLocpos - 1)
 				Else
-					actString = Mid(actString, nLocpos + 1)
+					actString = Mid(actString, nLocpos + Len(chSeparator))
 				End If
 				Exit For
 			End If
