@@ -22,6 +22,9 @@ Imports System.IO
         ' Wrapping in asterisks turns the keyword into a substring match on ObjProstor. An empty
         ' keyword matches every item, and ?, # or [ in it act as Like wildcards.
         KeyWord = "*" & KeyWord & "*"
+        ' An opening bracket with no closing bracket after it is matched as itself.
+        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
         ' Searches actProject.GroInstalacije rather than this instance. The result is a new
         ' collection holding the same item objects.
         For Each pItem In actProject.GroInstalacije
@@ -31,8 +34,8 @@ Imports System.IO
     End Function
 
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
-        ' Any error while reading or deserializing a lock file ends the function with the default
-        ' result False.
+        ' A lock file that cannot be read is skipped. Any other error ends the function with the
+        ' default result False.
         On Error GoTo Err
 
         If (Index - 1 > Count) Or (Index - 1 < 0) Then
@@ -42,8 +45,6 @@ Imports System.IO
 
         Dim curPath As String
         Dim curFileS As FileInfo
-        Dim curSr As System.IO.FileStream = Nothing
-        Dim curXs As System.Xml.Serialization.XmlSerializer = Nothing
         Dim curGi As clsGroInstalacija
         Dim fileS() As System.IO.FileInfo
 
@@ -54,17 +55,12 @@ Imports System.IO
         Dim dirInfo As New DirectoryInfo(curPath)
         fileS = dirInfo.GetFiles("*.gi")
         For Each curFileS In fileS
-            curSr = New IO.FileStream(curFileS.FullName, IO.FileMode.Open, IO.FileAccess.Read)
-            curXs = New System.Xml.Serialization.XmlSerializer(GetType(clsGroInstalacija))
-
-            curGi = CType(curXs.Deserialize(curSr), clsGroInstalacija)
-            If curGi.EviBroj = Index Then
-                curSr.Close()
+            curGi = ReadLockFile(Of clsGroInstalacija)(curFileS.FullName)
+            If curGi IsNot Nothing AndAlso curGi.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
         Next curFileS
-        curSr.Close()
         CheckIsInUse = False
 
         Exit Function
@@ -75,7 +71,7 @@ Err:
         Dim curGi As clsGroInstalacija
         Dim curPath As String
 
-        If (Index - 1 > Count) Or (Index - 1 < 0) Then
+        If (Index - 1 >= Count) Or (Index - 1 < 0) Then
             SaveChanges = False
             Exit Function
         End If
@@ -109,7 +105,7 @@ Err:
     End Function
 
     Public Function MarkAsReadOnly(ByVal Index As Integer) As Boolean
-        If Index - 1 > Count Or Index - 1 < 0 Then
+        If Index - 1 >= Count Or Index - 1 < 0 Then
             Return False
         End If
 
