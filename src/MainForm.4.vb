@@ -687,9 +687,11 @@ ErrorInfo:
         timMain.Enabled = True
         Exit Sub
 
-' On an error the .sav marker may be left behind, and timMain, switched off above, is not switched
-' back on here.
+' On an error timMain, switched off above, is not switched back on here. A marker this tick made
+' is removed.
 ErrorInfo:
+        If fsSource IsNot Nothing Then fsSource.Close()
+        If fs IsNot Nothing AndAlso Dir(FileName & ".sav") <> "" Then Kill(FileName & ".sav")
         txtInfo.AppendText(Err.Description & "timAutoReload_Tick")
         timAutoReload.Enabled = False
     End Sub
