@@ -54,11 +54,10 @@ Partial Module modRALLETIA
 
         Exit Sub
 
-' Resume Next shows the error and then carries on with the next statement, so the rest of the
-' report still builds and the cursor is still restored.
+' An error shows its message once, resets the cursor and stops the report.
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     Public Sub CreateSU(ByVal actStrojevi As clsOstStrIUredaji)
@@ -110,7 +109,7 @@ Err_hand:
 
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     Public Sub CreateSUPO(ByVal actStroj As clsStrojIUreSPovOpasnostima)
@@ -165,7 +164,7 @@ Err_hand:
 
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     Public Sub CreateTP(ByVal actOzljBolPoremecaji As clsOzljBolPoremecaji)
@@ -214,7 +213,7 @@ Err_hand:
 
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     Public Sub CreateOT(ByVal actOpaTvari As clsOpaTvari)
@@ -266,7 +265,7 @@ Err_hand:
 
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     ''' <summary>
@@ -375,7 +374,7 @@ Err_hand:
 
 Err_hand:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region

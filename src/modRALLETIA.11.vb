@@ -31,8 +31,7 @@ Partial Module modRALLETIA
         Dim actRadnik As clsRadnik
         Dim bPrviRadnik As Boolean
 
-        ' The wait cursor stays until the reset at the end, which Resume Next also reaches after
-        ' an error.
+        ' The wait cursor stays until the reset at the end, or in the error handler after an error.
         AppIsBusy(Cursors.WaitCursor)
 
         'Create new instance of MS Word application ...
@@ -81,10 +80,7 @@ Partial Module modRALLETIA
 
 errExit:
         MsgBox(Err.Description)
-        ' Resume Next goes on with the statement after the one that failed, so the remaining steps
-        ' still run and the cursor is still reset at the end. Several failing steps show several
-        ' messages in a row.
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region
@@ -122,7 +118,7 @@ errExit:
 
 errExit:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 #End Region
 
@@ -159,7 +155,7 @@ errExit:
 
 errExit:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region
@@ -254,7 +250,7 @@ errExit:
 
 errExit:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region
@@ -406,7 +402,7 @@ errExit:
 
 errExit:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region
@@ -497,7 +493,7 @@ errExit:
 
 errExit:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 #End Region

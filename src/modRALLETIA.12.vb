@@ -77,11 +77,10 @@ Partial Module modRALLETIA
         AppIsBusy(System.Windows.Forms.Cursors.Default)
 
         Exit Sub
-' Any error shows its message, then Resume Next continues with the following statement, so the
-' remaining Word steps and the cursor reset still run.
+' An error shows its message once, resets the cursor and stops the report.
 ErrProcedure:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(System.Windows.Forms.Cursors.Default)
     End Sub
 
     ''' <summary>
@@ -136,7 +135,7 @@ ErrProcedure:
         Exit Sub
 ErrProcedure:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(System.Windows.Forms.Cursors.Default)
     End Sub
 
     ''' <summary>
@@ -199,7 +198,7 @@ ErrProcedure:
         Exit Sub
 ErrProcedure:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(System.Windows.Forms.Cursors.Default)
     End Sub
 
     ''' <summary>
@@ -253,7 +252,7 @@ ErrProcedure:
         Exit Sub
 ErrProcedure:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(System.Windows.Forms.Cursors.Default)
     End Sub
 
     ''' <summary>
@@ -315,7 +314,7 @@ ErrProcedure:
         Exit Sub
 ErrProcedure:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(System.Windows.Forms.Cursors.Default)
     End Sub
 
     ''' <summary>

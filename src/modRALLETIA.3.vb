@@ -13,8 +13,7 @@ Partial Module modRALLETIA
     'Last modification: 30.10.2006
     Public Sub CreateEK1(ByVal actRadnik As clsRadnik, ByVal newApplication As Boolean)
 
-        ' Any error is shown in a message box and Resume Next carries on with the next statement,
-        ' so later sections and the cursor reset still run.
+        ' An error shows its message once, resets the cursor and stops the report.
         On Error GoTo err_
 
         If actRadnik Is Nothing Then Exit Sub
@@ -97,7 +96,7 @@ Partial Module modRALLETIA
 
 err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     'Created: 30.10.2006
@@ -154,7 +153,7 @@ err_:
 
 err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     'Created: 30.10.2006
@@ -206,7 +205,7 @@ err_:
 
 err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     'Created: 31.10.2006
@@ -244,7 +243,7 @@ err_:
 
 err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
     'Created: 31.10.2006
@@ -300,7 +299,7 @@ err_:
 
 err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 

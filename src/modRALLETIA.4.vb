@@ -59,8 +59,7 @@ Partial Module modRALLETIA
 
 ErrorHandler:
         MsgBox(Err.Description)
-        ' Execution continues after the message, so the cursor reset is still reached.
-        Resume Next
+        Call AppIsBusy(Windows.Forms.Cursors.Default)
     End Sub
 
     Public Function GodIzvOzljede() As String()
@@ -184,7 +183,7 @@ ErrorHandler:
 
 ErrorHandler:
         MsgBox(Err.Description)
-        Resume Next
+        Call AppIsBusy(Windows.Forms.Cursors.Default)
     End Sub
 
 

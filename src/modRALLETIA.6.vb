@@ -116,11 +116,10 @@ Partial Module modRALLETIA
 
         Exit Sub
 
-' Resume Next continues at the statement after the one that failed. One failed section still lets
-' later sections, cleanup and the cursor reset run, and each failure shows its own message.
+' An error shows its message once, resets the cursor and stops the report.
 Err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 End Module

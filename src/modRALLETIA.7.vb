@@ -5,8 +5,7 @@ Partial Module modRALLETIA
     ''' the active input, then runs the final Word macros.
     ''' </summary>
     Public Sub CreateINA()
-        ' Any error shows its description and execution resumes at the next statement, so the
-        ' later steps, including restoring the cursor, still run after a failure.
+        ' An error shows its message once, resets the cursor and stops the report.
         On Error GoTo ERR_CreateINA
 
         Dim Status As Boolean
@@ -187,14 +186,13 @@ Partial Module modRALLETIA
         mswApp.Run("FinalizeReplacement")
 
 
-        ' Restores the default cursor on the normal path; after an error, Resume Next also reaches
-        ' this line.
+        ' Restores the default cursor on the normal path; the error handler resets it itself.
         AppIsBusy(Cursors.Default)
         Exit Sub
 
 ERR_CreateINA:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 End Module

@@ -8,8 +8,7 @@ Partial Module modRALLETIA
     '------------------------------------------------------------------------------------------------------------------
 
     Public Sub CreateIN()
-        ' Any error shows its message, then execution continues at the statement after the one
-        ' that failed. One bad section does not stop the rest of the report.
+        ' An error shows its message once, resets the cursor and stops the report.
         On Error GoTo Err_
         Dim FIRST_TIME As Boolean = True
 
@@ -154,7 +153,7 @@ Partial Module modRALLETIA
         Exit Sub
 Err_:
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
     '------------------------------------------------------------------------------------------------------------------
 

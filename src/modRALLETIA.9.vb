@@ -10,8 +10,7 @@ Partial Module modRALLETIA
     ''' collection adds nothing for that section.
     ''' </summary>
     Public Sub CreateR()
-        ' Each error shows a message box and then resumes at the next statement. A failing
-        ' template, item or macro is therefore skipped, and the rest of the report is still built.
+        ' An error shows its message once, resets the cursor and stops the report.
         On Error GoTo errH
         ' Marks that the next item is the first of its section. It is reset to True after each
         ' section so the next section starts again with its "-a" template.
@@ -277,21 +276,18 @@ Partial Module modRALLETIA
         ' Runs once after every section has been added, so it acts on the whole report. It must
         ' come after the last FillReportData.
         mswApp.Run("DelParagraphs", "DelParagraph")
-        ' Last macro call. It also runs after earlier errors, because the handler resumes at the
-        ' next statement.
+        ' Last macro call.
         mswApp.Run("FinalizeReplacement")
 
-        ' Restores the normal cursor. It is reached even when earlier steps failed, because each
-        ' error resumes at the next statement.
+        ' Restores the normal cursor. After an error the handler resets it instead.
         AppIsBusy(Cursors.Default)
 
         ' Keeps the normal path from falling into the error handler.
         Exit Sub
 errH:
-        ' Err.Description comes from the error that sent control here. With Resume Next, more than
-        ' one message box can appear in a single run.
+        ' Err.Description comes from the error that sent control here. The report stops after it.
         MsgBox(Err.Description)
-        Resume Next
+        AppIsBusy(Cursors.Default)
     End Sub
 
 
