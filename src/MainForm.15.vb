@@ -28,12 +28,12 @@ Partial Public Class MainForm
 			Dim Workbook As Object
 			Dim worksheet As Object
 			Dim currentCulture As System.Globalization.CultureInfo
-			' The caller's culture is saved here and put back only after all sheets are read.
-			' There is no Try/Finally, so an exception on the way leaves the thread in en-US,
-			' Excel running and the wait cursor on.
+			' The caller's culture is saved here and put back when the import ends, also after an
+			' error.
 			currentCulture = System.Threading.Thread.CurrentThread.CurrentCulture
 			' Replace "en-US" with your locale, as necessary.
 			System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+			Try
 			Workbook = .Workbooks.Open(XLS_F)
 			modRALLETIA.AppIsBusy(Cursors.WaitCursor)
 			Dim krow As Integer
@@ -262,9 +262,11 @@ Partial Public Class MainForm
 			Next worksheet
 			txtInfo.AppendText("Dodano je: " & krow_vt.ToString & " strojeva." & vbNewLine)
 			
+			Finally
 			System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
 			.Quit()
 			modRALLETIA.AppIsBusy(Cursors.Default)
+			End Try
 		End With
 	End Sub
 End Class

@@ -35,8 +35,9 @@ Partial Public Class MainForm
             .UserControl = True
             CI = System.Threading.Thread.CurrentThread.CurrentCulture
             ' Cell values are converted under en-US while the workbook is read. The user's
-            ' culture, saved in CI, is put back after the last sheet.
+            ' culture, saved in CI, is put back after the last sheet, also after an error.
             System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+            Try
             xlWkBRadnici = .Workbooks.Open(strExcelFileName)
             Call AppIsBusy(Cursors.WaitCursor)
             personCount = 0
@@ -91,6 +92,7 @@ Partial Public Class MainForm
 
             ' The count covers every sheet.
             txtInfo.AppendText("Dodano je: " & personCount.ToString & " radnika." & vbCrLf)
+            Finally
             '*** vrati na vrjednosti
             System.Threading.Thread.CurrentThread.CurrentCulture = CI
             Call .Quit()
@@ -98,6 +100,7 @@ Partial Public Class MainForm
             FillExplorer()
             lblOrgUnit.Text = "Organizacijska jedinica:"
             Call AppIsBusy(Cursors.Default)
+            End Try
         End With
 
     End Sub

@@ -31,10 +31,11 @@ Partial Public Class MainForm
 
 		Dim SavedCultInfo As CultureInfo = CurrentThread.CurrentCulture
 
-		' Excel is driven under the en-US culture, and the saved culture is restored only after
-		' every sheet has been read.
+		' Excel is driven under the en-US culture, and the saved culture is restored after every
+		' sheet has been read, or after an error.
 		CurrentThread.CurrentCulture = New CultureInfo("en-US")
 
+		Try
 		Dim blnOpenWorkBook As Object = ExcelAPP.Workbooks.Open(strOpenFilePath)
 
 		AppIsBusy(Cursors.WaitCursor)
@@ -104,6 +105,7 @@ Partial Public Class MainForm
 
 		txtInfo.AppendText("Dodano je: " & intNumOfImportClients.ToString & " zaštitnih sredstava." & vbCrLf)
 
+		Finally
 		CurrentThread.CurrentCulture = SavedCultInfo
 
 		ExcelAPP.Quit()
@@ -113,6 +115,7 @@ Partial Public Class MainForm
 		AppIsBusy(Cursors.Default)
 
 		ExcelAPP = Nothing
+		End Try
 	End Sub
 
 	''' <summary>
@@ -170,6 +173,7 @@ Partial Public Class MainForm
 
 		CurrentThread.CurrentCulture = New CultureInfo("en-US")
 
+		Try
 		Dim blnOpenWorkBook As Object = ExcelAPP.Workbooks.Open(strOpenFilePath)
 
 		AppIsBusy(Cursors.WaitCursor)
@@ -230,6 +234,7 @@ Partial Public Class MainForm
 
 		txtInfo.AppendText("Dodano je: " & intNumOfImportClients.ToString & " liječničkih pregleda." & vbCrLf)
 
+		Finally
 		CurrentThread.CurrentCulture = SavedCultInfo
 
 		ExcelAPP.Quit()
@@ -239,6 +244,7 @@ Partial Public Class MainForm
 		AppIsBusy(Cursors.Default)
 
 		ExcelAPP = Nothing
+		End Try
 	End Sub
 
 #End Region

@@ -135,10 +135,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub miPodUciPodOStrojevima2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miPodUciPodOStrojevima2.Click
-        ' Errors raised by UciPodOStrojevima are swallowed here.
-        On Error Resume Next
-        UciPodOStrojevima()
-
+        ' Any error raised during the import ends it here and is shown to the user.
+        Try
+            UciPodOStrojevima()
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 End Class
