@@ -414,7 +414,7 @@ Proc_Err:
 
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Result = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
@@ -627,6 +627,7 @@ Proc_Err:
         ' click reloads the stored values.
         If Not sender Is Nothing Then
             'vrati sve data kao sa db-a
+            DataChanged = False
             FillData()
         End If
 

@@ -320,7 +320,7 @@ Err_Handler:
         ' locks the fields and clears DataChanged.
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim mResult = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
                 Select Case mResult
@@ -470,6 +470,7 @@ Err_Handler:
             ' A Nothing sender means the call came from BeforeSelectionChange. FillData would call
             ' BeforeSelectionChange again while DataChanged is still True, and the same question
             ' would be asked again.
+            DataChanged = False
             FillData()
         End If
 

@@ -317,7 +317,7 @@ err_:
         Dim sDir As String, rslt As Object
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 rslt = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
                 Select Case rslt
@@ -466,7 +466,7 @@ err_:
     ''' reloads the stored values and drops the edits.
     ''' </summary>
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
-        If sender Is Nothing = False Then FillData()
+        If sender Is Nothing = False Then DataChanged = False : FillData()
         Me.txtObjProstor.ReadOnly = True
         Me.txtVrsPlina.ReadOnly = True
         Me.cmbDatObaIspitivanja.Enabled = False

@@ -211,7 +211,7 @@ err_:
             ' With AutoStoreData set, changes are saved without asking. Otherwise Yes saves and No
             ' discards through the form's own buttons.
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 iDialogRslt = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 Select Case iDialogRslt

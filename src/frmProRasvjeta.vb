@@ -309,7 +309,7 @@ ErrHandler:
 
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim option2Click As Object = MsgBox("Želite li pohraniti promjene?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing)
                 Select Case option2Click
@@ -474,7 +474,7 @@ ErrHandler:
     ''' colour and the form returns to view mode.
     ''' </summary>
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
-        If sender IsNot Nothing Then FillData()
+        If sender IsNot Nothing Then DataChanged = False : FillData()
         txtObjProstor.ReadOnly = True
         cmbDatObaIspitivanja.Enabled = False
         butDodIspitivanje.Enabled = False

@@ -69,6 +69,7 @@ Public Class frmSredstva
         ' FillData itself calls BeforeSelectionChange while DataChanged is still True, so
         ' reloading here would loop.
         If sender IsNot Nothing Then
+            DataChanged = False
             FillData()
         End If
 

@@ -361,7 +361,7 @@ hErr:
 
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim returnValue As Object
                 returnValue = MsgBox("Želite li pohraniti promjene?", _
@@ -532,7 +532,7 @@ hErr:
     Private Sub butOdustani_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani.Click
         ' A Nothing sender means the call came from BeforeSelectionChange, and the reload is
         ' skipped there.
-        If Not sender Is Nothing Then FillData()
+        If Not sender Is Nothing Then DataChanged = False : FillData()
 
         txtObjProstor.ReadOnly = True
         cmbDatObaIspitivanja.Enabled = False

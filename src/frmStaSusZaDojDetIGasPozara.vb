@@ -328,7 +328,7 @@ err_:   MsgBox(Err.Description, MsgBoxStyle.Critical, "FillData " & Me.Name.ToSt
             ' With AutoStoreData on, changes are saved without asking, and the controls stay in
             ' their edit state.
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
             Else
                 Dim msgResult As Object
                 ' Only Yes or No is offered, so a selection change or closing cannot be cancelled
@@ -501,6 +501,7 @@ err_:   MsgBox(Err.Description, MsgBoxStyle.Critical, "FillData " & Me.Name.ToSt
         ' A Nothing sender comes from BeforeSelectionChange. A real click reloads the stored
         ' values and discards the edits.
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         txtObjProstor.ReadOnly = True

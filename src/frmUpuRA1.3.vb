@@ -9,6 +9,7 @@ Partial Public Class frmUpuRA1
         ' Sender is Nothing only when BeforeSelectionChange calls this. That path skips FillData
         ' so it does not re-enter the load that is in progress.
         If sender IsNot Nothing Then
+            DataChanged = False
             FillData()
         End If
 
@@ -88,6 +89,7 @@ Partial Public Class frmUpuRA1
     ''' </summary>
     Private Sub butOdustani2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani2.Click
 
+        DataChanged = False
         FillData()
 
         chkbUZatvorenom.Enabled = False
@@ -515,7 +517,8 @@ ErrHandler:
 
         If DataChanged Then
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
+                butSpremi2_Click(Nothing, Nothing)
             Else
                 ' A Yes/No box offers no Cancel, so the caller's action always continues after the
                 ' answer.

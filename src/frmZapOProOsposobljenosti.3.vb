@@ -184,7 +184,7 @@ Partial Public Class frmZapOProOsposobljenosti
         Dim EviBroj As Integer
         DodajZapisnik()
         butPromijeni_Click(sender, e)
-        butSpremi.Enabled = True
+        If Not butPromijeni.Enabled Then butSpremi.Enabled = True
         txtIme.Focus()
         ' If the text is not a number, EviBroj stays 0 and 0 is passed to SaveChanges.
         Int32.TryParse(txtEviBroj.Text, EviBroj)
@@ -216,6 +216,7 @@ Partial Public Class frmZapOProOsposobljenosti
         ' A Nothing sender only locks the section and skips reloading the fields, so the method
         ' can be called from code without discarding what is shown.
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         txtIme.ReadOnly = True
@@ -243,6 +244,7 @@ Partial Public Class frmZapOProOsposobljenosti
     Private Sub butOdustani2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani2.Click
 
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         chkbOpaOdNeoOprISreRada.Enabled = False
@@ -279,6 +281,7 @@ Partial Public Class frmZapOProOsposobljenosti
     Private Sub butOdustani3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOdustani3.Click
 
         If Not sender Is Nothing Then
+            DataChanged = False
             FillData()
         End If
         rbDa1.Enabled = False

@@ -138,7 +138,9 @@ Err_FillData:
         If DataChanged Then
             ' With AutoStoreData on, changes are saved without asking.
             If actProject.AutoStoreData Then
-                SaveData()
+                butSpremi_Click(Nothing, Nothing)
+                butSpremi2_Click(Nothing, Nothing)
+                butSpremi3_Click(Nothing, Nothing)
             Else
                 Dim Msg, Style, Response
                 Msg = "Želite li pohraniti promjene?"    ' Define message.
