@@ -36,11 +36,11 @@ Public Class frmZapOProOspUpiRad
         Dim Radnik As clsRadnik
         Dim ZapOOsp As clsZapOOsp
 
-        ' The lookup assumes EviBroj equals position + 1. The check below copies nothing when they
-        ' differ.
-        Radnik = actProject.Radnici.Item(UpiRadnikID - 1)
+        ' The list holds the workers in list order, so its index is the worker's position. With
+        ' nothing chosen, Item(-1) gives Nothing and nothing is copied.
+        Radnik = actProject.Radnici.Item(cmbLisUpiRadnika.SelectedIndex)
 
-        If Radnik.EviBroj = UpiRadnikID Then
+        If Radnik IsNot Nothing Then
             If iSelZapOOspItem < 0 Then
                 Me.Close()
                 Exit Sub
