@@ -215,6 +215,23 @@ Public Class EquipmentTests
     End Sub
 
     <Fact>
+    Public Sub WorkEnvironment_OnlyTestDeleted_NextTestCanBeMeasured()
+        SavedProject()
+        Dim f = CType(Open("//RadOkolis", "RadOkolis"), frmRadOkolis)
+        Click(f, "butDodaj_Click")
+        f.txtNazRadProIliRadProstora.Text = "Radiona"
+        Dialogs.Answer("text:15.03.2020", "Yes", "text:16.03.2020")
+        Click(f, "butAddDatIspitivanja_Click")
+        Click(f, "butDelDatIspitivanja_Click")
+        Click(f, "butAddDatIspitivanja_Click")
+        Assert.True(f.chkbBuka.Enabled)
+        f.chkbBuka.Checked = True
+        Assert.True(f.txtBuka.Enabled)
+        Assert.False(f.txtBuka.ReadOnly)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub OtherMachines_TwoMachinesWithTests_TestDeleted()
         SavedProject()
         Dim f = CType(Open("//Sredstva_rada/OstStrIUredaji", "OstStrIUredaji"), frmOstStrIUredaji)

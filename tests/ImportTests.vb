@@ -111,6 +111,17 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub WorkersAlvadexErrorIsShownAndTheCultureRestored()
+        FreshProject()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture.Name
+        Run("miPodUciPodORadnicima_Click", "file:" & Workbook(
+            "Br|Ime|Rođen|Radno mjesto|Sprema|Zanimanje|Jedinica" & vbLf & "101|Horvat Ana|15.03.1980|Referent|VSS|Ekonomist|12"))
+        Assert.Equal(culture, Threading.Thread.CurrentThread.CurrentCulture.Name)
+        ' The file dialog, then the error.
+        Assert.Equal(2, Dialogs.Seen.Count)
+    End Sub
+
+    <Fact>
     Public Sub WorkersLayout3()
         FreshProject()
         Run("miPodUciPodORadnicima3_Click", "file:" & Workbook(

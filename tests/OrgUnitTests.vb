@@ -43,6 +43,15 @@ Public Class OrgUnitTests
     End Sub
 
     <Fact>
+    Public Sub AddSubUnitWithNoUnitSelectedAddsNothing()
+        Dim form = WindowWithUnits("/Uprava")
+        form.fgExplorer.SelectedNode = Nothing
+        Dialogs.Answer("OK", "text:Računovodstvo", "OK")
+        Click(form, "miAddOrgSubUnit_Click")
+        Assert.Equal({"/Uprava"}, modRALLETIA.actProject.Report.Cast(Of clsOrgUnit).Select(Function(u) u.Name))
+    End Sub
+
+    <Fact>
     Public Sub RenameTakesTheSubUnitsAlong()
         Dim form = WindowWithUnits("/Uprava", "/Uprava/Računovodstvo", "/Upravni odbor")
         form.fgExplorer.SelectedNode = form.fgExplorer.Nodes(0)

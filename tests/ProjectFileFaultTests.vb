@@ -52,6 +52,19 @@ Public Class ProjectFileFaultTests
         Assert.Equal({"Horvat Anita"}, main.cmbDescriptions.Items.Cast(Of Object).Select(Function(x) CStr(x)))
     End Sub
 
+    ''' <summary>A save that fails while writing leaves no ".sav" marker to block the next one.</summary>
+    <Fact>
+    Public Sub ASaveThatFailsWhileWritingDoesNotBlockTheNext()
+        FileName = Path.Combine(TempDir(), "a.zer")
+        actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana" & ChrW(&HD800), .Prezime = "Horvat"})
+        Assert.ThrowsAny(Of Exception)(Function() SaveProjectData())
+        Assert.False(File.Exists(FileName & ".sav"))
+
+        actProject.Radnici(0).Ime = "Ana"
+        Assert.True(SaveProjectData())
+        Assert.Contains("<Ime>Ana</Ime>", File.ReadAllText(FileName))
+    End Sub
+
     <Fact>
     Public Sub NewClosesTheEditorsOfTheOldProject()
         actProject.Radnici.AddItem(New clsRadnik With {.Ime = "Ana", .Prezime = "Horvat"})

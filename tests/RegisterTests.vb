@@ -140,6 +140,18 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
+    Public Sub WorkerSearchTakesAnUnclosedBracketAsText()
+        Worker("Ana", "Horvat [rođ. Babić]")
+        Worker("Ivo", "Kovač")
+
+        Dialogs.Answer("text:[rođ")
+        Click(main, "miDataRadTrazi_Click")
+
+        Dim found = main.MdiChildren.OfType(Of frmSearch).Single()
+        Assert.Equal(1, found.dgvSearch.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+    End Sub
+
+    <Fact>
     Public Sub SavingARenamedWorkerShowsTheNewNameInTheListAlsoAfterTheSaveReloadedTheProject()
         FileName = Path.Combine(TempDir(), "a.zer")
         Worker("Ana", "Horvat")

@@ -184,6 +184,13 @@ Public Class ReportTests
         doc = Report("OR")
         Assert.Equal({"Horvat Ana"}, At(doc, "Prezime Ime").Distinct().ToArray())
         Assert.Equal("Uvjerenje 1", At(doc, "NazIspNaOsnKojeJeVidDaJeRadOsposobljen1")(0))
+
+        ' Without its templates the report shows its error once and writes no document.
+        File.Delete(Written("OR"))
+        modRALLETIA.ReportTemplatesPath = TempDir() & "\"
+        modRALLETIA.CreateOR()
+        Assert.Single(Dialogs.Seen)
+        Assert.False(File.Exists(Written("OR")))
     End Sub
 
     ''' <summary>
@@ -330,6 +337,12 @@ Public Class ReportTests
         Assert.Equal("14.03.2025", CDate(At(doc, "sljedeći datum")(0)).ToString("dd.MM.yyyy"))
         Assert.Equal({"22.05.2024"}, At(doc, "Datum ispisa"))
         Assert.Equal(3, Dialogs.Seen.Count)
+
+        ' A year after a leap day is the first of March.
+        s9.Provjere(1).DatProvjere = "29.02.2024"
+        Dialogs.Answer("text:23.05.2024, Marko Marić")
+        modRALLETIA.CreateVAPPa()
+        Assert.Equal({"01.03.2025"}, At(File.ReadAllLines(Written("VA2-a")), "sljedeći DatProvjere"))
     End Sub
 
     <Fact>

@@ -85,6 +85,42 @@ Public Class WorkerTests
     End Sub
 
     <Fact>
+    Public Sub CancelDropsTheEditsAlsoWithAutomaticStoring()
+        TwoWorkers()
+        modRALLETIA.actProject.AutoStoreData = True
+        Using f = Open(Of frmOpciPodORadniku)(1)
+            Click(f, "butPromijeni_Click")
+            f.txtIme.Text = "Ivan"
+            Invoke(f, "butOdustani_Click", f.butOdustani, EventArgs.Empty)
+        End Using
+        modRALLETIA.actProject = New clsRALLETIA
+        Assert.True(modRALLETIA.LoadProjectData())
+        Assert.Equal("Ivo", modRALLETIA.actProject.Radnici(1).Ime)
+    End Sub
+
+    ''' <summary>
+    ''' A lock file left empty by a crash while it was written neither stops a change nor hides the
+    ''' lock of the user who holds the record.
+    ''' </summary>
+    <Fact>
+    Public Sub AnEmptyLockLeftByACrashNeitherStopsAChangeNorHidesAnotherLock()
+        Dim dir = TwoWorkers()
+        Dim user = modRALLETIA.UserName
+        File.WriteAllText(Path.Combine(dir, "TRECE-RACUNALO_ivo.rad"), "")
+        modRALLETIA.UserName = "DRUGO-RACUNALO_marko"
+        Using holder = Open(Of frmOpciPodORadniku)(1)
+            Click(holder, "butPromijeni_Click")
+            Assert.False(holder.txtIme.ReadOnly)
+            modRALLETIA.UserName = user
+            Dialogs.Answer("OK")
+            Using f = Open(Of frmOpciPodORadniku)(1)
+                Click(f, "butPromijeni_Click")
+                Assert.True(f.txtIme.ReadOnly)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChangeWithoutASelectedWorkerIsRefused()
         TwoWorkers()
         Dialogs.Answer("OK")
@@ -353,6 +389,19 @@ Public Class WorkerTests
             Assert.Equal("Kovač Ivo", .PreIIme)
             Assert.Equal("02.03.1980", .DatRodenja)
             Assert.True(.Muski)
+        End With
+        ' Workers added without a number (EviBroj 0), as the Ralvenix import adds them: the one
+        ' picked is copied, and a Luka recorded as male is not taken for a woman by his name.
+        modRALLETIA.actProject.Radnici.Add(New clsRadnik With {.Ime = "Eva", .Prezime = "Babić"})
+        modRALLETIA.actProject.Radnici.Add(New clsRadnik With {.Ime = "Luka", .Prezime = "Babić", .Spol = "M"})
+        f = New frmUpiRadnici
+        f.FillDataComboBox(modRALLETIA.actProject.Radnici)
+        f.Show()
+        f.cmbLisUpiRadnika.SelectedIndex = 3
+        Click(f, "butDodaj_Click")
+        With modRALLETIA.actProject.OzljBolPoremecaji(0)
+            Assert.Equal("Babić Luka", .PreIIme)
+            Assert.False(.Zenski)
         End With
     End Sub
 
