@@ -48,7 +48,7 @@ Partial Public Class MainForm
             .Visible = True
             .UserControl = True
         End With
-        Dim cultureInfo__6 As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        Dim savedCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         ' Cell reads and Format below run under en-US. The saved culture is put back once every
         ' sheet is read.
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
@@ -126,7 +126,7 @@ Partial Public Class MainForm
         txtInfo.AppendText("Dodano je: " + UceniRadnici.ToString + " radnika." + vbCrLf)
 
         Finally
-        System.Threading.Thread.CurrentThread.CurrentCulture = cultureInfo__6
+        System.Threading.Thread.CurrentThread.CurrentCulture = savedCulture
         objExcel.Quit()
         lblOrgUnit.Text = "Organizacijska jedinica:"
 

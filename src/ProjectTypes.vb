@@ -14,7 +14,7 @@ Public Class clsPriRadilista
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
         ' Any error, such as an unreadable folder, ends the function with the default False. A lock
         ' file that cannot be read is skipped and the remaining ones are still checked.
-        On Error GoTo me_kenn
+        On Error GoTo ErrHandler
         ' Index is the 1-based EviBroj. Values below 1 return False.
         If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
         Dim f1 As IO.FileInfo
@@ -33,7 +33,7 @@ Public Class clsPriRadilista
             End If
         Next
         Return False
-me_kenn:
+ErrHandler:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
         If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False
@@ -170,7 +170,7 @@ Public Class clsProRasvjete
     End Function
 
     Public Function CheckIsInUse(ByVal Index As Integer) As Boolean
-        On Error GoTo me_kenn
+        On Error GoTo ErrHandler
         If (Index - 1 > Me.Count) Or (Index - 1) < 0 Then Return False
         Dim f1 As IO.FileInfo
         Dim FilePath As String
@@ -187,7 +187,7 @@ Public Class clsProRasvjete
             End If
         Next
         Return False
-me_kenn:
+ErrHandler:
     End Function
     Public Function SaveChanges(ByVal Index As Integer) As Boolean
         If (Index - 1 >= Me.Count) Or (Index - 1) < 0 Then Return False

@@ -29,13 +29,13 @@ Option Compare Text
         Dim info As New IO.DirectoryInfo(sProjectPath)
         Dim fileInfo() As IO.FileInfo = info.GetFiles("*.RA-1")
 
-        Dim oClsSIUSPO As clsUpuRA1
+        Dim oUpuRA1 As clsUpuRA1
 
         For Each f As IO.FileInfo In fileInfo
             ' A .RA-1 file that does not deserialize as clsUpuRA1 is skipped.
-            oClsSIUSPO = ReadLockFile(Of clsUpuRA1)(f.FullName)
+            oUpuRA1 = ReadLockFile(Of clsUpuRA1)(f.FullName)
 
-            If oClsSIUSPO IsNot Nothing AndAlso oClsSIUSPO.EviBroj = Index Then
+            If oUpuRA1 IsNot Nothing AndAlso oUpuRA1.EviBroj = Index Then
                 CheckIsInUse = True
                 Exit Function
             End If
