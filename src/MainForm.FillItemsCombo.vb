@@ -81,7 +81,7 @@ Partial Public Class MainForm
                     itemno = itemno + 1
                     ' The ID list holds EviBroj padded to at least three digits. For example, 7
                     ' becomes "007", while 1234 stays "1234".
-                    cmbIDs.Items.Add(Format(radnik.EviBroj, "000"))
+                    cmbIDs.Items.Add(Format(radnik.EviBroj, IF3))
                     ' The first name is placed first, and the surname then decides the final
                     ' label. With EviBroj 12 and both names empty, the label is "12 - Radnik".
                     ' With only the first name set, it is "12 " plus that name. With a surname
@@ -127,7 +127,7 @@ Partial Public Class MainForm
                     iStrIUreSPovOpasnosti = -1
                     For Each strIUreSPoV In actProject.StrIUreSPovOpasnostima
                         iStrIUreSPovOpasnosti = iStrIUreSPovOpasnosti + 1
-                        cmbIDs.Items.Add(Format(strIUreSPoV.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(strIUreSPoV.EviBroj, IF3))
                         ' A record without a name is labelled with a fixed prefix and its EviBroj,
                         ' for example "Stroj/uređaj - 5".
                         If strIUreSPoV.NazStrUredaja1 = "" Then
@@ -149,7 +149,7 @@ Partial Public Class MainForm
                     For Each OstStrIUre In actProject.OstStrIUredaji
                         iOstStrIUredaji = -1
                         iOstStrIUredaji = iOstStrIUredaji + 1
-                        cmbIDs.Items.Add(Format(OstStrIUre.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(OstStrIUre.EviBroj, IF3))
                         If OstStrIUre.NazStrUredaja2 = "" Then
                             txtOstStrIUre = "Stroj/uređaj - "
                             txtOstStrIUre = txtOstStrIUre & OstStrIUre.EviBroj.ToString
@@ -169,7 +169,7 @@ Partial Public Class MainForm
                     For Each eleIns In actProject.EleInstalacije
                         iEleIns = -1
                         iEleIns = iEleIns + 1
-                        cmbIDs.Items.Add(Format(eleIns.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(eleIns.EviBroj, IF3))
                         ' The installation pages below all follow this same pattern. Each is
                         ' labelled by ObjProstor, or by "Objekt/prostor - " plus EviBroj when
                         ' ObjProstor is empty. Each one clears its own selection index.
@@ -192,7 +192,7 @@ Partial Public Class MainForm
                     For Each groIns In actProject.GroInstalacije
                         igroIns = -1
                         igroIns = igroIns + 1
-                        cmbIDs.Items.Add(Format(groIns.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(groIns.EviBroj, IF3))
                         If groIns.ObjProstor = "" Then
                             txtGroIns = "Objekt/prostor - "
                             txtGroIns = txtGroIns & groIns.EviBroj.ToString
@@ -212,7 +212,7 @@ Partial Public Class MainForm
                     For Each pliIns In actProject.PliInstalacije
                         ipliIns = -1
                         ipliIns = ipliIns + 1
-                        cmbIDs.Items.Add(Format(pliIns.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(pliIns.EviBroj, IF3))
                         If pliIns.ObjProstor = "" Then
                             txtPliIns = "Objekt/prostor - "
                             txtPliIns = txtPliIns & pliIns.EviBroj.ToString
@@ -232,7 +232,7 @@ Partial Public Class MainForm
                     For Each staSusZaDojDetIGasPo In actProject.StaSustaviZaDojDetIGasPozara
                         iStaSusZaDojDetIGasPo = -1
                         iStaSusZaDojDetIGasPo = iStaSusZaDojDetIGasPo + 1
-                        cmbIDs.Items.Add(Format(staSusZaDojDetIGasPo.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(staSusZaDojDetIGasPo.EviBroj, IF3))
                         If staSusZaDojDetIGasPo.ObjProstor = "" Then
                             txtStaSusZaDojDetIGasPo = "Objekt/prostor - "
                             txtStaSusZaDojDetIGasPo = txtStaSusZaDojDetIGasPo & staSusZaDojDetIGasPo.EviBroj.ToString
@@ -252,7 +252,7 @@ Partial Public Class MainForm
                     For Each proRas In actProject.ProRasvjete
                         iProRas = -1
                         iProRas = iProRas + 1
-                        cmbIDs.Items.Add(Format(proRas.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(proRas.EviBroj, IF3))
                         If proRas.ObjProstor = "" Then
                             txtProRas = "Objekt/prostor - "
                             txtProRas = txtProRas & proRas.EviBroj.ToString
@@ -272,7 +272,7 @@ Partial Public Class MainForm
                     For Each staEle In actProject.StaElektriciteti
                         iStaEle = -1
                         iStaEle = iStaEle + 1
-                        cmbIDs.Items.Add(Format(staEle.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(staEle.EviBroj, IF3))
                         If staEle.ObjProstor = "" Then
                             txtStaEle = "Objekt/prostor - "
                             txtStaEle = txtStaEle & staEle.EviBroj.ToString
@@ -292,7 +292,7 @@ Partial Public Class MainForm
                     For Each vatApa In actProject.VatAparati
                         iVatApa = -1
                         iVatApa = iVatApa + 1
-                        cmbIDs.Items.Add(Format(vatApa.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(vatApa.EviBroj, IF3))
                         ' When Oznaka is set, the label is Oznaka, a space, then Smjestaj. When it
                         ' is empty, the label falls back to "Oznaka ili red.br. - " plus EviBroj,
                         ' and Smjestaj is not shown.
@@ -316,7 +316,7 @@ Partial Public Class MainForm
                 For Each RadOkoli In actProject.RadOkolisi
                     iRadOkoli = -1
                     iRadOkoli = iRadOkoli + 1
-                    cmbIDs.Items.Add(Format(RadOkoli.EviBroj, "000"))
+                    cmbIDs.Items.Add(Format(RadOkoli.EviBroj, IF3))
                     ' Work areas are labelled by their name, or by "Radna prostorija - " plus
                     ' EviBroj.
                     If RadOkoli.NazRadProIliRadProstora = "" Then
@@ -338,7 +338,7 @@ Partial Public Class MainForm
                 For Each OpaTvar In actProject.OpaTvari
                     iOpaTvar = -1
                     iOpaTvar = iOpaTvar + 1
-                    cmbIDs.Items.Add(Format(OpaTvar.EviBroj, "000"))
+                    cmbIDs.Items.Add(Format(OpaTvar.EviBroj, IF3))
                     ' Hazardous substances are labelled by NazKemTvari, or by "Kemijska tvar - "
                     ' plus EviBroj.
                     If OpaTvar.NazKemTvari = "" Then
@@ -360,7 +360,7 @@ Partial Public Class MainForm
                 For Each OzljBolPor In actProject.OzljBolPoremecaji
                     iOzljBolPor = -1
                     iOzljBolPor = iOzljBolPor + 1
-                    cmbIDs.Items.Add(Format(OzljBolPor.EviBroj, "000"))
+                    cmbIDs.Items.Add(Format(OzljBolPor.EviBroj, IF3))
                     ' The label is chosen in this order: PreIIme first, then DatPorUTehProcesu
                     ' with a process-fault suffix, then EviBroj with "-Ozljeda bolest ili
                     ' poremećaj".
@@ -395,7 +395,7 @@ Partial Public Class MainForm
                     For Each PriRadilist In actProject.PriRadilista
                         iPriRadilist = -1
                         iPriRadilist = iPriRadilist + 1
-                        cmbIDs.Items.Add(Format(PriRadilist.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(PriRadilist.EviBroj, IF3))
                         ' Sites are labelled by PunaAdresa, or by EviBroj followed by " -
                         ' Privremeno radiliste".
                         If PriRadilist.PunaAdresa = "" Then
@@ -420,7 +420,7 @@ Partial Public Class MainForm
                     iDogSmrtOzlj = 0
                     For Each DogSmrtOzlj In actProject.Dogadaji
                         iDogSmrtOzlj = iDogSmrtOzlj + 1
-                        cmbIDs.Items.Add(Format(DogSmrtOzlj.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(DogSmrtOzlj.EviBroj, IF3))
                         ' A set place is shown with a leading space.
                         If DogSmrtOzlj.MjeDogadaja = "" Then
                             txtDogSmrtOzlj = iDogSmrtOzlj.ToString & " - dogadaj"
@@ -440,7 +440,7 @@ Partial Public Class MainForm
                     For Each UpuRA1 In actProject.UpuRA1i
                         iUpuRA1 = -1
                         iUpuRA1 = iUpuRA1 + 1
-                        cmbIDs.Items.Add(Format(UpuRA1.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(UpuRA1.EviBroj, IF3))
                         ' With PreIIme set, the label is "RA-1 ", PreIIme, " - ", then Datum.
                         ' Otherwise it is EviBroj followed by " - RA-1".
                         If UpuRA1.PreIIme = "" Then
@@ -462,7 +462,7 @@ Partial Public Class MainForm
                     For Each ZapOOsp In actProject.ZapOOspZapisnici
                         iZapOOspZapisnik = -1
                         iZapOOspZapisnik = iZapOOspZapisnik + 1
-                        cmbIDs.Items.Add(Format(ZapOOsp.EviBroj, "000"))
+                        cmbIDs.Items.Add(Format(ZapOOsp.EviBroj, IF3))
                         ' This builds the same name label as for workers, from the record's own
                         ' Ime and Prezime.
                         If ZapOOsp.Ime = "" Then
@@ -490,7 +490,7 @@ Partial Public Class MainForm
                 iZasSred = -1
                 For Each ZasSredstva In actDataBase.ZasSredstva
                     iZasSred = iZasSred + 1
-                    cmbIDs.Items.Add(Format(ZasSredstva.EviBroj, "000"))
+                    cmbIDs.Items.Add(Format(ZasSredstva.EviBroj, IF3))
                     ' An empty Naziv gives EviBroj followed by " - Zaštitno sredstvo". A set Naziv
                     ' is shown with a leading space.
                     If ZasSredstva.Naziv = "" Then
