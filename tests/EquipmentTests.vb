@@ -1,5 +1,5 @@
 ''' <summary>
-''' Work equipment and environment registers (issue 9): each register opened as its tree node
+''' Work equipment and environment registers: each register opened as its tree node
 ''' opens it, Dodaj, Spremi, a test added and deleted, and the record locks, through the forms' own
 ''' handlers.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 10: injuries (EK-3), work-injury events, RA-1 referrals and their chooser, training-check
+''' Injuries (EK-3), work-injury events, RA-1 referrals and their chooser, training-check
 ''' records, worksite notices, the training-record report choice and "Način vođenja poslova".
 ''' </summary>
 Public Class InjuryTests
