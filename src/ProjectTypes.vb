@@ -158,9 +158,7 @@ Public Class clsProRasvjete
         ' makes the match case-insensitive. Characters such as ?, # or [ in the keyword act as
         ' pattern symbols.
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         ' The search always covers modRALLETIA.actProject.ProRasvjete, whatever instance it is
         ' called on.
         For Each liProRas As clsProRasvjeta In modRALLETIA.actProject.ProRasvjete

@@ -23,9 +23,7 @@ Public Class clsEleInstalacije
         ' Option Compare Text makes the match case-insensitive. An empty keyword matches every
         ' record, and ?, # and [ in the keyword act as Like wildcards.
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         Dim actEleInstalacija As clsEleInstalacija
         For Each actEleInstalacija In actProject.EleInstalacije
             If actEleInstalacija.ObjProstor Like KeyWord Then

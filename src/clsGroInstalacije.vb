@@ -22,9 +22,7 @@ Imports System.IO
         ' Wrapping in asterisks turns the keyword into a substring match on ObjProstor. An empty
         ' keyword matches every item, and ?, # or [ in it act as Like wildcards.
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         ' Searches actProject.GroInstalacije rather than this instance. The result is a new
         ' collection holding the same item objects.
         For Each pItem In actProject.GroInstalacije

@@ -23,9 +23,7 @@ Public Class clsOstStrIUredaji
         ' it ignore case. Wildcards typed by the user (?, #, [ ]) still act as patterns, and an
         ' empty keyword matches every item.
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         For Each actOstStrIUredaj In modRALLETIA.actProject.OstStrIUredaji
             If actOstStrIUredaj.NazStrUredaja2 Like KeyWord Then
                 tmpCollection.Add(actOstStrIUredaj)

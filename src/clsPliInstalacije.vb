@@ -24,9 +24,7 @@ Public Class clsPliInstalacije
         ' Text makes the match case-insensitive. Characters such as ?, # and [ in the keyword
         ' still act as Like patterns.
         KeyWord = "*" & KeyWord & "*" 'Get objects wich contains KeyWord
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         For Each iTempPliInstalacija In ActProject.PliInstalacije
             If iTempPliInstalacija.ObjProstor Like KeyWord Then mTempPliInstalacije.Add(iTempPliInstalacija)
         Next

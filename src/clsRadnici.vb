@@ -97,9 +97,7 @@ EH:
 Public Function ReturnByKeyWord(ByVal KeyWord As String) As clsRadnici
     Dim clsTmpRadnici As New clsRadnici
     KeyWord = "*" & KeyWord & "*"
-    ' An opening bracket with no closing bracket after it is matched as itself.
-    Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-    If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+    KeyWord = EscapeUnclosedBracket(KeyWord)
     For Each clsTmp As clsRadnik In actProject.Radnici
         If clsTmp.Prezime Like KeyWord Then
             clsTmpRadnici.Add(clsTmp)

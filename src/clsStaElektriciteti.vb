@@ -25,9 +25,7 @@ Imports System.Xml.Serialization
         Dim oStaEleL As New clsStaElektriciteti
         Dim oStaEle As clsStaElektricitet
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         For Each oStaEle In actProject.StaElektriciteti
             If oStaEle.ObjProstor Like KeyWord Then
                 oStaEleL.Add(oStaEle)

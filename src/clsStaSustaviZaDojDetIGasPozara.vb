@@ -25,9 +25,7 @@ Imports System.Xml.Serialization
         Dim oStaSusZaDojDetIGasPozL As New clsStaSustaviZaDojDetIGasPozara
         Dim oStaSusZaDojDetIGasPoz As clsStaSusZaDojDetIGasPozara
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         For Each oStaSusZaDojDetIGasPoz In actProject.StaSustaviZaDojDetIGasPozara
             If oStaSusZaDojDetIGasPoz.ObjProstor Like KeyWord Then
                 oStaSusZaDojDetIGasPozL.Add(oStaSusZaDojDetIGasPoz)

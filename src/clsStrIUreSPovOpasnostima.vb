@@ -136,9 +136,7 @@ err_Renamed:
         ' case-insensitive. An empty keyword matches every entry, and ?, # and [ in the keyword
         ' act as pattern characters.
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
 
         ' Searches the project list, not this instance. ElseIf adds each entry at most once, and
         ' the result holds the same objects, not copies.

@@ -97,9 +97,7 @@ Err_Renamed:
         Dim actDataItem As clsVatAparat
         Dim returnvatapa As New clsVatAparati
         KeyWord = "*" & KeyWord & "*"
-        ' An opening bracket with no closing bracket after it is matched as itself.
-        Dim iOpen As Integer = KeyWord.LastIndexOf("[")
-        If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+        KeyWord = EscapeUnclosedBracket(KeyWord)
         For Each actDataItem In actProject.VatAparati
             If actDataItem.Oznaka Like KeyWord Then
                 returnvatapa.Add(actDataItem)

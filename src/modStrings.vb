@@ -315,6 +315,16 @@ Module modStrings
 		Return DateSerial(CurrentYear - Years, CurrentMonth - Months, CurrentDay - Days).ToString(D1)
 	End Function
 
+	''' <summary>
+	''' Makes an opening bracket with no closing bracket after it match as itself in a Like pattern,
+	''' where it would otherwise make the pattern invalid.
+	''' </summary>
+	Public Function EscapeUnclosedBracket(ByVal KeyWord As String) As String
+		Dim iOpen As Integer = KeyWord.LastIndexOf("[")
+		If iOpen > KeyWord.LastIndexOf("]") Then KeyWord = KeyWord.Substring(0, iOpen) & "[[]" & KeyWord.Substring(iOpen + 1)
+		Return KeyWord
+	End Function
+
 	Public Function sbLevel(ByVal actString As String, ByVal chSeparator As String)
 		Dim nLocpos As Integer
 		Dim nSeparators As Integer = 0
