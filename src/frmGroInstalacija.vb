@@ -152,6 +152,9 @@ Public Class frmGroInstalacija
             cmbDatObaIspitivanja.Enabled = True
             butDodIspitivanje.Enabled = True
         End If
+        ' A new record that another user holds stays as butPromijeni_Click left it, neither opened
+        ' for editing nor stored.
+        If iEviBroj > 0 And butPromijeni.Enabled Then Exit Sub
         butSpremi.Enabled = True
         txtObjProstor.Focus()
 
@@ -404,6 +407,14 @@ Err_Handler:
                 FillIspitivanjaComboBox()
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The controls hold only the selected test, so the shown one is stored before another can
+    ''' be picked, as butDodIspitivanje_Click stores it before adding one.
+    ''' </summary>
+    Private Sub cmbDatObaIspitivanja_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDatObaIspitivanja.Enter
+        If DataChanged Then SaveData()
     End Sub
 
     Private Sub cmbIspitivanja_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDatObaIspitivanja.SelectedIndexChanged

@@ -146,6 +146,9 @@ Public Class frmPliInstalacija
             Me.cmbDatObaIspitivanja.Enabled = True
             Me.butDodIspitivanje.Enabled = True
         End If
+        ' A new record that another user holds stays as butPromijeni_Click left it, neither opened
+        ' for editing nor stored.
+        If iId > 0 And Me.butPromijeni.Enabled Then Exit Sub
         Me.butSpremi.Enabled = True
         Me.txtObjProstor.Focus()
         actProject.PliInstalacije.SaveChanges(iId)
@@ -399,6 +402,14 @@ err_:
                 Me.FillIspitivanjaComboBox()
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The controls hold only the selected test, so the shown one is stored before another can
+    ''' be picked, as butDodIspitivanje_Click stores it before adding one.
+    ''' </summary>
+    Private Sub cmbDatObaIspitivanja_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDatObaIspitivanja.Enter
+        If DataChanged Then Me.SaveData()
     End Sub
 
     ''' <summary>

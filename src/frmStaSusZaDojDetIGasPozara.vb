@@ -153,6 +153,9 @@ Public Class frmStaSusZaDojDetIGasPozara
             cmbDatObaIspitivanja.Enabled = True
             butDodIspitivanje.Enabled = True
         End If
+        ' A new record that another user holds stays as butPromijeni_Click left it, neither opened
+        ' for editing nor stored.
+        If iEviBroj > 0 And butPromijeni.Enabled Then Exit Sub
         butSpremi.Enabled = True
         txtObjProstor.Focus()
         actProject.StaSustaviZaDojDetIGasPozara.SaveChanges(iEviBroj)
@@ -437,6 +440,14 @@ err_:   MsgBox(Err.Description, MsgBoxStyle.Critical, "FillData " & Me.Name.ToSt
     '-----------------------------------------------------------------------------
     'cmbIspitivanja index changed event
     '-----------------------------------------------------------------------------
+    ''' <summary>
+    ''' The controls hold only the selected test, so the shown one is stored before another can
+    ''' be picked, as butDodIspitivanje_Click stores it before adding one.
+    ''' </summary>
+    Private Sub cmbDatObaIspitivanja_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDatObaIspitivanja.Enter
+        If DataChanged Then SaveData()
+    End Sub
+
     Private Sub cmbIspitivanja_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDatObaIspitivanja.SelectedIndexChanged
         Dim iEviBroj As Integer
         Integer.TryParse(txtEviBroj.Text, iEviBroj)

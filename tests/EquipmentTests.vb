@@ -151,10 +151,38 @@ Public Class EquipmentTests
         Assert.Equal("Skladište", list(1).ObjProstor)
         Assert.Equal("7/2020", list(1).Ispitivanja(0).BrojIDatIzdIspOIspitivanju)
 
+        ' A test edited and left for another one keeps its edit; it is then deleted again.
+        Click(f, "butPromijeni_Click")
+        Dialogs.Answer("text:16.03.2021")
+        Click(f, "butDodIspitivanje_Click")
+        Ctl(f, "txtBrojIDatIzdIspOIspitivanju").Text = "8/2021"
+        Dim tests = CType(Ctl(f, "cmbDatObaIspitivanja"), ComboBox)
+        Invoke(tests, "OnEnter", EventArgs.Empty)
+        tests.SelectedIndex = 0
+        Click(f, "butSpremi_Click")
+        list = CType(CallByName(modRALLETIA.actProject, Kinds(kind).Split(":"c)(1), CallType.Get), IList)
+        Assert.Equal("8/2021", list(1).Ispitivanja(1).BrojIDatIzdIspOIspitivanju)
+        Click(f, "butPromijeni_Click")
+        tests.SelectedIndex = 1
+        Dialogs.Answer("Yes")
+        Click(f, "butObrIspitivanje_Click")
+        Click(f, "butSpremi_Click")
+
         Click(f, "butPromijeni_Click")
         Dialogs.Answer("Yes")
         Click(f, "butObrIspitivanje_Click")
         Click(f, "butSpremi_Click")
+
+        ' A new record whose number another user holds is neither opened for editing nor stored.
+        Dim ownUser = modRALLETIA.UserName
+        modRALLETIA.UserName = "RACUNALO1_ana"
+        list(1).EviBroj = 3
+        CallByName(list, "MarkAsReadOnly", CallType.Method, 2)
+        list(1).EviBroj = 2
+        modRALLETIA.UserName = ownUser
+        Click(f, "butDodaj_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("zauzeta od korisnika ana"))
+        Assert.False(Ctl(f, "butSpremi").Enabled)
         f.Close()
         modRALLETIA.LoadProjectData()
         list = CType(CallByName(modRALLETIA.actProject, Kinds(kind).Split(":"c)(1), CallType.Get), IList)
