@@ -554,6 +554,14 @@ Kraj:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "SaveData " & Me.Name.ToString)
     End Function
 
+    ''' <summary>
+    ''' The controls hold only the selected training and check, so the shown ones are stored
+    ''' before another can be picked.
+    ''' </summary>
+    Private Sub cmbOspZaRadNaSigNacin_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOspZaRadNaSigNacin.Enter, cmbProZnaZasNaRadu.Enter
+        If DataChanged Then SaveData()
+    End Sub
+
     Private Sub cmbOspZaRadNaSigNacin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOspZaRadNaSigNacin.SelectedIndexChanged
         Dim RN As clsRadnik
         Dim RNSel As Integer
@@ -772,6 +780,8 @@ Kraj:
             If .Opis = "" Then Exit Sub
 
         End With
+        ' The shown entries are stored first, because refilling the combo below loads the new one.
+        If DataChanged Then SaveData()
         RN = actProject.Radnici.Item(Value - 1)
 
         With RN
@@ -808,6 +818,8 @@ Kraj:
             If .Opis = "" Then Exit Sub
 
         End With
+        ' The shown entries are stored first, because refilling the combo below loads the new one.
+        If DataChanged Then SaveData()
         RN = actProject.Radnici.Item(Value - 1)
 
         With RN

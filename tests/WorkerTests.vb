@@ -190,6 +190,21 @@ Public Class WorkerTests
             Click(f, "butSpremi2_Click")
         End Using
         Assert.Equal(0, modRALLETIA.actProject.Radnici(0).PodOOsposobljenosti.Count)
+
+        ' An entry edited and then left, for a new one or for another one picked, keeps its edit.
+        Using f = Open(Of frmPodOOspZaRadNaSigNacin)(0)
+            Click(f, "butPromijeni2_Click")
+            Dialogs.Answer("text:01.04.2021")
+            Click(f, "butAddDatUpiOsposobljavanja_Click")
+            f.txtNazIBrojDokumenta1.Text = "Uvjerenje 1/21"
+            Dialogs.Answer("text:02.04.2021")
+            Click(f, "butAddDatUpiOsposobljavanja_Click")
+            f.txtNazIBrojDokumenta1.Text = "Uvjerenje 2/21"
+            Invoke(f.cmbOspZaRadNaSigNacin, "OnEnter", EventArgs.Empty)
+            f.cmbOspZaRadNaSigNacin.SelectedIndex = 0
+            Click(f, "butSpremi2_Click")
+        End Using
+        Assert.Equal({"Uvjerenje 1/21", "Uvjerenje 2/21"}, modRALLETIA.actProject.Radnici(0).PodOOsposobljenosti.Cast(Of clsOsposobljavanje)().Select(Function(o) o.NazIBrojDokumenta1).ToArray())
     End Sub
 
     <Fact>
