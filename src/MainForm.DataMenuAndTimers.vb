@@ -435,6 +435,8 @@ Partial Public Class MainForm
 
         Do
             If readFlag = "Read new line" Then
+                ' A read that fails, or a file that did not open, leaves Nothing and ends the loop.
+                line = Nothing
                 line = SR.ReadLine
             End If
             If Not line Is Nothing Then
@@ -527,6 +529,8 @@ ParseLineError:
 
         Do
             If readFlag = "Read new line" Then
+                ' A read that fails, or a file that did not open, leaves Nothing and ends the loop.
+                line = Nothing
                 line = SR.ReadLine
             End If
             If Not line Is Nothing Then
@@ -745,8 +749,8 @@ ErrorInfo:
     End Sub
 
     ''' <summary>
-    ''' Returns True when closing should be cancelled (the user chose Cancel, or left the save
-    ''' dialog without a name), and False when closing may go ahead.
+    ''' Returns True when closing should be cancelled (the user chose Cancel, left the save dialog
+    ''' without a name, or the save failed), and False when closing may go ahead.
     ''' </summary>
     Public Function BeforeClose(ByVal sender) As Object
 
@@ -792,6 +796,8 @@ ErrorInfo:
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Error
             )
+            ' The project was not saved, so it is kept.
+            Return True
         End Try
 
         Return False

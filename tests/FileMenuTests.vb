@@ -41,6 +41,13 @@ Public Class FileMenuTests
             Click(f, "miFileNew_Click")
             Assert.Equal(1, modRALLETIA.actProject.Radnici.Count)
 
+            ' Yes with a save that fails keeps the project too.
+            modRALLETIA.FileName = Path.Combine(TempDir(), "nema", "projekt.zer")
+            Dialogs.Answer("Yes", "OK")
+            Click(f, "miFileNew_Click")
+            Assert.Contains(Dialogs.Seen, Function(x) x.Contains("greške prilikom pohranjivanja"))
+            Assert.Equal(1, modRALLETIA.actProject.Radnici.Count)
+
             Dialogs.Answer("No")
             Click(f, "miFileNew_Click")
             Assert.Equal(0, modRALLETIA.actProject.Radnici.Count)

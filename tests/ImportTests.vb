@@ -300,6 +300,12 @@ Public Class ImportTests
             Assert.Equal("02", .Item(1).OzljedaID)
             Assert.Equal("Udarac predmetom", .Item(1).Opis)
         End With
+
+        ' A file that cannot be read ends the injury and the hazard list imports.
+        Dim f As New MainForm
+        Dim missing = Path.Combine(TempDir(), "nema.txt")
+        Assert.True(Task.Run(Sub() f.ReadOzljede(missing, "Izvor")).Wait(10000))
+        Assert.True(Task.Run(Sub() f.ReadOpaIStetnosti(missing)).Wait(10000))
     End Sub
 
     <Fact>
