@@ -87,15 +87,16 @@ Partial Public Class MainForm
 						System.Windows.Forms.Application.DoEvents()
 					Loop
 				Else
-					tmp = ""
+					' Row 3 names the first sector.
+					tmp = "/" & tr
 					Dim tmp2 As String
 					tmp2 = ""
 					' Data starts on the row after the header.
 					krow = krow + 1
 					tr = worksheet.Cells(krow, 1).Value
 					' The only exit is the Exit Do below, reached after four consecutive rows with
-					' column 1 empty. For example, three blank rows followed by a row with text in
-					' column 1 keep the scan going.
+					' both column 1 and column 2 empty. Machine rows leave column 1 empty, so the
+					' scan goes on past any number of them.
 					Do
 						If tr = "" Then
 							If worksheet.Cells(krow, 2).Value <> "" Then
@@ -118,11 +119,11 @@ Partial Public Class MainForm
 									' An inspection is attached only when column 11 is filled. Its
 									' number-and-date text joins columns 10 and 11 with ", ", and
 									' column 12 is the next inspection date.
-									If worksheet.Cells(krow, 11).Value <> "" Then
+									If CStr(worksheet.Cells(krow, 11).Value) <> "" Then
 										stroj.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
 										Dim pod As New clsStrIUreSPovOpaIspitivanje
 										pod.Opis1 = worksheet.Cells(krow, 11).Value
-										pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value + ", " + worksheet.Cells(krow, 11).Value
+										pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value & ", " & worksheet.Cells(krow, 11).Value
 										pod.DatPonIspitivanja1 = worksheet.Cells(krow, 12).Value
 										stroj.PodOIspitivanju.Add(pod)
 									End If
@@ -147,11 +148,11 @@ Partial Public Class MainForm
 										stroj.InvBroj1 = worksheet.Cells(krow, 6).Value
 										If modStrings.sbExtract(tmp2, "/", 1, 2) = modStrings.sbExtract(tmp, "/", 1, False) Then stroj.SmjStrUredaja1 = tmp2 Else stroj.SmjStrUredaja1 = tmp
 										stroj.DatStaUPogon = worksheet.Cells(krow, 9).Value
-										If worksheet.Cells(krow, 11).Value <> "" Then
+										If CStr(worksheet.Cells(krow, 11).Value) <> "" Then
 											stroj.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
 											Dim pod As New clsStrIUreSPovOpaIspitivanje
 											pod.Opis1 = worksheet.Cells(krow, 11).Value
-											pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value + ", " + worksheet.Cells(krow, 11).Value
+											pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value & ", " & worksheet.Cells(krow, 11).Value
 											pod.DatPonIspitivanja1 = worksheet.Cells(krow, 12).Value
 											stroj.PodOIspitivanju.Add(pod)
 										End If
@@ -176,11 +177,11 @@ Partial Public Class MainForm
 											stroj.InvBroj1 = worksheet.Cells(krow, 6).Value
 											If modStrings.sbExtract(tmp2, "/", 1, 2) = modStrings.sbExtract(tmp, "/", 1, False) Then stroj.SmjStrUredaja1 = tmp2 Else stroj.SmjStrUredaja1 = tmp
 											stroj.DatStaUPogon = worksheet.Cells(krow, 9).Value
-											If worksheet.Cells(krow, 11).Value <> "" Then
+											If CStr(worksheet.Cells(krow, 11).Value) <> "" Then
 												stroj.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
 												Dim pod As New clsStrIUreSPovOpaIspitivanje
 												pod.Opis1 = worksheet.Cells(krow, 11).Value
-												pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value + ", " + worksheet.Cells(krow, 11).Value
+												pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value & ", " & worksheet.Cells(krow, 11).Value
 												pod.DatPonIspitivanja1 = worksheet.Cells(krow, 12).Value
 												stroj.PodOIspitivanju.Add(pod)
 											End If
@@ -205,22 +206,28 @@ Partial Public Class MainForm
 												stroj.InvBroj1 = worksheet.Cells(krow, 6).Value
 												If modStrings.sbExtract(tmp2, "/", 1, 2) = modStrings.sbExtract(tmp, "/", 1, False) Then stroj.SmjStrUredaja1 = tmp2 Else stroj.SmjStrUredaja1 = tmp
 												stroj.DatStaUPogon = worksheet.Cells(krow, 9).Value
-												If worksheet.Cells(krow, 11).Value <> "" Then
+												If CStr(worksheet.Cells(krow, 11).Value) <> "" Then
 													stroj.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
 													Dim pod As New clsStrIUreSPovOpaIspitivanje
 													pod.Opis1 = worksheet.Cells(krow, 11).Value
-													pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value + ", " + worksheet.Cells(krow, 11).Value
+													pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value & ", " & worksheet.Cells(krow, 11).Value
 													pod.DatPonIspitivanja1 = worksheet.Cells(krow, 12).Value
 													stroj.PodOIspitivanju.Add(pod)
 												End If
 											End With
 										End If
-										Exit Do
+										If worksheet.Cells(krow - 3, 2).Value & worksheet.Cells(krow - 2, 2).Value & worksheet.Cells(krow - 1, 2).Value & worksheet.Cells(krow, 2).Value = "" Then Exit Do
+										krow = krow + 1
+										tr = worksheet.Cells(krow, 1).Value
+										Continue Do
 									End If
 								End If
 							End If
 						End If
 						
+						' Text in column 1 names where the machines from here on stand: a SEKTOR row starts
+						' a sector, any other text a place within it.
+						If tr Like "SEKTOR*" Then tmp = "/" & tr Else tmp2 = tmp & "/" & tr
 						' A row with text in column 1 is still imported when column 2 has a name.
 						If worksheet.Cells(krow, 2).Value = "" Then
 						Else
@@ -238,11 +245,11 @@ Partial Public Class MainForm
 								stroj_vt.InvBroj1 = worksheet.Cells(krow, 6).Value
 								If modStrings.sbExtract(tmp2, "/", 1, 2) = modStrings.sbExtract(tmp, "/", 1, False) Then stroj_vt.SmjStrUredaja1 = tmp2 Else stroj_vt.SmjStrUredaja1 = tmp
 								stroj_vt.DatStaUPogon = worksheet.Cells(krow, 9).Value
-								If worksheet.Cells(krow, 11).Value <> "" Then
+								If CStr(worksheet.Cells(krow, 11).Value) <> "" Then
 									stroj_vt.PodOIspitivanju = New clsStrIUreSPovOpaIspitivanja
 									Dim pod As New clsStrIUreSPovOpaIspitivanje
 									pod.Opis1 = worksheet.Cells(krow, 11).Value
-									pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value + ", " + worksheet.Cells(krow, 11).Value
+									pod.BrojIDatIzdIspOIspitivanju1 = worksheet.Cells(krow, 10).Value & ", " & worksheet.Cells(krow, 11).Value
 									pod.DatPonIspitivanja1 = worksheet.Cells(krow, 12).Value
 									stroj_vt.PodOIspitivanju.Add(pod)
 								End If
