@@ -128,6 +128,7 @@ Partial Public Class MainForm
 										stroj.PodOIspitivanju.Add(pod)
 									End If
 								End With
+								krow_vt = krow_vt + 1
 							End If
 							
 							krow = krow + 1
@@ -157,6 +158,7 @@ Partial Public Class MainForm
 											stroj.PodOIspitivanju.Add(pod)
 										End If
 									End With
+									krow_vt = krow_vt + 1
 								End If
 								
 								krow = krow + 1
@@ -186,6 +188,7 @@ Partial Public Class MainForm
 												stroj.PodOIspitivanju.Add(pod)
 											End If
 										End With
+										krow_vt = krow_vt + 1
 									End If
 									
 									krow = krow + 1
@@ -215,6 +218,7 @@ Partial Public Class MainForm
 													stroj.PodOIspitivanju.Add(pod)
 												End If
 											End With
+											krow_vt = krow_vt + 1
 										End If
 										If worksheet.Cells(krow - 3, 2).Value & worksheet.Cells(krow - 2, 2).Value & worksheet.Cells(krow - 1, 2).Value & worksheet.Cells(krow, 2).Value = "" Then Exit Do
 										krow = krow + 1
@@ -254,8 +258,6 @@ Partial Public Class MainForm
 									stroj_vt.PodOIspitivanju.Add(pod)
 								End If
 							End With
-							' krow_vt is raised only here and in the short layout, not for the
-							' rows added in the blocks above.
 							krow_vt = krow_vt + 1
 						End If
 						krow = krow + 1

@@ -247,16 +247,17 @@ Public Class ImportTests
             Assert.True(modRALLETIA.IsChanged)
 
             ' Five machines under a place named in column 1, their own column 1 empty, keep that
-            ' place; a number in column 10 joins the test date as text, and the last test date is a
-            ' date cell.
+            ' place and are all counted; a number in column 10 joins the test date as text, and
+            ' the last test date is a date cell.
             FreshProject()
             Dim machines = Enumerable.Range(1, 5).Select(Function(n) "|M" & n & "||||||||12|" & If(n < 5, "'", "@") & "01.02.2020")
-            Run(handler, "file:" & Workbook("Popis" & vbLf & vbLf & "SEKTOR B" & vbLf & "Hala 2" & vbLf & String.Join(vbLf, machines)))
+            f = Run(handler, "file:" & Workbook("Popis" & vbLf & vbLf & "SEKTOR B" & vbLf & "Hala 2" & vbLf & String.Join(vbLf, machines)))
             With modRALLETIA.actProject.StrIUreSPovOpasnostima
                 Assert.Equal(5, .Count)
                 Assert.Equal("/SEKTOR B/Hala 2", .Item(4).SmjStrUredaja1)
                 Assert.Equal("12, 01.02.2020", .Item(3).PodOIspitivanju(0).BrojIDatIzdIspOIspitivanju1)
             End With
+            Assert.Contains("Dodano je: 5 strojeva.", f.txtInfo.Text)
         Next
     End Sub
 
