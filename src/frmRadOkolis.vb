@@ -658,6 +658,8 @@ PROC_ERR:
 
         End With
 
+        ' The shown inspection is stored first, because refilling the combo below loads the new one.
+        If DataChanged Then SaveData()
         ' Evidence numbers start at 1, so number 4 is list item 3.
         clsOkolis = actProject.RadOkolisi(iRes - 1)
 
@@ -765,6 +767,14 @@ PROC_ERR:
             End Select
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The controls hold only the selected inspection, so the shown one is stored before another
+    ''' can be picked.
+    ''' </summary>
+    Private Sub cmbOdaDatIspitivanja_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOdaDatIspitivanja.Enter
+        If DataChanged Then SaveData()
     End Sub
 
     ''' <summary>

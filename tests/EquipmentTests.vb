@@ -224,9 +224,16 @@ Public Class EquipmentTests
             f.txtBuka.Text = "82 dB"
             Click(f, "butSpremi_Click")
         Next
+        ' An inspection edited and left, for a new one or another one, keeps its edit.
         Click(f, "butPromijeni_Click")
+        f.txtBuka.Text = "85 dB"
         Dialogs.Answer("text:20.04.2021")
         Click(f, "butAddDatIspitivanja_Click")
+        f.txtNazIBrojIsprave.Text = "Z-2"
+        Invoke(f.cmbOdaDatIspitivanja, "OnEnter", EventArgs.Empty)
+        f.cmbOdaDatIspitivanja.SelectedIndex = 0
+        Assert.Equal("Z-2", modRALLETIA.actProject.RadOkolisi(1).PodOIspitivanju(1).NazIBrojIsprave)
+        f.cmbOdaDatIspitivanja.SelectedIndex = 1
         Dialogs.Answer("Yes")
         Click(f, "butDelDatIspitivanja_Click")
         Click(f, "butSpremi_Click")
@@ -237,7 +244,7 @@ Public Class EquipmentTests
         Assert.Equal("Lakirnica", l(1).NazRadProIliRadProstora)
         Assert.Equal("01.02.2019", l(1).DatPocRada)
         Assert.Equal("16.03.2020", l(1).PodOIspitivanju(0).Opis1)
-        Assert.Equal("82 dB", l(1).PodOIspitivanju(0).Buka)
+        Assert.Equal("85 dB", l(1).PodOIspitivanju(0).Buka)
         Assert.Equal(1, l(1).PodOIspitivanju.Count)
         Assert.Empty(Errors())
     End Sub

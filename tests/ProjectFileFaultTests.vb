@@ -50,6 +50,17 @@ Public Class ProjectFileFaultTests
         Assert.Equal("Anita", actProject.Radnici(0).Ime)
         Assert.Equal({"Nabava"}, main.fgExplorer.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
         Assert.Equal({"Horvat Anita"}, main.cmbDescriptions.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+
+        ' A half-written file fails to load and leaves no ".sav" marker to block the next read.
+        File.WriteAllText(FileName, "<?xml version=""1.0""?><clsRALLETIA><Radnici>")
+        File.SetLastWriteTime(FileName, Now.AddSeconds(30))
+        until = Now.AddSeconds(6)
+        Do While Now < until And Not main.txtInfo.Text.Contains("timAutoReload_Tick")
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.Contains("timAutoReload_Tick", main.txtInfo.Text)
+        Assert.False(File.Exists(FileName & ".sav"))
     End Sub
 
     ''' <summary>A save that fails while writing leaves no ".sav" marker to block the next one.</summary>
