@@ -306,6 +306,9 @@ Public Class frmRadOkolis
 
             End If
         End If
+        ' A new record that another user holds stays as butPromijeni_Click left it, neither opened
+        ' for editing nor stored.
+        If iRes > 0 And butPromijeni.Enabled Then Exit Sub
         butSpremi.Enabled = True
         txtNazRadProIliRadProstora.Focus()
         actProject.RadOkolisi.SaveChanges(iRes)

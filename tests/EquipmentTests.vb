@@ -237,6 +237,17 @@ Public Class EquipmentTests
         Dialogs.Answer("Yes")
         Click(f, "butDelDatIspitivanja_Click")
         Click(f, "butSpremi_Click")
+
+        ' A new room whose number another user holds is neither opened for editing nor stored.
+        Dim ownUser = modRALLETIA.UserName
+        modRALLETIA.UserName = "RACUNALO1_ana"
+        modRALLETIA.actProject.RadOkolisi(1).EviBroj = 3
+        modRALLETIA.actProject.RadOkolisi.MarkAsReadOnly(2)
+        modRALLETIA.actProject.RadOkolisi(1).EviBroj = 2
+        modRALLETIA.UserName = ownUser
+        Click(f, "butDodaj_Click")
+        Assert.Contains(Dialogs.Seen, Function(x) x.Contains("zauzeta od korisnika ana"))
+        Assert.False(f.butSpremi.Enabled)
         f.Close()
         modRALLETIA.LoadProjectData()
         Dim l = modRALLETIA.actProject.RadOkolisi
