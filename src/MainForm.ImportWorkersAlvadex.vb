@@ -67,10 +67,10 @@ Partial Public Class MainForm
                             rdn.NazRadMjesta = xlSheet.Cells(iSheet, 4).Value
                             rdn.StrSprema = xlSheet.Cells(iSheet, 5).Value
                             rdn.Zanimanje = xlSheet.Cells(iSheet, 6).Value
-                            If xlSheet.Cells(iSheet, 7).Value <> "" Then
+                            If CStr(xlSheet.Cells(iSheet, 7).Value) <> "" Then
                                 ' Column 7 becomes "/Uprava" from "Uprava". A blank cell keeps the
                                 ' sOrgUnit default.
-                                rdn.OrgJedinica = "/" + xlSheet.Cells(iSheet, 7).Value
+                                rdn.OrgJedinica = "/" & xlSheet.Cells(iSheet, 7).Value
                             End If
                         End With
                         Dim sOrgUni As String

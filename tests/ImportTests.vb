@@ -98,15 +98,16 @@ Public Class ImportTests
         FreshProject()
         Dim f = Run("miPodUciPodORadnicima_Click", "file:" & Workbook(
             "Br|Ime|Rođen|Radno mjesto|Sprema|Zanimanje|Jedinica" & vbLf & "101|Horvat Ana|15.03.1980|Referent|VSS|Ekonomist|Uprava" & vbLf & "102|Kovač Ivo|01.02.1975|Bravar|KV|Bravar|",
-            "Br" & vbLf & "103|Babić Eva|02.02.1990|Skladištar|SSS|Trgovac|Skladište"))
-        Assert.Equal(3, modRALLETIA.actProject.Radnici.Count)
+            "Br" & vbLf & "103|Babić Eva|02.02.1990|Skladištar|SSS|Trgovac|Skladište" & vbLf & "104|Marić Iva|03.03.1991|Vozač|KV|Vozač|12"))
+        Assert.Equal(4, modRALLETIA.actProject.Radnici.Count)
         Assert.Equal("Ana", Worker("101").Ime)
         Assert.Equal("Horvat", Worker("101").Prezime)
         Assert.Equal("15.03.1980", Worker("101").DatRodjenja)
         Assert.Equal("/Uprava", Worker("101").OrgJedinica)
         Assert.Equal("/Skladište", Worker("103").OrgJedinica)
-        Assert.Equal({"/Uprava", "/Skladište"}, Units().ToArray())
-        Assert.Contains("Dodano je: 3 radnika.", f.txtInfo.Text)
+        Assert.Equal("/12", Worker("104").OrgJedinica)
+        Assert.Equal({"/Uprava", "/Skladište", "/12"}, Units().ToArray())
+        Assert.Contains("Dodano je: 4 radnika.", f.txtInfo.Text)
         Assert.True(modRALLETIA.IsChanged)
     End Sub
 
@@ -114,8 +115,9 @@ Public Class ImportTests
     Public Sub WorkersAlvadexErrorIsShownAndTheCultureRestored()
         FreshProject()
         Dim culture = Threading.Thread.CurrentThread.CurrentCulture.Name
-        Run("miPodUciPodORadnicima_Click", "file:" & Workbook(
-            "Br|Ime|Rođen|Radno mjesto|Sprema|Zanimanje|Jedinica" & vbLf & "101|Horvat Ana|15.03.1980|Referent|VSS|Ekonomist|12"))
+        Dim notAWorkbook = Path.Combine(TempDir(), "radnici.xlsx")
+        File.WriteAllText(notAWorkbook, "Br;Ime")
+        Run("miPodUciPodORadnicima_Click", "file:" & notAWorkbook)
         Assert.Equal(culture, Threading.Thread.CurrentThread.CurrentCulture.Name)
         ' The file dialog, then the error.
         Assert.Equal(2, Dialogs.Seen.Count)
